@@ -1,0 +1,8 @@
+Public Enum FromType
+    Search
+    Download
+    Record
+    RTMP
+    MMS
+    RTSP
+End Enum

@@ -1,0 +1,8 @@
+''' <summary>
+''' Members take the values 0 to 2 in the order they are declared.
+''' </summary>
+Public Enum MsgboxType
+    Critical
+    Information
+    Query
+End Enum

@@ -1,0 +1,51 @@
+Public Class frmYouTubeVideoQuality
+    ''' <summary>
+    ''' flv is tested last, so it wins if both boxes are checked. If neither is checked, the stored
+    ''' quality is kept.
+    ''' </summary>
+    Private Sub btnOK_Click() Handles btnOK.MyClick
+        If mp4.Checked Then
+            Config_DownloadYouTubeVideoQuality = YouTubeVideoQuality.mp4
+        End If
+
+        If flv.Checked Then
+            Config_DownloadYouTubeVideoQuality = YouTubeVideoQuality.flv
+        End If
+
+        Config_DownloadYouTubeDoNotAskMe = ask.Checked
+        Me.DialogResult = Windows.Forms.DialogResult.OK
+
+    End Sub
+
+    Private Sub btnClose_Click() Handles btnClose.MyClick
+        Me.DialogResult = Windows.Forms.DialogResult.Cancel
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Each handler forces its own box on and the other off, so the pair behaves like radio
+    ''' buttons.
+    ''' </summary>
+    Private Sub min_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles flv.CheckedChanged
+        flv.Checked = True
+        mp4.Checked = False
+    End Sub
+
+    Private Sub ext_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles mp4.CheckedChanged
+        mp4.Checked = True
+        flv.Checked = False
+    End Sub
+
+    Private Sub frmYouTubeVideoQuality_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        'load setting
+        If Config_DownloadYouTubeVideoQuality = YouTubeVideoQuality.flv Then
+            flv.Checked = True
+            mp4.Checked = False
+        Else
+            flv.Checked = False
+            mp4.Checked = True
+        End If
+
+        Beep()
+    End Sub
+End Class
