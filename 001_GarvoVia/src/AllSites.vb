@@ -343,9 +343,9 @@ Module Break
 
             sUrlHD = Tools.getUrl(Tools.regGet(s, "sGlobalFileNameHDD='.*?'"))
             If sUrlHD <> "" Then
-                info.urlVideo = sUrlHD
-                ' For HD, the token travels in ExtName as "mp4?abc" rather than in urlVideo.
-                info.ExtName = "mp4?" + token
+                ' For HD, the file is an mp4 and the token is appended the same way.
+                info.urlVideo = sUrlHD + ".mp4?" + token
+                info.ExtName = "mp4"
                 Return info
             End If
 

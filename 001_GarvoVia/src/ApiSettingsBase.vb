@@ -27,6 +27,8 @@ End Enum
 Public Enum SearchVideoQualityType
     [AnyQuality]
     [HighQuality]
+    None = -1
+    Any_video_quality = [AnyQuality]
 End Enum
 
 Public Enum SearchVideoDuration
@@ -37,13 +39,16 @@ Public Enum SearchVideoDuration
     [Short]
     [Medium]
     [Long]
+    Any_duration = [Any]
 End Enum
 
 Public Enum SearchVideoLastUpdate
     [Any]
-    [PastHour]
     [Past24Hours]
     [PastWeek]
     [PastMonth]
     [PastYear]
+    [PastHour]
+    Anytime = [Any]
+    Any_time = [Any]
 End Enum

@@ -241,6 +241,7 @@ Public Class YouTube
 
                                     Next
 
+                                    vInfo.urlVideo = ""
                                     formatVideoUrl(hDecryptUrls, vInfo)
 
 

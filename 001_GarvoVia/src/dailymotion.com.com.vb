@@ -110,7 +110,7 @@ Class Dailymotion
                     Dim ww As [String]() = str.Split(New Char() {"#"c})
 
                     ' A key with no quality token gives "", which is stored as sd below.
-                    Dim key As [String] = Tools.regGet(ww(0), "(ld|sd|hq|hd720|hd1080)")
+                    Dim key As [String] = Tools.regGet(ww(0), "(ld|sd|hq|hd720|hd1080|hd)")
                     Dim vUrl As [String] = ww(1)
 
                     If vUrl <> "" Then
@@ -133,7 +133,7 @@ Class Dailymotion
                                 If key = "hq" Then
                                     videoObj.hqURL = vUrl
                                 End If
-                                If key = "hd720" Then
+                                If key = "hd720" OrElse key = "hd" Then
                                     videoObj.hd720URL = vUrl
                                 End If
                                 If key = "hd1080" Then

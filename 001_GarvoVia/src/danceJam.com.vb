@@ -36,9 +36,9 @@ Module DanceJam
                 End If
             End If
             ' For an embedded YouTube player, the result is replaced by the YouTube lookup of the
-            ' page URL. The title and image gathered here are dropped.
+            ' player's address. The title and image gathered here are dropped.
             If urlVideo.Contains("youtube.com") Then
-                vInfo = YouTube.GetInfo(url)
+                vInfo = New GarvoVia().GetInfo(urlVideo, Func.from)
             Else
                 If urlVideo <> "" Then
                     vInfo.urlVideo = Tools.UrlDecode(urlVideo)

@@ -19,8 +19,8 @@ Public Class netzwelt_de
             html = EasyHttp.Send(xmlUrl, "", EasyHttp.HTTPMethod.GET, "", Nothing, "")
             title = Tools.getTitle(html)
             imageUrl = Tools.regGet(html, "http[\/\:\w\.\&]+.jpg")
-            ' "&amp;" is removed rather than turned into "&", and the result is URL-decoded below.
-            videoUrl = Tools.copyBetween(html, "<url>", "</url>").Replace("&amp;", "")
+            ' "&amp;" is turned back into "&", and the result is URL-decoded below.
+            videoUrl = Tools.copyBetween(html, "<url>", "</url>").Replace("&amp;", "&")
             If ShowImage Then
                 If imageUrl <> "" Then
                     vInfo.urlImage = imageUrl

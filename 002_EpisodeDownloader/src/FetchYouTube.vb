@@ -49,7 +49,7 @@ Partial Public Class Shows
                 End If
             Next
 
-            Dim html As String = EasyHttp.Send(url, "", EasyHttp.HTTPMethod.HTTP_GET, "")
+            Dim html As String = GarvoVia.EasyHttp.Send(url)
             CacheUrlHtmlHashtable.Add(url, html)
             Return html
         End Function

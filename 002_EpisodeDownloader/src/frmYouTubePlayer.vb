@@ -164,7 +164,7 @@ Public Class frmYouTubePlayer
                 Me.CurrentPlayVideoTitle = Me.CurrentYouTubeEntry.Title
                 Dim url As String = Me.CurrentYouTubeEntry.RelatedURL
                 If Not url = "" Then
-                    Dim result As String = EasyHttp.Send(url, "", EasyHttp.HTTPMethod.HTTP_GET, "")
+                    Dim result As String = GarvoVia.EasyHttp.Send(url)
                     ' Failures are recognised only by an empty reply or an "Exception:" or
                     ' "Error:" prefix.
                     If result = "" Or result.StartsWith("Exception:") Or result.StartsWith("Error:") Then
@@ -212,7 +212,7 @@ Public Class frmYouTubePlayer
         Dim imgUrl As String = "http://i.ytimg.com/vi/" & Me.CurrentPlayVideoID & "/default.jpg"
         With frmMain.PanelDownload1
             ' Duplicates are detected by the watch URL.
-            If .ItemExists(url) = False Then
+            If .IsExistURL(url) = False Then
                 If .AddToDownload(DownloadType.URL, url, Me.CurrentPlayVideoTitle, Nothing, "", "", "", imgUrl) Then
                     If Config.DownloadShowTipsSearch Then
                         Dim pt As Point = Me.PointToScreen(Me.btnDownloadThisVideo.Location)
