@@ -34,7 +34,7 @@ Public Class Downloader
         dirOutput = Tools.CheckFolderPath(Config.DownloadPath)
 
         Select Case download_type
-            Case DownloadType.Music, DownloadType.Record, DownloadType.RTSP
+            Case DownloadType.URL, DownloadType.Episode, DownloadType.Record
                 DownloadFromURL()
             Case DownloadType.RTMP
                 DownloadFromRTMP()
@@ -59,10 +59,7 @@ Public Class Downloader
         Dim AV As VideoInfo = Nothing
 
         Select Case download_type
-            Case DownloadType.RTSP
-                real_url = url
-
-            Case DownloadType.Record, DownloadType.Music
+            Case DownloadType.Record, DownloadType.URL, DownloadType.Episode
                 ' A thumbnail is only fetched when the item has no image yet.
                 If li.Image Is Nothing Then
                     GarvoVia.GarvoVia.ShowImage = True

@@ -1,10 +1,3 @@
-''' <summary>
-''' _OK is 0 and _Error is 1.
-''' </summary>
-Public Enum MsgBoxType
-    _OK
-    _Error
-End Enum
 Public Enum MsgBoxYesNoType
     DownloadRemove = 1
     ConvertStop = 2

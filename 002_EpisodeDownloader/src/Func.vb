@@ -40,6 +40,6 @@ Module Func
 
     ''统计
     Public AV As GarvoVia.GarvoVia = Nothing
-    Public RP As GarvoVia.ZenvitorReport = Nothing
+    Public RP As Report = Nothing
 
 End Module

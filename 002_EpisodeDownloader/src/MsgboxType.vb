@@ -5,4 +5,8 @@ Public Enum MsgboxType
     Critical
     Information
     Query
+    [Error] = Critical
+    Question = Query
+    _OK = Information
+    _Error = Critical
 End Enum

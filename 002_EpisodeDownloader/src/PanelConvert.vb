@@ -109,18 +109,18 @@ Public Class PanelConvert
                         ' DirectCast throws.
                         Dim menu As ctl_menu_item = DirectCast(obj, ctl_menu_item)
                         Select Case menu.EventType
-                            Case ctl_menu_item.ToolStripMenuItemEventType.ChangeToNoAudio
+                            Case ctl_menu_item.ToolStripMenuItemEventType.No
                                 menu.Text = Lang.btnNoAudio
-                            Case ctl_menu_item.ToolStripMenuItemEventType.AddSubtitle
+                            Case ctl_menu_item.ToolStripMenuItemEventType.Additional
                                 menu.Text = Lang.btnAddSubtitle
                         End Select
                     Next
                     For Each obj In .cmsSubtitle.Items
                         Dim menu As ctl_menu_item = DirectCast(obj, ctl_menu_item)
                         Select Case menu.EventType
-                            Case ctl_menu_item.ToolStripMenuItemEventType.ChangeToNoSubtitle
+                            Case ctl_menu_item.ToolStripMenuItemEventType.No
                                 menu.Text = Lang.btnNoSubtitle
-                            Case ctl_menu_item.ToolStripMenuItemEventType.AddSubtitle
+                            Case ctl_menu_item.ToolStripMenuItemEventType.Additional
                                 menu.Text = Lang.btnAddSubtitle
                         End Select
                     Next

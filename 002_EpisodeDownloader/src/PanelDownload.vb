@@ -281,6 +281,14 @@ Public Class PanelDownload
         End Try
     End Function
 
+    ' True when an item with this address is already in the list
+    Public Function IsExistURL(ByVal url As String) As Boolean
+        For Each item As ctl_download_item In Panel_Download.Controls
+            If item.URL = url Then Return True
+        Next
+        Return False
+    End Function
+
     ' Auto Start From Waitting State
     Private Sub AutoStartFromWaitingStatus()
         ' Waiting items start in panel order. The limit is checked again before each start, and
@@ -312,7 +320,7 @@ Public Class PanelDownload
             Select Case download_from
                 Case DownloadType.LiveTV
                     image = My.Resources.download_pic_tv
-                Case DownloadType.Preview, DownloadType.RTMP
+                Case DownloadType.Record, DownloadType.RTMP
                     image = My.Resources.noPic_record
             End Select
             Dim item As New ctl_download_item(download_from, url, title)

@@ -237,9 +237,9 @@ Partial Class PanelSearch
                                 ' The category goes on a second line of the tile title.
                                 If .Category.Trim() <> "" Then _title &= vbCrLf & "(" & .Category & ")"
                                 Select Case .WhichWeb
-                                    Case Shows.WebSite.Zenvitor
+                                    Case ShowsFromWeb.YouTube
                                         episodes_count = .EpisodeCount
-                                    Case Shows.WebSite.ShowsFromWeb
+                                    Case ShowsFromWeb.Animefreak
                                         If .Episodes IsNot Nothing Then
                                             episodes_count = .Episodes.Length & " episodes"
                                         End If

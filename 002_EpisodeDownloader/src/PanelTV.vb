@@ -139,7 +139,7 @@ Public Class PanelTV
         Dim dUrl As String = String.Format("-r {0} -W {1} {2} -p {3} {4} -o ", Info.link, Info.swfUrl, Info.advanced, Info.pageUrl, playPath)
 
         ' The full argument string is the duplicate key.
-        If Not frmMain.PanelDownload1.Item(dUrl) Then
+        If Not frmMain.PanelDownload1.IsExistURL(dUrl) Then
             frmMain.PanelDownload1.AddToDownload(DownloadType.LiveTV, dUrl, Info.title & "-" & GetAutoNameFromTime(False), Nothing, "", "", "", "")
             sender.AddedToDownloadSuccessfully = True
         Else

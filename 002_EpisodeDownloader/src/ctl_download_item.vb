@@ -98,11 +98,11 @@ Public Class ctl_download_item
 
 
                 Select Case _status
-                    Case DownloadStatus.RequestingVideo
+                    Case DownloadStatus.Requesting
                         PicStatus.Image = My.Resources.downloadrequesting
                     Case DownloadStatus.Downloading
                         PicStatus.Image = My.Resources.downloading
-                    Case DownloadStatus.Completed
+                    Case DownloadStatus.Complete
                         PicStatus.Image = My.Resources.downloadcomplete
                         ' ----------------------------------------------
                         '  Begin: Get Movie Length using mediainfo.dll
@@ -131,7 +131,7 @@ Public Class ctl_download_item
                         PicStatus.Image = My.Resources.errordownload
                     Case DownloadStatus.Waitting
                         PicStatus.Image = My.Resources.downloadwaitting
-                    Case DownloadStatus.Stopped
+                    Case DownloadStatus.Paused
                         PicStatus.Image = My.Resources.pausedownload
                 End Select
             Catch ex As Exception
@@ -269,16 +269,14 @@ Public Class ctl_download_item
 
             lblVideoTime.Visible = False
 
-            ' LiveTV swaps the progress bar for a running time label. RTMP and RTMPE get a
-            ' metadata buffer.
+            ' LiveTV swaps the progress bar for a running time label. RTMP gets a metadata
+            ' buffer.
             Select Case Me.DownloadFrom
                 Case DownloadType.LiveTV
                     MyProgressBar1.Visible = False
                     lblVideoTime.Visible = True
                     lblVideoTime.Text = "00:00:00"
                 Case DownloadType.RTMP
-                    RTMPmetadataInfo = New StringBuilder
-                Case DownloadType.RTMPE
                     RTMPmetadataInfo = New StringBuilder
             End Select
             ' Created last, so the item passed in already has its type, URL and title set.
@@ -291,7 +289,7 @@ Public Class ctl_download_item
     Public Sub ShowSizeAndSpeed(Optional ByVal speed As String = "")
         Try
             Select Case Me.DownloadFrom
-                Case DownloadType.URL, DownloadType.RTMPE, DownloadType.DailyMotion
+                Case DownloadType.URL, DownloadType.Record, DownloadType.Episode
                     If speed <> "" Then
                         speed = speed & "/s"
                     End If
@@ -325,6 +323,15 @@ Public Class ctl_download_item
     ''' </summary>
     Public Sub StopDownload()
         _downloader.StopDownload()
+    End Sub
+
+    ''' <summary>
+    ''' The download runs on its own thread, so the list stays responsive.
+    ''' </summary>
+    Public Sub StartDownload()
+        Dim td As New System.Threading.Thread(AddressOf _downloader.StartDownload)
+        td.IsBackground = True
+        td.Start()
     End Sub
 
 

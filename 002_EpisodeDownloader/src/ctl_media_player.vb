@@ -5,7 +5,7 @@ Imports MediaInfoWrapper
 Public Class ctl_media_player
 
 #Region "Properties"
-    Public Property MI As MediaInfo = Nothing
+    Public Property MI As MediaInfoWrapper.MediaInfo = Nothing
     Public Property MediaType As Mplayer.MediaFileType = Mplayer.MediaFileType.Invalid
     Public Property Status As PlayerStatus = PlayerStatus.Stopped
 
@@ -32,7 +32,7 @@ Public Class ctl_media_player
 
 #End Region
 
-    Public Sub Init(MediaInfo As MediaInfo, Image As Image)
+    Public Sub Init(MediaInfo As MediaInfoWrapper.MediaInfo, Image As Image)
         MI = MediaInfo
         _image = Image
         _init_()
@@ -42,7 +42,7 @@ Public Class ctl_media_player
     ''' _image is not cleared here, so an image from an earlier Init stays in use.
     ''' </summary>
     Public Sub Init(FileName As String)
-        MI = New MediaInfo(FileName)
+        MI = New MediaInfoWrapper.MediaInfo(FileName)
         _init_()
     End Sub
 

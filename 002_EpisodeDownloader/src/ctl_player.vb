@@ -7,22 +7,27 @@ Public Class ctl_player
     Public Event TakeScreenshot(ByVal fileName As String)
     Private _duration As Integer
     Public Property MediaType As Mplayer.MediaFileType
-    Public Property Mplayer As Mplayer
+    Public WithEvents Mplayer As Mplayer
 
-    Private Sub Mplayer_StartPlaying()
+    Public Sub New()
+        InitializeComponent()
+        Mplayer = New Mplayer(picPlayer)
+    End Sub
+
+    Private Sub Mplayer_StartPlaying() Handles Mplayer.StartPlaying
         TimerPlay.Enabled = True
     End Sub
 
-    Private Sub Mplayer_TakeScreenshot(ByVal fname As String)
+    Private Sub Mplayer_TakeScreenshot(ByVal fname As String) Handles Mplayer.TakeScreenshot
         RaiseEvent TakeScreenshot(fname)
     End Sub
 
-    Private Sub Mplayer_SeekToSeconds(ByVal sender As Mplayer, ByVal secs As Integer)
+    Private Sub Mplayer_SeekToSeconds(ByVal sender As Mplayer, ByVal secs As Integer) Handles Mplayer.SeekToSeconds
         PlayedSeconds = secs
         RaiseEvent ShowPlayedTime(Me, PlayedSeconds, GetPlayedStrings)
     End Sub
 
-    Private Sub MplayerHasExited()
+    Private Sub MplayerHasExited() Handles Mplayer.Exited
         PlayedSeconds = 0
         RaiseEvent ShowPlayedTime(Me, PlayedSeconds, GetPlayedStrings)
     End Sub

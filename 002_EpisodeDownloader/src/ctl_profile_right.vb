@@ -1,4 +1,4 @@
-Imports Converter.Profile
+Imports EpisodeDownloader.Converter.Profile
 
 Public Class ctl_profile_right
 

@@ -367,7 +367,7 @@ Public Class ctl_search_item
         Try
             With frmMain.PanelDownload1
                 If Me.ShowInfo Is Nothing Then
-                    If Not .Contains(Me.URL) Then
+                    If .IsExistURL(Me.URL) Then
                         Tools.MsgBox.Show(Lang.commDuplicateDownload.Replace("[#Title#]", Title), MsgboxType.Critical, False, False)
                         Exit Sub
                     End If
@@ -423,7 +423,7 @@ Public Class ctl_search_item
     Private Sub btnSearchDownload_Click(sender As Object, e As EventArgs) Handles btnSearchDownload.Click
         Try
             With frmMain.PanelDownload1
-                If Not .Contains(Me.URL) Then
+                If .IsExistURL(Me.URL) Then
                     Tools.MsgBox.Show(Lang.commDuplicateDownload.Replace("[#Title#]", Title), MsgboxType.Critical, False, False)
                     Exit Sub
                 End If

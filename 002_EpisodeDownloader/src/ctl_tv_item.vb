@@ -1,4 +1,4 @@
-Imports EpisodeDownloader.Apowersoft
+Imports EpisodeDownloader.Zenvitor
 
 Public Class ctl_tv_item
 

@@ -37,12 +37,12 @@ Partial Public Class frmEditVideo
         lblTrimDuration.Left = dtpTrimStartTime.Left
 
         '------------------------------------ Crop -------------------------------------
-        Me.lblOriginalSize.Text = Me.Lang.veOriginalSize & MaoHao
-        Me.lblCropAreaSize.Text = Me.Lang.veCropAreaSize & MaoHao
-        Me.lblPositionCropArea.Text = Me.Lang.vePositionCropArea & MaoHao
-        Me.lblLeftMargin.Text = Me.Lang.veLeftMargin & MaoHao
-        Me.lblTopMargin.Text = Me.Lang.veTopMargin & MaoHao
-        Me.btnResetCrop.Text = Me.Lang.btnReset
+        Me.lblOriginalSize.Text = Lang.veOriginalSize & MaoHao
+        Me.lblCropAreaSize.Text = Lang.veCropAreaSize & MaoHao
+        Me.lblPositionCropArea.Text = Lang.vePositionCropArea & MaoHao
+        Me.lblLeftMargin.Text = Lang.veLeftMargin & MaoHao
+        Me.lblTopMargin.Text = Lang.veTopMargin & MaoHao
+        Me.btnResetCrop.Text = Lang.btnReset
 
         lblOrginalSize.Left = lblOriginalSize.Left + lblOriginalSize.Width
 
@@ -58,7 +58,7 @@ Partial Public Class frmEditVideo
         nudAudioDelay.Left = lblDelay.Left + lblDelay.Width + 3
         ' Translations mark line breaks with the "[#NewLine#]" placeholder.
         lblAudioDelayTips.Text = Lang.veDelayTips.Replace("[#NewLine#]", vbNewLine)
-        btnResetEffect.Text = Me.Lang.btnReset
+        btnResetEffect.Text = Lang.btnReset
 
         'trackber
         Dim max_width As Integer = Math.Max(lblContrast.Width, lblBrightness.Width)
@@ -112,7 +112,7 @@ Partial Public Class frmEditVideo
         btnCancel.Title = Lang.btnCancel
         btnOK.Title = Lang.btnOK
 
-        Me.Lang.Layout.Align2Right(Me.PanelBOTTOM, Me.btnCancel, Me.btnOK, Nothing, Nothing, Nothing)
+        Lang.Layout.Align2Right(Me.PanelBOTTOM, Me.btnCancel, Me.btnOK, Nothing, Nothing, Nothing)
 
     End Sub
 
@@ -245,15 +245,15 @@ Partial Public Class frmEditVideo
         Try
             ' The trackbar is in whole seconds. This is the same unit as time_sec in
             ' ShowPlayedTime and the value passed to SetSeek.
-            Me.player_trackbar.Max = MI.Duration
-            _trim.EndTime = MI.Duration
+            Me.player_trackbar.Max = _duration
+            _trim.EndTime = _duration
             _trim.StartTime = 0
             ' The DateTimePicker needs a full date, so durations are shown as a time of day on
             ' today's date. Midnight is zero seconds, and a 5400-second duration becomes "…
             ' 01:30:00".
             Dim time1 As String = Now.Date.Year & "-" & Now.Date.Month & "-" & Now.Date.Day & " " & "00:00:00"
             Dim time2 As String = Now.Date.Year & "-" & Now.Date.Month & "-" & Now.Date.Day _
-        & " " & Tools.FormatTimeFromSecondsToHHMMSS(MI.Duration)
+        & " " & Tools.FormatTimeFromSecondsToHHMMSS(_duration)
 
             Dim time3 As String = Now.Date.Year & "-" & Now.Date.Month & "-" & Now.Date.Day _
                     & " " & Tools.FormatTimeFromSecondsToHHMMSS(_trim.StartTime)
@@ -290,7 +290,7 @@ Partial Public Class frmEditVideo
 
         Try
             ' For audio-only files, crop, effects and subtitles are all unchecked and disabled.
-            If MediaFileType <> Zenvitor.Mplayer.MediaFileType.AudioOnly Then
+            If li.MediaFileType <> Zenvitor.Mplayer.MediaFileType.AudioOnly Then
 
                 Me.cbCrop.Checked = _crop.Enabled
 
@@ -335,7 +335,7 @@ Partial Public Class frmEditVideo
     Private Sub InitEffect()
 
         Try
-            If MediaFileType <> Zenvitor.Mplayer.MediaFileType.AudioOnly Then
+            If li.MediaFileType <> Zenvitor.Mplayer.MediaFileType.AudioOnly Then
                 Me.cbEffect.Checked = _effect.Enabled
                 ' With effects disabled, the sliders and the delay keep their designer defaults.
                 If _effect.Enabled Then
@@ -398,7 +398,7 @@ Partial Public Class frmEditVideo
             ' This runs before the audio-only check, so the code page default is set for every
             ' file type.
             GetSystemCodePage_And_SetDefaultSubtitleCodePage()
-            If MediaFileType <> Zenvitor.Mplayer.MediaFileType.AudioOnly Then
+            If li.MediaFileType <> Zenvitor.Mplayer.MediaFileType.AudioOnly Then
                 Me.cbSubtitle.Checked = _subtitle.Enabled
                 If MI.TextCount > 0 Then
                     Me.cbSubtitleBuildIn.Items.Clear()
@@ -610,7 +610,7 @@ Partial Public Class frmEditVideo
 
     Private Sub cbKeepAspect_CheckedChanged(ByVal sender As ctl_checkbox, ByVal e As System.EventArgs) Handles cbKeepAspect.CheckedChanged
         player.KeepAspect = Me.cbKeepAspect.Checked
-        player.ResetCrop()
+        player.ResetCrop(True)
     End Sub
 
 #End Region

@@ -149,7 +149,7 @@ Partial Public Class frmEditVideo
                 End With
             End If
         Catch ex As Exception
-            MsgBox(ex.ToString)
+            Interaction.MsgBox(ex.ToString)
         End Try
     End Sub
 
@@ -504,7 +504,7 @@ Partial Public Class frmEditVideo
                 ' Otherwise it is silently ignored.
                 If li IsNot Nothing Then
                     If _subtitle.Enabled = True Then
-                        MsgBox(Lang.commInvalidFontName.Replace("[#FontName#]", fontText), MsgBoxStyle.Critical, App.Name)
+                        Interaction.MsgBox(Lang.commInvalidFontName.Replace("[#FontName#]", fontText), MsgBoxStyle.Critical, App.Name)
 
                     End If
                 End If
@@ -531,8 +531,6 @@ Partial Public Class frmEditVideo
 #End Region
 
 #Region "oK"
-
-    Private WithEvents ListItem As ctl_convert_item
 
     ''' <summary>
     ''' ListItem receives references to the edited settings objects. Cancel leaves its settings

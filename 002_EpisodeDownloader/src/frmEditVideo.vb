@@ -84,7 +84,6 @@ Partial Class frmEditVideo
     Private Mplayer As Zenvitor.Mplayer
     Private li As ctl_convert_item
 
-    Private Property MI As MediaInfo
     Private _duration As Integer
     Private _video_width As Integer
     Private _video_height As Integer

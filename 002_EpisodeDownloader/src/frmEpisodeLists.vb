@@ -440,6 +440,30 @@ Partial Public Class frmEpisodeLists
         End Try
     End Sub
 
+    Private Sub cmbYouTubeSeasons_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Try
+            If Me.cmbYouTubeSeasons.SelectedIndex < 0 Then Exit Sub
+            Me.FetchYouTube.CurrentFetchYouTubeSeasonInfo = Me.FetchYouTube.YouTubeSeasonInfos(Me.cmbYouTubeSeasons.SelectedIndex)
+            Me.FetchYouTube.CurrentFetchYouTubeSeasonInfo.currentPage = 1
+            Me.FetchYouTube.LoadNewSeason = True
+            Dim td As New Thread(AddressOf Me.FetchYouTube.GetYouTubeEpisodesFromSeason)
+            td.Start()
+        Catch ex As Exception
+            log(ex.ToString, True)
+        End Try
+    End Sub
+
+    Private Sub btnGetMore_Click(ByVal sender As ctl_get_more, ByVal e As EventArgs)
+        Try
+            Me.FetchYouTube.CurrentFetchYouTubeSeasonInfo.currentPage += 1
+            Me.FetchYouTube.LoadNewSeason = False
+            Dim td As New Thread(AddressOf Me.FetchYouTube.GetYouTubeEpisodesFromSeason)
+            td.Start()
+        Catch ex As Exception
+            log(ex.ToString, True)
+        End Try
+    End Sub
+
     Private Sub ItemCheckedChanged(ByVal sender As ctl_checkbox, ByVal e As EventArgs)
         Try
             ' A tick always enables the button. An untick enables it only while some other box is
@@ -520,9 +544,9 @@ Partial Public Class frmEpisodeLists
                 Dim dl_url As String = i.Item("url")
                 Dim img As Image = i.Item("image")
                 Dim img_url As String = i.Item("image_url")
-                ' True means the URL may be queued. False shows the duplicate message for that
-                ' title and skips only that item.
-                If My.Forms.frmMain.PanelDownload1.Item(dl_url) Then
+                ' A URL already in the list shows the duplicate message for that title and skips
+                ' only that item.
+                If Not My.Forms.frmMain.PanelDownload1.IsExistURL(dl_url) Then
                     If Me.ShowsInfo.WhichWeb = ShowsFromWeb.YouTube Then
                         My.Forms.frmMain.PanelDownload1.AddToDownload(DownloadType.URL, dl_url, title, img, "", "", "", img_url)
                     Else
@@ -544,7 +568,7 @@ Partial Public Class frmEpisodeLists
                         ' button's middle. The arrow is shifted 20 pixels right.
                         .Left = p.X - .Width + Me.btnDownloadChecked.Width / 2 + 20
                         .Top = p.Y - .Height + Me.btnDownloadChecked.Height / 2
-                        .Orientation = ArrowOrientation.Bottom
+                        .Orientation = Orientation.Bottom
                         .Owner = My.Forms.frmMain
                         .ShowDialog()
                         ' Ticking the popup's box turns the tip off for later downloads.

@@ -203,7 +203,7 @@ Partial Class frmFullPlayer
         Me.MediaPlayer.LineWidth = 3
         Me.MediaPlayer.Location = New System.Drawing.Point(0, 0)
         Me.MediaPlayer.MediaInfo = Nothing
-        Me.MediaPlayer.MediaType = EpisodeDownloader.Apowersoft.Mplayer.MediaFileType.BothVideoAndAudio
+        Me.MediaPlayer.MediaType = EpisodeDownloader.Zenvitor.Mplayer.MediaFileType.BothVideoAndAudio
         Me.MediaPlayer.Name = "MediaPlayer"
         Me.MediaPlayer.PlayedSeconds = 0
         Me.MediaPlayer.ShowCrop = False

@@ -118,7 +118,7 @@ Partial Public Class frmFullPlayer
     End Sub
 
     Public Property MI As MediaInfoWrapper.MediaInfo = Nothing
-    Public Property MediaType As Apowersoft.Mplayer.MediaFileType = Apowersoft.Mplayer.MediaFileType.Invalid
+    Public Property MediaType As Zenvitor.Mplayer.MediaFileType = Zenvitor.Mplayer.MediaFileType.Invalid
     Public Property Status As PlayerStatus = PlayerStatus.Stopped
     Public Property isRTMPStream As Boolean = False
     Public Property FullName As String = ""
@@ -210,7 +210,7 @@ Partial Public Class frmFullPlayer
     ''' </summary>
     Private Sub ChangeVideoSize(ByVal size As videoSize, Optional ByVal ChangeLocation As Boolean = False)
         Try
-            If Me.MediaType <> Apowersoft.Mplayer.MediaFileType.AudioOnly Then
+            If Me.MediaType <> Zenvitor.Mplayer.MediaFileType.AudioOnly Then
                 Dim VideoWidth As Integer = MI.Video.Item(0).Width
                 Dim VideoHeight As Integer = MI.Video.Item(0).Height
 
@@ -373,7 +373,7 @@ Partial Public Class frmFullPlayer
     ''' Init(FileName) runs _init_, which replaces the four info objects with new defaults. They are
     ''' assigned afterwards so the ones passed in are the ones kept.
     ''' </summary>
-    Public Sub Init(ByVal FileName As String, ByVal EffectInfo As Apowersoft.EffectInfo, ByVal SubtitleInfo As Apowersoft.SubtitleInfo, ByVal AudioInfo As Apowersoft.AudioInfo, ByVal CropInfo As Apowersoft.CropInfo)
+    Public Sub Init(ByVal FileName As String, ByVal EffectInfo As Zenvitor.EffectInfo, ByVal SubtitleInfo As Zenvitor.SubtitleInfo, ByVal AudioInfo As Zenvitor.AudioInfo, ByVal CropInfo As Zenvitor.CropInfo)
         Me.FullName = FileName
         Me.Init(FileName)
         _effect_info = EffectInfo
@@ -383,10 +383,10 @@ Partial Public Class frmFullPlayer
     End Sub
 
     Private _init As Boolean = False
-    Private _effect_info As Apowersoft.EffectInfo = Nothing
-    Private _subtitle_info As Apowersoft.SubtitleInfo = Nothing
-    Private _audio_info As Apowersoft.AudioInfo = Nothing
-    Private _crop_info As Apowersoft.CropInfo = Nothing
+    Private _effect_info As Zenvitor.EffectInfo = Nothing
+    Private _subtitle_info As Zenvitor.SubtitleInfo = Nothing
+    Private _audio_info As Zenvitor.AudioInfo = Nothing
+    Private _crop_info As Zenvitor.CropInfo = Nothing
     Private _image As Image = Nothing
 
     ''' <summary>
@@ -402,7 +402,7 @@ Partial Public Class frmFullPlayer
             Dim sFileName As String = IO.Path.GetFileName(MI.General.Item(0).CompleteName)
 
             Me.MediaType = Tools.CheckMediaFileType(MI)
-            If Me.MediaType = Apowersoft.Mplayer.MediaFileType.Invalid Then
+            If Me.MediaType = Zenvitor.Mplayer.MediaFileType.Invalid Then
                 Exit Sub
             End If
 
@@ -420,10 +420,10 @@ Partial Public Class frmFullPlayer
             lblPlayedTime.Text = String.Format("00:00:00 / {0}", Tools.FormatTimeFromSecondsToHHMMSS(sPlayTime))
 
             ' Effects, subtitles, audio and crop are reset to defaults on every fresh init.
-            _effect_info = New Apowersoft.EffectInfo
-            _subtitle_info = New Apowersoft.SubtitleInfo
-            _audio_info = New Apowersoft.AudioInfo
-            _crop_info = New Apowersoft.CropInfo
+            _effect_info = New Zenvitor.EffectInfo
+            _subtitle_info = New Zenvitor.SubtitleInfo
+            _audio_info = New Zenvitor.AudioInfo
+            _crop_info = New Zenvitor.CropInfo
 
             btnPlay.Enabled = True
 
@@ -566,12 +566,12 @@ Partial Public Class frmFullPlayer
     ''' </summary>
     Private Sub _play()
         With MediaPlayer.Mplayer
-            If .PlayStatus = Apowersoft.Mplayer.MediaStatus.Paused Then
+            If .PlayStatus = Zenvitor.Mplayer.MediaStatus.Paused Then
                 .Pause()
                 Me.Status = PlayerStatus.Playing
                 btnPlay.Image = My.Resources.pauseplay1
             Else
-                MediaPlayer.cInfo = New Apowersoft.CropInfo()
+                MediaPlayer.cInfo = New Zenvitor.CropInfo()
                 MediaPlayer.ShowCrop = False
                 MediaPlayer.Init()
 
@@ -738,7 +738,7 @@ Partial Public Class frmFullPlayer
         If Me.Status = PlayerStatus.Playing Then
             lblPlayedTime.Text = String.Format("{0} / {1}", Tools.FormatTimeFromSecondsToHHMMSS(time_sec), Tools.FormatTimeFromSecondsToHHMMSS(player_trackbar.Max))
             player_trackbar.Value = time_sec
-            If time_sec = 0 And Me.MediaPlayer.Mplayer.PlayStatus = Apowersoft.Mplayer.MediaStatus.Stopped Then
+            If time_sec = 0 And Me.MediaPlayer.Mplayer.PlayStatus = Zenvitor.Mplayer.MediaStatus.Stopped Then
                 StopVideo()
             End If
         End If

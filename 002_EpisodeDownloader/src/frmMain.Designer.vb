@@ -414,7 +414,7 @@ Partial Class frmMain
         Me.MediaPlayer.Font = New System.Drawing.Font("Tahoma", 8.0!)
         Me.MediaPlayer.Location = New System.Drawing.Point(14, 361)
         Me.MediaPlayer.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
-        Me.MediaPlayer.MediaType = EpisodeDownloader.Apowersoft.Mplayer.MediaFileType.Invalid
+        Me.MediaPlayer.MediaType = EpisodeDownloader.Zenvitor.Mplayer.MediaFileType.Invalid
         Me.MediaPlayer.MI = Nothing
         Me.MediaPlayer.Name = "MediaPlayer"
         Me.MediaPlayer.Size = New System.Drawing.Size(230, 245)

@@ -109,6 +109,10 @@ Public Class frmMain
         End Set
     End Property
 
+    Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        mouse_offset = New Point(MousePosition.X - Me.Left, MousePosition.Y - Me.Top)
+        ismove = True
+    End Sub
     Private Sub frmMain_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel_Top.MouseUp, picLogo.MouseUp
         ismove = False
     End Sub
@@ -491,7 +495,7 @@ Public Class frmMain
     ''' </summary>
     Private Sub frmMain_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
 
-        Func.RP = New GarvoVia.ApowersoftReport(App.Name, App.Version)
+        Func.RP = New Report(App.Name, App.Version)
         ActiveMe()
 
         With TimerOpacity

@@ -238,7 +238,7 @@ Public Class frmPresetEdit
                 If Not CheckAddPresetName Is Nothing Then
                     For Each p As String In CheckAddPresetName
                         If p = PresetName Then
-                            MsgBox(Lang.peAlreadyExist, MsgBoxStyle.Critical, App.Name)
+                            Interaction.MsgBox(Lang.peAlreadyExist, MsgBoxStyle.Critical, App.Name)
                             txtTitle.Focus()
                             Exit Sub
                         End If
