@@ -68,6 +68,10 @@ Public NotInheritable Class Config
     Public Shared Property AppCloseConfirm As Boolean = True
     Public Shared Property AppCloseToTray As Boolean = False
     Public Shared Property AppShowShareButtons As Boolean = True
+    ''' <summary>
+    ''' Whether the new-feature page (frmNewFeature) is to be shown.
+    ''' </summary>
+    Public Shared Property ShowFeature As Boolean = True
 
     Public Shared Property DownloadPath As String = Path.Combine(MyVideos, App.Name, "Download")
     Public Shared Property DownloadAutoStart As Boolean = True
@@ -78,6 +82,12 @@ Public NotInheritable Class Config
     Public Shared Property DownloadShowTipsSearch As Boolean = True
     Public Shared Property DownloadShowTipsEpisode As Boolean = True
     Public Shared Property DownloadShowTipsLiveTv As Boolean = True
+    ''' <summary>
+    ''' The YouTube quality frmYouTubeVideoQuality sets and VideoDownload takes, and that dialog's
+    ''' "don't ask me again".
+    ''' </summary>
+    Public Shared Property DownloadYouTubeVideoQuality As YouTubeVideoQuality = YouTubeVideoQuality.SD
+    Public Shared Property DownloadYouTubeDoNotAskMe As Boolean = False
 
     Public Shared Property ConvertPath As String = Path.Combine(MyVideos, App.Name, "Convert")
     Public Shared Property ConvertDeleteConfirm As Boolean = True

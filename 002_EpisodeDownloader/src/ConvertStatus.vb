@@ -8,4 +8,6 @@ Public Enum ConvertStatus
     Complete
     Pause
     None
+    ErrorConvert = [Error]
+    StopConvert = Pause
 End Enum

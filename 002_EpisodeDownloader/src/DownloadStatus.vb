@@ -8,4 +8,6 @@ Public Enum DownloadStatus
     ''' </summary>
     [Error]
     Waitting
+    ErrorDownload = [Error]
+    Pause = Paused
 End Enum

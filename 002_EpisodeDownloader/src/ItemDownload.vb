@@ -1,6 +1,6 @@
 Imports System.ComponentModel
 Imports GarvoVia
-Imports ApowersoftMplayer
+Imports EpisodeDownloader.Zenvitor
 ''' <summary>
 ''' 下载视图
 ''' </summary>
@@ -35,7 +35,7 @@ Partial Public Class ItemDownload
     Private _speed As String = "160kb/s"
 
     Private _videodownload As VideoDownload = Nothing
-    Private _from As FromType = FromType.FromDownloader
+    Private _from As FromType = FromType.Download
     Private _fullname As String = ""
 
     Private _panl As FlowLayoutPanel = Nothing
@@ -130,7 +130,7 @@ Partial Public Class ItemDownload
         Set(ByVal value As String)
             _speed = value
             ' The label always shows the language prefix followed by the raw text.
-            lblSpeed.Text = Lang.downloadSpeed & _speed
+            lblSpeed.Text = Lang.commSpeed & _speed
         End Set
     End Property
 
@@ -142,7 +142,7 @@ Partial Public Class ItemDownload
         Set(ByVal value As String)
             _size = value
             ' The label always shows the language prefix followed by the raw text.
-            lblSize.Text = Lang.downloadSize & _size
+            lblSize.Text = Lang.commSize & _size
         End Set
     End Property
 
@@ -424,7 +424,7 @@ Partial Public Class ItemDownload
     Private Sub PicStatus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicStatus.Click
         ' _videodownload must be set, or opening the log throws.
         frmShowDownloadLog.Logs = _videodownload.Logs
-        ShowAjax(frmShowDownloadLog)
+        frmShowDownloadLog.ShowDialog()
     End Sub
 
     Private Sub ContextMenuStrip1_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Opening
@@ -433,19 +433,19 @@ Partial Public Class ItemDownload
         ' _panneldownload must be set before the menu opens; the menu mirrors the panel buttons'
         ' enabled state and titles.
         With _panneldownload
-            StartDownloadToolStripMenuItem.Enabled = .btnStart.IsEnabled
-            StopDownloadToolStripMenuItem.Enabled = .btnPause.IsEnabled
-            RemoveToolStripMenuItem.Enabled = .btnDelete.IsEnabled
-            ConvertToolStripMenuItem.Enabled = .btnConvert.IsEnabled
-            PlayToolStripMenuItem.Enabled = .btnPlay.IsEnabled
-            StartDownloadToolStripMenuItem.Text = .btnStart.Title
-            StopDownloadToolStripMenuItem.Text = .btnPause.Title
-            RemoveToolStripMenuItem.Text = .btnDelete.Title
-            ConvertToolStripMenuItem.Text = .btnConvert.Title
-            PlayToolStripMenuItem.Text = .btnPlay.Title
-            Dim title As String = .btnOpen.Title
+            StartDownloadToolStripMenuItem.Enabled = .StartDownloadToolStripMenuItem.Enabled
+            StopDownloadToolStripMenuItem.Enabled = .StopDownloadToolStripMenuItem.Enabled
+            RemoveToolStripMenuItem.Enabled = .RemoveToolStripMenuItem.Enabled
+            ConvertToolStripMenuItem.Enabled = .ConvertToolStripMenuItem.Enabled
+            PlayToolStripMenuItem.Enabled = .PlayToolStripMenuItem.Enabled
+            StartDownloadToolStripMenuItem.Text = Lang.btnStart
+            StopDownloadToolStripMenuItem.Text = Lang.btnPause
+            RemoveToolStripMenuItem.Text = Lang.btnRemove
+            ConvertToolStripMenuItem.Text = Lang.btnConvert
+            PlayToolStripMenuItem.Text = Lang.btnPlay
+            Dim title As String = Lang.btnOpenFolder
             ' For English the button title is replaced with a fixed text.
-            If Config_AppLanguage = "English" Then title = "Open folder"
+            If Config.Language = "English" Then title = "Open folder"
             OpenFolderToolStripMenuItem.Text = title
         End With
 
@@ -453,32 +453,32 @@ Partial Public Class ItemDownload
 
     Private Sub StartDownloadToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles StartDownloadToolStripMenuItem.Click
 
-        _panneldownload.btnStart_MyClick()
+        _panneldownload.StartDownloadToolStripMenuItem.PerformClick()
 
     End Sub
 
     Private Sub StopDownloadToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles StopDownloadToolStripMenuItem.Click
-        _panneldownload.btnPause_MyClick()
+        _panneldownload.StopDownloadToolStripMenuItem.PerformClick()
 
     End Sub
 
     Private Sub RemoveToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles RemoveToolStripMenuItem.Click
-        _panneldownload.btnDelete_MyClick()
+        _panneldownload.RemoveToolStripMenuItem.PerformClick()
 
     End Sub
 
     Private Sub ConvertToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ConvertToolStripMenuItem.Click
-        _panneldownload.btnConvert_MyClick()
+        _panneldownload.ConvertToolStripMenuItem.PerformClick()
     End Sub
 
     Private Sub PlayToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles PlayToolStripMenuItem.Click
-        _panneldownload.btnPlay_MyClick()
+        _panneldownload.PlayToolStripMenuItem.PerformClick()
     End Sub
 
     Private Sub OpenFolderToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles OpenFolderToolStripMenuItem.Click
 
 
-        _panneldownload.btnOpen_MyClick()
+        _panneldownload.OpenFolderToolStripMenuItem.PerformClick()
 
 
 

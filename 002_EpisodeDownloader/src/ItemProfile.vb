@@ -5,6 +5,10 @@ Public Class ItemProfile
     Private _colorOrg As New Color
     Private _format As FormatCat
     Private _selected As Boolean = False
+    ''' <summary>
+    ''' The item the mouse last entered, one for all items.
+    ''' </summary>
+    Private Shared ItemProfileMouseEnter As ItemProfile = Nothing
 
     Public Event myItemProfileMouseEnter As EventHandler
     Public Event myItemProfileMouseHover As EventHandler
@@ -130,9 +134,9 @@ Public Class ItemProfile
         sender = Me
         ' The shared record of the last entered item makes the event fire once per item. Moving
         ' between its label and pictures does not raise it again.
-        If func.ItemProfileMouseEnter IsNot Me Then
+        If ItemProfileMouseEnter IsNot Me Then
             RaiseEvent myItemProfileMouseEnter(sender, e)
-            func.ItemProfileMouseEnter = Me
+            ItemProfileMouseEnter = Me
         End If
     End Sub
 

@@ -74,7 +74,7 @@ Public Class ItemSearch
                 Dim t As New System.Threading.Thread(New ThreadStart(AddressOf LoadPic))
                 t.Start()
             Catch ex As Exception
-                func.Log(ex.ToString, True)
+                Tools.log(ex.ToString, True)
             End Try
         End Set
     End Property
@@ -102,7 +102,7 @@ Public Class ItemSearch
                 _title = Value
                 lblTitle.Text = _title
             Catch ex As Exception
-                func.Log(ex.ToString, True)
+                Tools.log(ex.ToString, True)
             End Try
         End Set
     End Property
@@ -139,8 +139,8 @@ Public Class ItemSearch
                         PicStatus.Visible = True
                 End Select
             Catch ex As Exception
-                If func.Debug Then
-                    MsgBox(ex.ToString)
+                If App.Debug Then
+                    Tools.MsgBox.Show(ex.ToString)
                 End If
             End Try
         End Set
@@ -184,15 +184,15 @@ Public Class ItemSearch
             Else
                 strTitle = _title
             End If
-            If download.Download(GarvoVia.FromType.Vuku, strTitle, _link, _image, "", "") Then
+            If download.AddToDownload(DownloadType.URL, _link, strTitle, _image) Then
                 sStatus = SearchStatus.Download
                 RaiseEvent AddToDownloadFromSearch(sender, e)
                 frmMain.ChangeTab(CurrentTab.Download)
             End If
             download = Nothing
         Catch ex As Exception
-            If func.Debug Then
-                MsgBox(ex.ToString)
+            If App.Debug Then
+                Tools.MsgBox.Show(ex.ToString)
             End If
         End Try
 

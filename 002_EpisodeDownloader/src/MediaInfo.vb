@@ -4,7 +4,7 @@ Public Class MediaInfo
     Dim _media_file As String = ""
     Dim _media_info As MetaData = Nothing
     Public Sub New(ByVal MediaFilePath As String)
-        _ffmpeg_file = System.Windows.Forms.Application.StartupPath & "\" & "ZenvitorConverter.dll"
+        _ffmpeg_file = System.Windows.Forms.Application.StartupPath & "\" & Func.FFMpegName
         _media_file = MediaFilePath
     End Sub
     ''' <summary>

@@ -54,8 +54,8 @@ Public Class UC_DownloadButton
                 picStatus.Image = _imageNorma
             Else
                 lblText.ForeColor = Color.FromArgb(88, 88, 88)
-                ' func.gray is called anew on every disable, always from the stored image.
-                picStatus.Image = func.gray(_imageNorma)
+                ' GetGrayImage is called anew on every disable, always from the stored image.
+                picStatus.Image = GetGrayImage(_imageNorma)
             End If
         End Set
     End Property

@@ -134,7 +134,7 @@ Public Class UC_ListView
     ' ==========================================
     Private Sub ListviewItem_DoubleClick(ByVal ListViewItem As UC_ListviewItem)
         ' The video is loaded before the item is marked selected.
-        frmMain.PanelPlayer1.LoadVideo(ListViewItem.Filename_Full)
+        frmMain.PlayVideo(ListViewItem.Filename_Full)
         ListViewItem.Selected = True
     End Sub
 
@@ -234,13 +234,13 @@ Public Class UC_ListView
 
                 ' Info Video
                 .Video_PlayTime_Sec = Duration
-                .Video_PlayTime_String = FormatDuration(Duration)
+                .Video_PlayTime_String = FormatTimeFromSecondsToHHMMSS(Duration)
 
                 ' *** Cấp quyền sửa chữa video ***
                 ' Thời gian
                 .Video_TrimmedStartedTime = "00:00:00"
                 ' By default the trim range covers the whole video.
-                .Video_TrimmedEndTime = FormatDuration(Duration)
+                .Video_TrimmedEndTime = FormatTimeFromSecondsToHHMMSS(Duration)
                 .Video_TrimmedLength = Duration
 
                 ' Cắt xén
@@ -290,8 +290,9 @@ Public Class UC_ListView
                     For Each item In .Controls
                         If item.Selected Then
                             ' The confirmation is asked once for each selected item.
-                            If Config_ConvertAskDelete Then
-                                If myMsgBoxYesNo(Lang.convertMsgbox3, MsgBoxYesNoType.ConvertRemove, True) Then
+                            If Config.ConvertDeleteConfirm Then
+                                If Tools.MsgBox.Show(Lang.commRemoveConfirm, MsgboxType.Query, True) = DialogResult.Yes Then
+                                    Config.ConvertDeleteConfirm = Not Tools.MsgBox.isChecked
                                     _remove(item)
                                 End If
                             Else

@@ -43,7 +43,7 @@ Public Class UC_ListviewItem
         End Get
         Set(ByVal value As Long)
             _size = value
-            lblSize.Text = FormatSize(_size, 2)
+            lblSize.Text = FormatSizeFromByte(_size, 2)
         End Set
     End Property
     Private _size As Long
@@ -57,7 +57,7 @@ Public Class UC_ListviewItem
             _duration = value
             ' The raw string is stored before CInt runs, so a value CInt cannot convert still
             ' changes Duration while the label keeps its old text.
-            lblDuration.Text = FormatDuration(CInt(_duration))
+            lblDuration.Text = FormatTimeFromSecondsToHHMMSS(CInt(_duration))
         End Set
     End Property
     Private _duration As String

@@ -12,16 +12,16 @@ Public Class UC_VideoPlayer
 
     Private _fileName As String
 
-    Private _mp As ApowersoftMplayer.Mplayer = Nothing
+    Private _mp As Zenvitor.Mplayer = Nothing
     Private _volume As Double = 100
     Private _showCrop As Boolean = False
 
     Private _length As Long = 0, _played_length As Long = 0
 
-    Private _sub As ApowersoftMplayer.Subtitle = Nothing
-    Private _adu As ApowersoftMplayer.Audio = Nothing
+    Private _sub As Zenvitor.SubtitleInfo = Nothing
+    Private _adu As Zenvitor.AudioInfo = Nothing
 
-    Private _img As ApowersoftMplayer.Image = Nothing
+    Private _img As Zenvitor.EffectInfo = Nothing
 
     Private _width As Integer = 0, _height As Integer = 0
     Private _sub_scal As Double = 5, _sub_pos As Double = 100, _sub_delay As Double = 0
@@ -30,7 +30,7 @@ Public Class UC_VideoPlayer
     Private _show_player_background As Boolean = False
     Public ReadOnly Property MplayerArgs() As String
         Get
-            Return _mp.MplayerArgs
+            Return _mp.Arguments
         End Get
     End Property
     Sub New()
@@ -38,7 +38,7 @@ Public Class UC_VideoPlayer
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        _mp = New ApowersoftMplayer.Mplayer(PanelPlayer)
+        _mp = New Zenvitor.Mplayer(PanelPlayer)
 
         ' The crop frame stays hidden until ShowCrop turns it on.
         UC_ResizeControl_Crop.Visible = False
@@ -53,7 +53,6 @@ Public Class UC_VideoPlayer
         End Get
         Set(ByVal value As Boolean)
             use_vo_3d = value
-            _mp.MplayerVideoOutputDriver_3D = value
         End Set
     End Property
 
@@ -94,7 +93,6 @@ Public Class UC_VideoPlayer
         End Get
         Set(ByVal value As String)
             _fileName = value
-            _mp.Filename = _fileName
         End Set
     End Property
     Public Property Length() As Long
@@ -127,44 +125,41 @@ Public Class UC_VideoPlayer
 
         End Set
     End Property
-    Public Property CurrentImage() As ApowersoftMplayer.Image
+    Public Property CurrentImage() As Zenvitor.EffectInfo
         Get
             Return _img
         End Get
-        Set(ByVal value As ApowersoftMplayer.Image)
+        Set(ByVal value As Zenvitor.EffectInfo)
             _img = value
-            _mp.CurrentImage = _img
 
         End Set
     End Property
-    Public Property CurrentAudio() As ApowersoftMplayer.Audio
+    Public Property CurrentAudio() As Zenvitor.AudioInfo
         Get
             Return _adu
         End Get
-        Set(ByVal value As ApowersoftMplayer.Audio)
+        Set(ByVal value As Zenvitor.AudioInfo)
             _adu = value
-            _mp.CurrentAudio = _adu
         End Set
     End Property
-    Public Property CurrentSubtitle() As ApowersoftMplayer.Subtitle
+    Public Property CurrentSubtitle() As Zenvitor.SubtitleInfo
         Get
             Return _sub
         End Get
-        Set(ByVal value As ApowersoftMplayer.Subtitle)
+        Set(ByVal value As Zenvitor.SubtitleInfo)
             _sub = value
-            _mp.CurrentSubtitle = _sub
         End Set
     End Property
 
     Public Property TimePosition() As Double
         Get
-            If _mp.HasInstense Then
-                Return _mp.Time_Pos
+            If Not _mp.HasExited Then
+                Return _played_length
             End If
         End Get
         Set(ByVal value As Double)
-            If _mp.HasInstense Then
-                _mp.Time_Pos = value
+            If Not _mp.HasExited Then
+                _mp.SetSeek(value)
                 ' Keeps the tick counter in step with the seek target and restarts ticking from
                 ' there.
                 _played_length = value
@@ -180,20 +175,20 @@ Public Class UC_VideoPlayer
             ' The value is kept even without a running player, and the getter returns this stored
             ' value.
             _volume = value
-            If _mp IsNot Nothing AndAlso _mp.HasInstense Then
-                _mp.Volume = value
+            If _mp IsNot Nothing AndAlso Not _mp.HasExited Then
+                _mp.SetVolume(value)
             End If
         End Set
     End Property
     Public Property Mute() As Boolean
         Get
-            If _mp IsNot Nothing AndAlso _mp.HasInstense Then
-                Return _mp.Mute
+            If _mp IsNot Nothing AndAlso Not _mp.HasExited Then
+                Return _mp.isMute
             End If
         End Get
         Set(ByVal value As Boolean)
-            If _mp IsNot Nothing AndAlso _mp.HasInstense Then
-                _mp.Mute()
+            If _mp IsNot Nothing AndAlso Not _mp.HasExited Then
+                _mp.SetMute()
             End If
         End Set
     End Property
@@ -227,19 +222,19 @@ Public Class UC_VideoPlayer
 
     Public Sub AudioIDSelect(ByVal AudioID As Short)
 
-        If _mp.HasInstense Then
-            _mp.Audio_Select(AudioID)
+        If Not _mp.HasExited Then
+            _mp.SetAudioID(AudioID)
         End If
     End Sub
     Public Sub SubtitleIDSelect(ByVal SubtitleID As Short)
 
-        If _mp.HasInstense Then
-            _mp.SubSelect(SubtitleID)
+        If Not _mp.HasExited Then
+            _mp.SetSubtitleID(SubtitleID)
         End If
     End Sub
     Public Sub SubtitleLoad(ByVal sub_file_name As String)
-        If _mp.HasInstense Then
-            _mp.SubLoad(sub_file_name)
+        If Not _mp.HasExited Then
+            _mp.LoadSubtitle(sub_file_name)
         End If
     End Sub
     Public Property Sub_Scale() As Double
@@ -248,9 +243,9 @@ Public Class UC_VideoPlayer
         End Get
         Set(ByVal value As Double)
             ' Ignored entirely while no player instance exists.
-            If _mp.HasInstense Then
+            If Not _mp.HasExited Then
                 _sub_scal += value
-                _mp.Sub_Scale = value
+                _mp.SubtitleSize(value)
             End If
         End Set
     End Property
@@ -259,9 +254,9 @@ Public Class UC_VideoPlayer
             Return _sub_pos
         End Get
         Set(ByVal value As Integer)
-            If _mp.HasInstense Then
+            If Not _mp.HasExited Then
                 _sub_pos += value
-                _mp.Sub_Pos = value
+                _mp.SubtitlePosition(value)
             End If
         End Set
     End Property
@@ -270,9 +265,9 @@ Public Class UC_VideoPlayer
             Return _sub_delay
         End Get
         Set(ByVal value As Double)
-            If _mp.HasInstense Then
+            If Not _mp.HasExited Then
                 _sub_delay += value
-                _mp.Sub_Delay = value
+                _mp.SubtitleDelay(value)
             End If
         End Set
     End Property
@@ -281,9 +276,9 @@ Public Class UC_VideoPlayer
             Return _video_brightness
         End Get
         Set(ByVal value As Integer)
-            If _mp.HasInstense Then
+            If Not _mp.HasExited Then
                 _video_brightness += value
-                _mp.Video_Brightness = value
+                _mp.SetImageBrightness(value)
             End If
         End Set
     End Property
@@ -292,9 +287,9 @@ Public Class UC_VideoPlayer
             Return _video_contrast
         End Get
         Set(ByVal value As Integer)
-            If _mp.HasInstense Then
+            If Not _mp.HasExited Then
                 _video_contrast += value
-                _mp.Video_Contrast = value
+                _mp.SetImageContrast(value)
             End If
         End Set
     End Property
@@ -303,9 +298,9 @@ Public Class UC_VideoPlayer
             Return _video_saturation
         End Get
         Set(ByVal value As Integer)
-            If _mp.HasInstense Then
+            If Not _mp.HasExited Then
                 _video_saturation += value
-                _mp.Video_Saturation = value
+                _mp.SetImageSaturation(value)
             End If
         End Set
     End Property
@@ -313,27 +308,28 @@ Public Class UC_VideoPlayer
     Public Sub Play()
         ' MPlayer's pause command toggles, so on a running instance this resumes playback instead
         ' of restarting.
-        If _mp.HasInstense Then
+        If Not _mp.HasExited Then
             _mp.Pause()
             Timer1.Enabled = True
         Else
             ' A fresh start restarts the second counter from zero.
             _played_length = 0
-            _mp.Start()
+            _mp.CreatMplayerArguments(New MediaInfoWrapper.MediaInfo(_fileName), _img, _sub, _adu, Nothing, False, _volume)
+            _mp.Play()
             Timer1.Enabled = True
         End If
     End Sub
 
     Public Sub Pause()
-        If _mp.HasInstense Then
+        If Not _mp.HasExited Then
             _mp.Pause()
             Timer1.Enabled = False
         End If
 
     End Sub
     Public Sub [Stop]()
-        If _mp.HasInstense Then
-            _mp.Quit()
+        If Not _mp.HasExited Then
+            _mp.Stop()
         End If
         Timer1.Enabled = False
 

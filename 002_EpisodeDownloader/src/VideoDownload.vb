@@ -30,7 +30,7 @@ Public Class VideoDownload
     Private dDownloadItem As ItemDownload
     Private dLogs As String = ""
 
-    Private dFromType As FromType = FromType.Normal
+    Private dFromType As FromType = FromType.Download
     Private dProgressBar_Max As Long
     ''' <summary>
     ''' Byte offset to resume from. It equals the length of an existing .temp file when the item
@@ -237,11 +237,12 @@ Public Class VideoDownload
             'extend maximum allowed internet connection at same time to a value
             ServicePointManager.DefaultConnectionLimit = 100
 
-            Dim outputPath As String = func.CheckFolderPath(func.Config_DownloadPath)
+            Dim outputPath As String = CheckFolderPath(Config.DownloadPath)
             Dim realUrl As String = ""
             Dim av As New GarvoVia.GarvoVia
+            Dim info As New VideoInfo
             ' For this source dLink already is the media address, so no lookup is done.
-            If dFromType = FromType.From8Store Then
+            If dFromType = FromType.Record Then
                 realUrl = dLink
                 dTitle = DownloadItem.dTitle.Trim
             Else
@@ -254,22 +255,18 @@ Public Class VideoDownload
                 If realUrl = "" Or realUrl = "Error" Or realUrl.StartsWith("Exception") Then
                     Try
                         If dVideoType = SupportVideoType.YouTube Then
-                            Dim yt As New cYoutube(dLink, FromType.Normal)
-                            yt.GetInfo()
-                            av.VideoTitle = yt.Video_Title
-                            av.VideoStatus = yt.Video_Error_Message
-                            av.VideoImage = yt.Video_Image
+                            info = av.GetInfo(dLink, FromType.Download)
                             ' The quality setting picks both the address and the file extension.
-                            If func.Config_DownloadYouTubeVideoQuality = YouTubeVideoQuality.mp4 Then
-                                realUrl = yt.Video_Url_MP4
-                                av.VideoExtName = "mp4"
+                            If Config.DownloadYouTubeVideoQuality = YouTubeVideoQuality.HD Then
+                                realUrl = info.YouTubeVideoUrls.itag18_MP4
+                                info.ExtName = "mp4"
                             Else
-                                realUrl = yt.Video_Url_FLV
-                                av.VideoExtName = "flv"
+                                realUrl = info.YouTubeVideoUrls.itag5_FLV_240P
+                                info.ExtName = "flv"
                             End If
                         Else
-                            av.GetInfo(dLink, dFromType)
-                            realUrl = av.VideoFlvUrl
+                            info = av.GetInfo(dLink, dFromType)
+                            realUrl = info.urlVideo
                         End If
                         If StopDownload = True Then
                             ShowStatus(DownloadStatus.Pause)
@@ -277,19 +274,19 @@ Public Class VideoDownload
                         End If
                         ' The Title setter also updates dTitle, so the output name uses the
                         ' fetched title.
-                        If dFromType = FromType.Normal Then
+                        If dFromType = FromType.Download Then
                             With DownloadItem
-                                If av.VideoTitle <> "" Then
-                                    .dTitle = av.VideoTitle
-                                    Title = av.VideoTitle
+                                If info.Title <> "" Then
+                                    .dTitle = info.Title
+                                    Title = info.Title
                                 End If
-                                .dImage = av.VideoImage
+                                .dImage = info.Image
                             End With
                         End If
                         ' Non-empty status text from the lookup means failure, even when an
                         ' address came back.
-                        If av.VideoStatus <> "" Then
-                            ShowLog(av.VideoStatus)
+                        If info.errInfo <> "" Then
+                            ShowLog(info.errInfo)
                             ShowStatus(DownloadStatus.ErrorDownload)
                             Exit Sub
                         End If
@@ -308,7 +305,7 @@ Public Class VideoDownload
             ShowLog("HTTP request sent, awaiting response... ")
             ' The extension comes from the item's content type; when that is unknown it comes from
             ' the URL path, e.g. "/v/a.mp4?x=1" has AbsolutePath "/v/a.mp4", giving "mp4".
-            If dFromType = FromType.From8Store Then
+            If dFromType = FromType.Record Then
                 Dim ext As String = "flv"
                 Dim u As New Uri(realUrl)
                 Dim ofile As String = u.AbsolutePath
@@ -319,7 +316,7 @@ Public Class VideoDownload
                 ' separator.
                 dOutputFullName = outputPath & ToFileName(dTitle & "." & ext)
             Else
-                dOutputFullName = outputPath & ToFileName(dTitle & "." & av.VideoExtName)
+                dOutputFullName = outputPath & ToFileName(dTitle & "." & info.ExtName)
             End If
             DownloadItem.dFullName = dOutputFullName
             Dim myfile As Stream
@@ -359,7 +356,7 @@ Public Class VideoDownload
                 End If
                 With request
                     .Accept = "*/*"
-                    .UserAgent = av.UserAgent
+                    .UserAgent = GarvoVia.GarvoVia.UserAgent
                     ' Asks the server only for bytes from StartPos on, the part not yet on disk.
                     If StartPos > 0 Then .AddRange(CInt(StartPos))
                 End With
@@ -413,7 +410,7 @@ Public Class VideoDownload
             TotalBytes = response.ContentLength + StartPos
             _totalBytes = response.ContentLength
             _downloadBytes = 0
-            dTotalSize = func.FormatSize(TotalBytes, 2)
+            dTotalSize = FormatSizeFromByte(TotalBytes, 2)
             DownloadItem.dSize = dTotalSize
             Dim download As Stream
             download = response.GetResponseStream()
@@ -510,7 +507,7 @@ Public Class VideoDownload
             If counterTime > 0 Then
                 Dim value As Double = _downloadBytes / counterTime
                 If value > 0 Then
-                    dDownloadItem.dSpeed = func.FormatSize(value, 2) & "/s"
+                    dDownloadItem.dSpeed = FormatSizeFromByte(value, 2) & "/s"
                     dPercent = Convert.ToInt64((TotalDownloadedByte / TotalBytes) * 100) '[0%-100%]'
                     If Not dDownloadItem Is Nothing Then
                         dDownloadItem.dPercent = dPercent

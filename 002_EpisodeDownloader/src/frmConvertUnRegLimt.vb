@@ -24,10 +24,10 @@ Public Class frmConvertUnRegLimt
         btnEvaluate.Enabled = False
         lblNum.Visible = True
 
-        If func.AppType = AppVersionType.Lite Then
-            lblTrailLite.Text = Lang.msgboxInfo6
+        If App.VersionType = AppVersionType.Lite Then
+            lblTrailLite.Text = Lang.trialLiteTitle
         Else
-            lblTrailLite.Text = Lang.msgboxInfo2
+            lblTrailLite.Text = Lang.trialLimitedOfTrialVersion
         End If
 
         Beep()
@@ -46,7 +46,7 @@ Public Class frmConvertUnRegLimt
 
 
     Private Sub btnOrder_Click() Handles btnOrder.MyClick
-        func.Buy()
+        Buy()
 
     End Sub
 End Class

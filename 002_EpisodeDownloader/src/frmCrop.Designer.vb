@@ -48,7 +48,7 @@ Partial Class frmCrop
         Me.lblTime = New System.Windows.Forms.Label
         Me.btnCancel = New EpisodeDownloader.UC_Button
         Me.btnOK = New EpisodeDownloader.UC_Button
-        Me.MyFormTrimCrop1 = New EpisodeDownloader.myFormTrimCrop
+        Me.MyFormTrimCrop1 = New EpisodeDownloader.myForm
         Me.Panel_Crop.SuspendLayout()
         Me.Panel3.SuspendLayout()
         Me.Panel1.SuspendLayout()
@@ -428,7 +428,7 @@ Partial Class frmCrop
     Friend WithEvents lblTime As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
-    Friend WithEvents MyFormTrimCrop1 As EpisodeDownloader.myFormTrimCrop
+    Friend WithEvents MyFormTrimCrop1 As EpisodeDownloader.myForm
     Friend WithEvents MyTrackBarTrimCrop1 As EpisodeDownloader.myTrackBarTrimCrop
     Friend WithEvents nudCropAreaWidth As EpisodeDownloader.myUpDown
     Friend WithEvents nudLeftMargin As EpisodeDownloader.myUpDown

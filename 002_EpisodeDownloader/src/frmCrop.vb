@@ -27,7 +27,7 @@ Public Class frmCrop
             _stop = False
             btnPlay.Image = My.Resources.pauseplay1
         Catch ex As Exception
-            func.Log(ex.ToString, True)
+            Tools.log(ex.ToString, True)
         End Try
     End Sub
     Private Sub StopVideo()
@@ -38,7 +38,7 @@ Public Class frmCrop
             _playing = False
             btnPlay.Image = My.Resources.play_1
         Catch ex As Exception
-            func.Log(ex.ToString, True)
+            Tools.log(ex.ToString, True)
         End Try
     End Sub
     Private Sub btnCancel_Click() Handles btnCancel.MyClick
@@ -47,14 +47,14 @@ Public Class frmCrop
     Private Sub frmCrop_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             With Me
-                ._url = func.myConvertParm(_ID).Video_FullNameInput
-                ._top = func.myConvertParm(_ID).Video_CropTop
+                ._url = myConvertParm(_ID).Video_FullNameInput
+                ._top = myConvertParm(_ID).Video_CropTop
                 ' Video_CropButton holds the bottom margin.
-                ._bottom = func.myConvertParm(_ID).Video_CropButton
-                ._left = func.myConvertParm(_ID).Video_CropLeft
-                ._right = func.myConvertParm(_ID).Video_CropRight
-                _width = func.myConvertParm(_ID).Width
-                _height = func.myConvertParm(_ID).Height
+                ._bottom = myConvertParm(_ID).Video_CropButton
+                ._left = myConvertParm(_ID).Video_CropLeft
+                ._right = myConvertParm(_ID).Video_CropRight
+                _width = myConvertParm(_ID).Width
+                _height = myConvertParm(_ID).Height
                 .lblOrginalSize.Text = _width & "x" & _height
                 ' The box maxima are set to the video's size before Init_Position writes values,
                 ' replacing the designer default of 320.
@@ -62,14 +62,14 @@ Public Class frmCrop
                 .nudCropAreaHeight.Max = _height
                 .nudLeftMargin.Max = _width
                 .nudTopMargin.Max = _height
-                .Video_Length = func.myConvertParm(_ID).Video_PlayTime_Sec
+                .Video_Length = myConvertParm(_ID).Video_PlayTime_Sec
 
             End With
             LoadVideo()
             Init_Position()
             MyTrackBarTrimCrop1.Max = Video_Length
         Catch ex As Exception
-            func.Log(ex.ToString, True)
+            Tools.log(ex.ToString, True)
         End Try
     End Sub
     Private Sub frmcrop_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
@@ -84,7 +84,7 @@ Public Class frmCrop
             nudLeftMargin.Value = _left
             nudTopMargin.Value = _top
         Catch ex As Exception
-            func.Log(ex.ToString, True)
+            Tools.log(ex.ToString, True)
         End Try
     End Sub
     ''' <summary>
@@ -119,7 +119,7 @@ Public Class frmCrop
             If right < 0 Then
                 right = 0
             End If
-            With func.myConvertParm(_ID)
+            With myConvertParm(_ID)
                 .Video_CropTop = top
                 .Video_CropButton = bottom
                 .Video_CropLeft = left
@@ -127,7 +127,7 @@ Public Class frmCrop
             End With
             Me.Close()
         Catch ex As Exception
-            func.Log(ex.ToString, True)
+            Tools.log(ex.ToString, True)
         End Try
     End Sub
 
@@ -155,7 +155,7 @@ Public Class frmCrop
                 End If
             End With
         Catch ex As Exception
-            func.Log(ex.ToString, True)
+            Tools.log(ex.ToString, True)
         End Try
     End Sub
     Private Sub btnStop_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnStop.Click
@@ -186,11 +186,11 @@ Public Class frmCrop
                 btnPlay.Image = My.Resources.play_1
             Else
                 MyTrackBarTrimCrop1.Value = Seconds
-                lblTime.Text = func.FormatDuration(Seconds) & "/" & func.FormatDuration(Video_Length)
+                lblTime.Text = FormatTimeFromSecondsToHHMMSS(Seconds) & "/" & FormatTimeFromSecondsToHHMMSS(Video_Length)
             End If
 
         Catch ex As Exception
-            func.Log(ex.ToString, True)
+            Tools.log(ex.ToString, True)
         End Try
     End Sub
     Private Sub UC_VideoPlayer1_CropChanged(ByVal left As Integer, ByVal top As Integer, ByVal w As Integer, ByVal h As Integer) Handles UC_VideoPlayer1.CropChanged
@@ -213,7 +213,7 @@ Public Class frmCrop
                 UC_VideoPlayer1.Crop_Width = nudCropAreaWidth.Value
             End If
         Catch ex As Exception
-            func.Log(ex.ToString, True)
+            Tools.log(ex.ToString, True)
         End Try
 
     End Sub
@@ -224,7 +224,7 @@ Public Class frmCrop
                 UC_VideoPlayer1.Crop_Height = nudCropAreaHeight.Value
             End If
         Catch ex As Exception
-            func.Log(ex.ToString, True)
+            Tools.log(ex.ToString, True)
         End Try
     End Sub
 
@@ -234,7 +234,7 @@ Public Class frmCrop
                 UC_VideoPlayer1.Margin_Left = nudLeftMargin.Value
             End If
         Catch ex As Exception
-            func.Log(ex.ToString, True)
+            Tools.log(ex.ToString, True)
         End Try
 
     End Sub
@@ -245,7 +245,7 @@ Public Class frmCrop
                 UC_VideoPlayer1.Margin_Top = nudTopMargin.Value
             End If
         Catch ex As Exception
-            func.Log(ex.ToString, True)
+            Tools.log(ex.ToString, True)
         End Try
     End Sub
 
@@ -256,7 +256,7 @@ Public Class frmCrop
             My.Forms.frmMain.Refresh()
             Me.Refresh()
         Catch ex As Exception
-            func.Log(ex.ToString, True)
+            Tools.log(ex.ToString, True)
         End Try
     End Sub
 End Class

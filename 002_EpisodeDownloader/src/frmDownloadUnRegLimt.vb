@@ -36,7 +36,7 @@ Public Class frmDownloadUnRegLimt
 
 
     Private Sub btnOrder_Click() Handles btnOrder.MyClick
-        func.Buy()
+        Buy()
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
 
 

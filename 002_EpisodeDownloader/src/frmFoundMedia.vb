@@ -31,15 +31,15 @@ Public Class frmFoundMedia
     Private Sub frmFoundMedia_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             With Me
-                .Text = Lang.msgboxInfo12
-                .MyForm1.Title = Lang.msgboxInfo12
-                .Label5.Text = Lang.found1
-                .Label6.Text = Lang.found2
-                .Label1.Text = Lang.found4 '视频标题
-                .Label3.Text = Lang.listSize & ":" '视频大小
-                .Label4.Text = Lang.found5 '视频格式
-                .MyCheckbox_AutoDownload.Title = Lang.msgboxDonotAskAgain
-                .btnOK.Title = Lang.found3
+                .Text = Lang.commAttention
+                .MyForm1.Title = Lang.commAttention
+                .Label5.Text = Lang.downloadFoundMediaFile
+                .Label6.Text = Lang.downloadChangeTitle
+                .Label1.Text = Lang.commTitle '视频标题
+                .Label3.Text = Lang.commSize & ":" '视频大小
+                .Label4.Text = Lang.commType '视频格式
+                .MyCheckbox_AutoDownload.Title = Lang.commDontShowAgain
+                .btnOK.Title = Lang.btnAddToDownload
                 .btnCancel.Title = Lang.btnCancel
             End With
 
@@ -65,8 +65,8 @@ Public Class frmFoundMedia
         Try
             ' The checkbox choice is stored before the trial check, so it is kept even if the user
             ' cancels at the limit notice.
-            Config_RecordAutoDownload = MyCheckbox_AutoDownload.Checked
-            If 软件是否注册 = False Then
+            Config.RecordShowMediaFoundNotice = Not MyCheckbox_AutoDownload.Checked
+            If Reg.Registered = False Then
                 ' Extra OK clicks are ignored while the trial notice flag is set.
                 If UnregNoteIsShow Then
                     Exit Sub
@@ -81,13 +81,13 @@ Public Class frmFoundMedia
                 End If
                 UnregNoteIsShow = False
             End If
-            Dim Title As String = 过滤非法字符(txtTitle.Text)
+            Dim Title As String = RemoveInvalidChars(txtTitle.Text)
             ' If filtering leaves nothing, the original title is used.
             If Title = "" Then
                 Title = _title
             End If
             Close()
-            frmMain.PanelDownload1.Download(FromType.NetSniff, Title, _url, Nothing, _cookie, _type)
+            frmMain.PanelDownload1.AddToDownload(DownloadType.Record, _url, Title, Nothing, _cookie)
         Catch ex As Exception
             Log(ex.ToString, True)
         End Try

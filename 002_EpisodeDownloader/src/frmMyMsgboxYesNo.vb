@@ -85,14 +85,14 @@ Public Class frmmyMsgboxYesNo
             Case MsgBoxYesNoType.DownloadRemove
                 ' The config flags mean "ask", so they are the inverse of the checkbox: ticking it
                 ' turns the prompt off. No never writes them, even when ticked.
-                func.Config_DownloadAskDelete = Not MyCheckbox1.Checked
+                Config.DownloadDeleteConfirm = Not MyCheckbox1.Checked
             Case MsgBoxYesNoType.ConvertStop
-                func.Config_ConvertAskStop = Not MyCheckbox1.Checked
+                Config.ConvertStopConfirm = Not MyCheckbox1.Checked
             Case MsgBoxYesNoType.ConvertRemove
-                func.Config_ConvertAskDelete = Not MyCheckbox1.Checked
+                Config.ConvertDeleteConfirm = Not MyCheckbox1.Checked
         End Select
         ' Saves on every Yes, including types the Select Case doesn't handle.
-        func.SaveConfig()
+        Config.Save()
         _Status = True
         Me.Close()
     End Sub

@@ -4,7 +4,7 @@ Public Class frmNewFeature
     ''' other way leaves the setting unchanged.
     ''' </summary>
     Private Sub btnOK_MyClick() Handles btnOK.MyClick
-        Config_ShowFeature = Not ckDontShow.Checked
+        Config.ShowFeature = Not ckDontShow.Checked
         Me.Close()
     End Sub
 
@@ -18,6 +18,6 @@ Public Class frmNewFeature
     End Sub
 
     Private Sub GoToHomePageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        OpenWeb(WebSupport)
+        OpenWebsite(App.WebSupport)
     End Sub
 End Class

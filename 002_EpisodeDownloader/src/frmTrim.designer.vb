@@ -45,7 +45,7 @@ Partial Class frmTrim
         Me.MyTrimTrackbarRight1 = New myTrimTrackbarRight()
         Me.btnReset = New UC_Button()
         Me.MyTrackBarTrimCrop1 = New myTrackBarTrimCrop()
-        Me.MyFormTrimCrop1 = New myFormTrimCrop()
+        Me.MyFormTrimCrop1 = New myForm()
         Me.UC_VideoPlayer1 = New UC_VideoPlayer()
         Me.Panel_Trim.SuspendLayout
         Me.Panel3.SuspendLayout
@@ -403,7 +403,7 @@ End Sub
     Friend WithEvents Panel_Control_BG As System.Windows.Forms.Panel
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents Panel4 As System.Windows.Forms.Panel
-    Friend WithEvents MyFormTrimCrop1 As myFormTrimCrop
+    Friend WithEvents MyFormTrimCrop1 As myForm
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents MyTrackBarTrimCrop1 As myTrackBarTrimCrop
     Friend WithEvents Panel2 As System.Windows.Forms.Panel

@@ -34,7 +34,7 @@ Public Class frmTrim
                 _playing = True
                 _stop = False
                 btnPlay.Image = My.Resources.pauseplay1
-                lblTime.Text = "00:00:00/" & FormatDuration(Video_Length)
+                lblTime.Text = "00:00:00/" & FormatTimeFromSecondsToHHMMSS(Video_Length)
 
                 .Play()
             End With
@@ -145,7 +145,7 @@ Public Class frmTrim
     Private Sub btnReset_Click() Handles btnReset.MyClick
         Try
             txtStartTime.Text = "00:00:00"
-            txtEndTime.Text = FormatDuration(Video_Length)
+            txtEndTime.Text = FormatTimeFromSecondsToHHMMSS(Video_Length)
             MyTrimTrackbarLeft1.Value = 0
             MyTrimTrackbarRight1.Value = MyTrimTrackbarRight1.Max
         Catch ex As Exception
@@ -163,7 +163,7 @@ Public Class frmTrim
 
             Dim Start_Time() = txtStartTime.Text.Split(":")
             Dim End_Time() = txtEndTime.Text.Split(":")
-            Dim FullTimeCheck() = FormatDuration(Video_Length).Split(":")
+            Dim FullTimeCheck() = FormatTimeFromSecondsToHHMMSS(Video_Length).Split(":")
 
             Dim start_h As Short = Start_Time(0)
             Dim start_m As Short = Start_Time(1)
@@ -183,13 +183,13 @@ Public Class frmTrim
             Start_Sec = (end_h * 60 * 60) + (end_m * 60) + end_s
             Dim Fulllength As Short = (full_h * 60 * 60) + (full_m * 60) + full_s
             If StartedLength >= Fulllength Then
-                myMsgBox(Lang.trimError1, MsgBoxType._Error, "Confirmation", True, False)
+                Tools.MsgBox.Show(Lang.trimError1, MsgBoxType._Error)
                 Exit Sub
             ElseIf Start_Sec >= Fulllength Then
-                myMsgBox(Lang.trimError2, MsgBoxType._Error, "Confirmation", True, False)
+                Tools.MsgBox.Show(Lang.trimError2, MsgBoxType._Error)
                 Exit Sub
             ElseIf StartedLength >= Start_Sec Then
-                myMsgBox(Lang.trimError1, MsgBoxType._Error, "Confirmation", True, False)
+                Tools.MsgBox.Show(Lang.trimError1, MsgBoxType._Error)
                 Exit Sub
             End If
         Catch ex As Exception
@@ -253,7 +253,7 @@ Public Class frmTrim
 
             Dim Start_Time() = txtStartTime.Text.Split(":")
             Dim End_Time() = txtEndTime.Text.Split(":")
-            Dim FullTimeCheck() = FormatDuration(Video_Length).Split(":")
+            Dim FullTimeCheck() = FormatTimeFromSecondsToHHMMSS(Video_Length).Split(":")
 
             Dim start_h As Short = Start_Time(0)
             Dim start_m As Short = Start_Time(1)
@@ -275,13 +275,13 @@ Public Class frmTrim
             Dim Fulllength As Long = (full_h * 60 * 60) + (full_m * 60) + full_s
 
             If Start_Sec >= Fulllength Then
-                myMsgBox(Lang.trimError3, MsgBoxType._Error, "Confirmation", True, False)
+                Tools.MsgBox.Show(Lang.trimError3, MsgBoxType._Error)
                 Exit Sub
             ElseIf Convert_Sec > Fulllength Then
-                myMsgBox(Lang.trimError4, MsgBoxType._Error, "Confirmation", True, False)
+                Tools.MsgBox.Show(Lang.trimError4, MsgBoxType._Error)
                 Exit Sub
             ElseIf Start_Sec >= Convert_Sec Then
-                myMsgBox(Lang.trimError5, MsgBoxType._Error, "Confirmation", True, False)
+                Tools.MsgBox.Show(Lang.trimError5, MsgBoxType._Error)
                 Exit Sub
 
             End If
@@ -341,7 +341,7 @@ Public Class frmTrim
                 btnPlay.Image = My.Resources.play_1
             Else
                 MyTrackBarTrimCrop1.Value = Seconds
-                lblTime.Text = FormatDuration(Seconds) & "/" & FormatDuration(Video_Length)
+                lblTime.Text = FormatTimeFromSecondsToHHMMSS(Seconds) & "/" & FormatTimeFromSecondsToHHMMSS(Video_Length)
             End If
 
         Catch ex As Exception

@@ -5,14 +5,14 @@ Public Class frmYouTubeVideoQuality
     ''' </summary>
     Private Sub btnOK_Click() Handles btnOK.MyClick
         If mp4.Checked Then
-            Config_DownloadYouTubeVideoQuality = YouTubeVideoQuality.mp4
+            Config.DownloadYouTubeVideoQuality = YouTubeVideoQuality.HD
         End If
 
         If flv.Checked Then
-            Config_DownloadYouTubeVideoQuality = YouTubeVideoQuality.flv
+            Config.DownloadYouTubeVideoQuality = YouTubeVideoQuality.SD
         End If
 
-        Config_DownloadYouTubeDoNotAskMe = ask.Checked
+        Config.DownloadYouTubeDoNotAskMe = ask.Checked
         Me.DialogResult = Windows.Forms.DialogResult.OK
 
     End Sub
@@ -38,7 +38,7 @@ Public Class frmYouTubeVideoQuality
 
     Private Sub frmYouTubeVideoQuality_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'load setting
-        If Config_DownloadYouTubeVideoQuality = YouTubeVideoQuality.flv Then
+        If Config.DownloadYouTubeVideoQuality = YouTubeVideoQuality.SD Then
             flv.Checked = True
             mp4.Checked = False
         Else

@@ -36,6 +36,16 @@ Module VideoConvert
     Public Convert_NoVideo As Boolean = False
     Public Convert_NoAudio As Boolean = False
     Public Convert_Parm_ID As Int16 = 0
+    ''' <summary>
+    ''' The profiles, the records of the queued files (a file's record is at its Convert_ID, the
+    ''' count when it was added), the selected row, and the running converter's process id (-1 for
+    ''' none).
+    ''' </summary>
+    Public mySetting() As ConvertSetting = {}
+    Public myConvertParm() As ConvertParm = {}
+    Public Convert_ID As Integer = 0
+    Public Convert_SelectedItem As UC_ListviewItem = Nothing
+    Public Convert_PID As Integer = -1
 #End Region
 
 #Region "开始转换"
@@ -201,7 +211,7 @@ Module VideoConvert
             Try
                 Dim ProcessX As Process = New Process()
                 With ProcessX
-                    .StartInfo.FileName = Application.StartupPath & "\ZenvitorConverter.dll"
+                    .StartInfo.FileName = Application.StartupPath & "\" & Func.FFMpegName
                     ' UseShellExecute must be False for .NET to redirect the process streams.
                     .StartInfo.UseShellExecute = False
                     .StartInfo.RedirectStandardError = True
@@ -257,7 +267,7 @@ Module VideoConvert
                 End If
                 Convert_Stop = True
                 Log(ex.Message, True)
-                myMsgBox(ex.Message, MsgBoxType._Error, "Confirmation", True, False)
+                Tools.MsgBox.Show(ex.Message, MsgBoxType._Error)
             End Try
         Catch ex As Exception
             ShowStatus(ConvertStatus.ErrorConvert)

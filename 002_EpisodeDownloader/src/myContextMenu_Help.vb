@@ -25,11 +25,11 @@ Public Class myContextMenu_Help
     ''' </summary>
     Public Sub ShowUpdateInfo()
         Try
-            If DetectedNewVersion Then
-                frmMain._CheckUpdateComplete()
+            If Updates.FoundNewVersion Then
+                frmMain.MyUpdate1.CheckForUpdates(True)
                 Return
             Else
-                myMsgBox(Lang.InfoMessage_frmMain_UpdateLastestVersion, MsgBoxType._OK, "Confirmation", True, False)
+                Tools.MsgBox.Show(Lang.upLatestVersion, MsgBoxType._OK)
             End If
         Catch : End Try
     End Sub
@@ -44,12 +44,12 @@ Public Class myContextMenu_Help
 
     Private Sub MyContextMenu_Item2_myClick(sender As Object, e As EventArgs) Handles MyContextMenu_Item2.myClick
         Me.Visible = False
-        OpenWeb(WebSupport)
+        OpenWebsite(App.WebSupport)
     End Sub
 
     Private Sub MyContextMenu_Item3_myClick(sender As Object, e As EventArgs) Handles MyContextMenu_Item3.myClick
         Me.Visible = False
-        OpenWeb(AppWebsite)
+        OpenWebsite(App.Website)
     End Sub
 
     Private Sub MyContextMenu_Item6_myClick(sender As Object, e As EventArgs) Handles MyContextMenu_Item6.myClick

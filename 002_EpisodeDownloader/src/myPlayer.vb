@@ -97,7 +97,7 @@ Public Class myPlayer
             ' For example, 1280 and 720 give "1280x720".
             VideoResolution = W & "x" & H
 
-            VideoDuration = FormatDuration(_duration)
+            VideoDuration = FormatTimeFromSecondsToHHMMSS(_duration)
 
             MyTrackBar1.Value = 0
             ' Track bar values go straight to TimePosition and come back from TimePositionChange,
@@ -153,7 +153,7 @@ Public Class myPlayer
         End Try
     End Sub
 
-    Private Sub MyVolume1_myScroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyVolume1.myScroll
+    Private Sub MyVolume1_myScroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyVolume1.Scroll
         ' The volume slider's 0–10 scale maps to 0–100 on the player; for example, 7 gives 70.
         UC_VideoPlayer1.Volume = MyVolume1.Value * 10
         hasVolume = True
@@ -202,10 +202,10 @@ Public Class myPlayer
 
     Private Sub btnFull_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFull.Click
         Try
-            ' The 软件是否注册 check comes before the file check, so with the flag False the notice
+            ' The Reg.Registered check comes before the file check, so with the flag False the notice
             ' shows even when no file is loaded.
-            If Not 软件是否注册 Then
-                ShowAjax(frmFullPlayerUnRegLimt)
+            If Not Reg.Registered Then
+                frmFullPlayerUnRegLimt.ShowDialog()
                 Exit Sub
             End If
             If _fileName = "" Then
@@ -229,10 +229,8 @@ Public Class myPlayer
         ' This runs after the Try, so the form still opens if the block above throws. An empty
         ' file name has already left the sub.
         With frmFullPlayer
-            .video_height = H
-            .video_width = W
-            ._fileName = Me._fileName
-            .MyTrackBarFull1.Max = Me._duration
+            .Init(Me._fileName)
+            .PlayVideo()
             .Show()
         End With
 

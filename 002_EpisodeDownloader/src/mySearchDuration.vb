@@ -62,7 +62,7 @@ Public Class mySearchDuration
         lblTitle.Text = cmbSource.Text.Trim
         With cmbSource
             ' Stores the raw index as the duration setting.
-            func.Config_SearchVideoDuration = .SelectedIndex
+            Config.SearchDuration = .SelectedIndex
         End With
     End Sub
 

@@ -54,12 +54,12 @@ Public Class mySearchSource
     Private Sub cmbSource_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSource.SelectedIndexChanged
         lblTitle.Text = cmbSource.Text.Trim
         With cmbSource
-            ' The first item is stored as Low; any other index, including -1 when the selection is
-            ' cleared, stores High.
+            ' The first item is stored as AnyQuality; any other index, including -1 when the
+            ' selection is cleared, stores HighQuality.
             If .SelectedIndex = 0 Then
-                func.Config_SearchVideoQuality = GarvoVia.SearchVideoQualityType.Low
+                Config.SearchQuality = GarvoVia.SearchVideoQualityType.AnyQuality
             Else
-                func.Config_SearchVideoQuality = GarvoVia.SearchVideoQualityType.High
+                Config.SearchQuality = GarvoVia.SearchVideoQualityType.HighQuality
             End If
         End With
     End Sub
