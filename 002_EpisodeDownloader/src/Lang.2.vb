@@ -44,10 +44,11 @@ Partial Class Lang
                         Dim xmldoc As New Xml.XmlDocument
                         xmldoc.Load(lang_file)
 
-                        ' SelectSingleNode returns Nothing when the document's root element has a
-                        ' different name. Reading Attributes on the next line then throws
+                        ' The root element is Zenvitor, the one ChangeLanguage reads the texts
+                        ' under. SelectSingleNode returns Nothing when the document's root element
+                        ' has a different name. Reading Attributes on the next line then throws
                         ' NullReferenceException, which the per-file Catch logs.
-                        Dim xn As Xml.XmlNode = xmldoc.SelectSingleNode("/Apowersoft")
+                        Dim xn As Xml.XmlNode = xmldoc.SelectSingleNode("/Zenvitor")
 
                         ' The root element must carry LangName. When it is missing, the indexer
                         ' yields Nothing and reading Value throws. Trim stops " English" and

@@ -206,7 +206,8 @@ Public Class PanelSettings
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub txtDownloadOutput_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDownloadOutput.TextChanged
-        Config.DownloadPath = txtDownloadOutput.Content
+        ' The designer's empty text arrives here before Config.Read and is no folder: it is not kept.
+        If txtDownloadOutput.Content <> "" Then Config.DownloadPath = txtDownloadOutput.Content
     End Sub
 
     ''' <summary>
@@ -276,7 +277,7 @@ Public Class PanelSettings
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub txtConvertOutput_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtConvertOutput.TextChanged
-        Config.ConvertPath = txtConvertOutput.Content
+        If txtConvertOutput.Content <> "" Then Config.ConvertPath = txtConvertOutput.Content
     End Sub
 
     ''' <summary>

@@ -77,7 +77,8 @@ Public Class Reg
             temp_Code = temp_Code.Substring(1, Length_license_lite)
             Return temp_Code
         Catch ex As Exception
-            Return False
+            ' No code rather than the text "False", which an entered code could equal.
+            Return ""
         End Try
     End Function
     ''' <summary>
@@ -111,7 +112,7 @@ Public Class Reg
             temp_Code = temp_Code.Substring(2, Length_license_std)
             Return temp_Code
         Catch ex As Exception
-            Return False
+            Return ""
         End Try
     End Function
 
@@ -145,7 +146,7 @@ Public Class Reg
             temp_Code = temp_Code.Substring(3, Length_license_pro)
             Return temp_Code
         Catch ex As Exception
-            Return False
+            Return ""
         End Try
     End Function
     ''' <summary>
@@ -179,7 +180,7 @@ Public Class Reg
             temp_Code = temp_Code.Substring(3, Length_license_pro)
             Return temp_Code
         Catch ex As Exception
-            Return False
+            Return ""
         End Try
     End Function
 

@@ -113,8 +113,6 @@ Public Class Report
             .UserAgent = "Mozilla/4.0 (compatible; MSIE 6.0; Windows NT 5.2; SV1; .NET CLR 1.1.4322)"
             .ContentType = "application/x-www-form-urlencoded"
             .ContentLength = data.Length
-            ' Bypasses the system proxy settings and connects directly.
-            .Proxy = Nothing
         End With
         writer = request.GetRequestStream()
         writer.Write(data, 0, data.Length)

@@ -476,6 +476,8 @@ Public Class frmMain
                 If Config.SizeFrmMain.Width < Me.MinimumSize.Width Or Config.SizeFrmMain.Height < Me.MinimumSize.Height Then ok = False
 
                 If ok Then
+                    ' Else the designer's CenterScreen places the window again when it is shown.
+                    Me.StartPosition = FormStartPosition.Manual
                     Me.Location = Config.LocationFrmMain
                     Me.Size = Config.SizeFrmMain
                 End If

@@ -48,6 +48,7 @@ Public Class frmTrialReminder
     End Sub
 
     Private Sub btnRegister_MyClick(sender As Object, e As EventArgs) Handles btnRegister.MyClick
+        My.Forms.frmMain.ChangeTab(CurrentTab.Reg)
         DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 
