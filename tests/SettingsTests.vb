@@ -119,10 +119,12 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub UpdatesNewsAndReport_ReadAndReachTheVendorStandIn()
+        ' The start read the feed already; once that is shown, a new read adds its two items.
+        UI.Pump(5000, Function() main.Ctl_get_latest_news1.Visible)
         Dim news As Integer = main.Ctl_get_latest_news1.Controls.OfType(Of LinkLabel).Count
         main.Ctl_get_latest_news1.Init()
-        Assert.True(UI.Pump(5000, Function() main.Ctl_get_latest_news1.Controls.OfType(Of LinkLabel).Count = news + 2))
-        Assert.True(main.Ctl_get_latest_news1.Visible)
+        Assert.True(UI.Pump(5000, Function() main.Ctl_get_latest_news1.Visible))
+        Assert.Equal(news + 2, main.Ctl_get_latest_news1.Controls.OfType(Of LinkLabel).Count)
         Dim prompt As String = Nothing
         Answer(Of frmMsgbox)(Sub(f)
                                  prompt = f.lblContent.Text

@@ -117,7 +117,7 @@ Partial Public Class Shows
                 ' can be read from a real query string.
                 playUrl = "http://www.youtube.com" & Tools.regGet(Tools.regGet(playList, "href="".*?"""), """.*?""").Replace("""", "").Replace("&amp;", "&") 'get playlist bases url
                 listId = Tools.regGet(playUrl, "list=[\w\d_\-]+").Replace("list=", "").Trim
-                seasonTitle = Tools.RemoveHtmlTags(playList)
+                seasonTitle = Tools.RemoveHtmlTags(playList).Trim
 
                 ' Counts are matched to playlists by position, so playList_Num must have at least
                 ' as many entries as playList_Str.

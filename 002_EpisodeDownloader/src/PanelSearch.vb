@@ -58,7 +58,8 @@ Partial Class PanelSearch
     Private Class load_image_thread
         Public Shared Sub Load()
             Try
-                For Each _item As ctl_search_item In results
+                ' An empty page hands over Nothing.
+                For Each _item As ctl_search_item In If(results, {})
                     _item.LoadImageFromURL()
                 Next
                 results = Nothing

@@ -51,7 +51,7 @@ Partial Public Class Shows
 
 
                     .ImageUrl = _Show.Attributes("image").Value.Trim
-                    .ImageFile = Config.dirCacheEpisodeSmallImage & "\" & Tools.Base64.Encoder(.ImageUrl)
+                    .ImageFile = IO.Path.Combine(Config.dirCacheEpisodeSmallImage, Tools.Base64.Encoder(.ImageUrl))
                     .Category = _Show.Attributes("cat").Value.Trim
 
                     If .WhichWeb = ShowsFromWeb.Animefreak Then
@@ -67,7 +67,7 @@ Partial Public Class Shows
                             .AgeRating = _Show.Attributes("age").Value.Trim
                         End If
 
-                        .ImageBigFile = Config.dirCacheEpisodeBigImage & "\" & .ImageUrl
+                        .ImageBigFile = IO.Path.Combine(Config.dirCacheEpisodeBigImage, .ImageUrl)
                         '"图片地址要替换"
                         Dim imgBaseName As String = .ImageUrl
                         .ImageUrl = "http://www.showimages.example/episode-list-image/" & imgBaseName & ".jpg"
@@ -95,7 +95,7 @@ Partial Public Class Shows
                             End If
                         End If
 
-                        .ImageBigFile = Config.dirCacheEpisodeBigImage & "\" & Tools.Base64.Encoder(.ImageUrl)
+                        .ImageBigFile = IO.Path.Combine(Config.dirCacheEpisodeBigImage, Tools.Base64.Encoder(.ImageUrl))
                     End If
 
                     '节目的分集列表

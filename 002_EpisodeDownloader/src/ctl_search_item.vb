@@ -50,7 +50,7 @@ Public Class ctl_search_item
                 Else
                     ' This path must match the one LoadPic reads (the cache folder plus the Base64
                     ' of ImageUrl), or cached thumbnails are never found again.
-                    Me.Image.Save(Config.dirCacheSearchVideoImage & "\" & Tools.Base64.Encoder(Me.ImageUrl))
+                    Me.Image.Save(Path.Combine(Config.dirCacheSearchVideoImage, Tools.Base64.Encoder(Me.ImageUrl)))
                 End If
         End Select
     End Sub
@@ -281,7 +281,7 @@ Public Class ctl_search_item
             ' Shows skip the search cache and always download their image.
             If Me.ShowInfo Is Nothing Then
                 If Me.ImageUrl <> "" Then
-                    Dim cacheFile As String = Config.dirCacheSearchVideoImage & "\" & Tools.Base64.Encoder(Me.ImageUrl)
+                    Dim cacheFile As String = Path.Combine(Config.dirCacheSearchVideoImage, Tools.Base64.Encoder(Me.ImageUrl))
                     If File.Exists(cacheFile) Then
                         Dim img As Image = Tools.GetImageFromFile(cacheFile)
                         Me.Image = img

@@ -127,10 +127,10 @@ Public Class ctl_tv_item
     Private Sub btnPlay_Click(sender As Object, e As EventArgs) Handles btnPlay.Click
         If CanDownloadOrPlay(btnPlay) = False Then Exit Sub
         ''''''''''''''''''''''''''''''preview
-        outputFullName = String.Format("{0}\{1}-{2}.flv", Config.DownloadPath, Tools.RemoveInvalidChars(TVInfo.title), Tools.GetAutoNameFromTime(False))
+        outputFullName = IO.Path.Combine(Tools.CheckFolderPath(Config.DownloadPath), String.Format("{0}-{1}.flv", Tools.RemoveInvalidChars(TVInfo.title), Tools.GetAutoNameFromTime(False)))
 
         Dim rtmp_dump_command As String = "-r {0} -W {1} {2} -p {3} {4} -o ""{5}"""
-        Dim rtmp_dump_dll As String = Application.StartupPath + "\ApowersoftDump.dll"
+        Dim rtmp_dump_dll As String = Application.StartupPath + "\" + Func.RTMPDump
 
         Dim playpath As String = TVInfo.playPath
         If playpath <> "" Then playpath = " -y " + playpath

@@ -276,6 +276,8 @@ Partial Public Class frmEpisodeLists
 
             Me.ShowOrHideScrollBar()
 
+            ' The image thread may Invoke before ShowDialog, so the window handle must exist.
+            Me.CreateHandle()
             Dim td As New Thread(AddressOf LoadImageFromURL)
             td.Start()
             Me.ChangeLanguageText()
