@@ -158,16 +158,20 @@ Public Class GarvoVia
     End Function
 
     ''' <summary>
-    ''' Whether an intercepted response is media worth recording: a video, audio or flv type (or one
-    ''' containing extraType), or a generic type such as octet-stream on an address with a media
-    ''' extension. With checkSize, Content-Length must also reach minSizeKB.
+    ''' Whether an intercepted response is media worth recording: a video, audio or flv type, or a
+    ''' generic type such as octet-stream on an address with a media extension; Content-Length at
+    ''' least minSizeKB; and, with excludeEnable, a file type (as GetExtname gives it) that is not in
+    ''' the comma list excludeFileTypes.
     ''' </summary>
-    Public Shared Function CheckCanRecordContentType(ByVal url As String, ByVal contentType As String, ByVal size As String, ByVal minSizeKB As Double, ByVal checkSize As Boolean, ByVal extraType As String) As Boolean
+    Public Shared Function CheckCanRecordContentType(ByVal url As String, ByVal contentType As String, ByVal size As String, ByVal minSizeKB As Double, ByVal excludeEnable As Boolean, ByVal excludeFileTypes As String) As Boolean
         Dim type As String = If(contentType, "").ToLower
-        Dim media As Boolean = type.StartsWith("video/") OrElse type.StartsWith("audio/") OrElse type.Contains("flv") OrElse
-            (extraType <> "" AndAlso type.Contains(extraType.ToLower))
+        Dim media As Boolean = type.StartsWith("video/") OrElse type.StartsWith("audio/") OrElse type.Contains("flv")
         If Not media AndAlso (type = "" OrElse type.Contains("octet-stream")) Then media = IsMediaFileUrl(url)
-        If media AndAlso checkSize Then media = IsNumeric(size) AndAlso CDbl(size) >= minSizeKB * 1024
+        If media Then media = IsNumeric(size) AndAlso CDbl(size) >= minSizeKB * 1024
+        If media AndAlso excludeEnable Then
+            Dim ext As String = GetExtname(type, url)
+            media = Not If(excludeFileTypes, "").ToLower.Split(","c).Any(Function(x) ext <> "" AndAlso x.Trim.TrimStart("."c) = ext)
+        End If
         Return media
     End Function
 

@@ -457,6 +457,9 @@ Public Class frmMain
             ' This runs at startup so the recorder begins off and any proxy setting left from an
             ' earlier run is cleared.
             DisableRecord()
+            ' "Automatically start recording on program startup", unless the trial has run out
+            ' (Lock disables the recorder then).
+            If Config.RecordAutoStart And (Reg.Registered Or Reg.DaysLeft > 0) Then EnableRecord()
             ChangeTab(CurrentTab.Search)
 
             ShowProgress("100%  Done")
@@ -793,7 +796,7 @@ Public Class frmMain
             Dim Cookie As String = Request_Header("Cookie")
             Dim UserAgent As String = Request_Header("User-Agent")
 
-            Dim CanRecord As Boolean = GarvoVia.GarvoVia.CheckCanRecordContentType(URL, ContentType, Size, Config.RecordSizeKB, False, "")
+            Dim CanRecord As Boolean = GarvoVia.GarvoVia.CheckCanRecordContentType(URL, ContentType, Size, Config.RecordSizeKB, Config.RecordExcludeEnable, Config.RecordExcludeFileType)
 
             If CanRecord Then
                 ' A missing or non-numeric Content-Length is never recorded. The threshold is in
