@@ -52,6 +52,10 @@ Public Class Converter
 
             Property isDefault As Boolean = False
             Property isCustom As Boolean = False
+
+            Public Function Copy() As Preset
+                Return DirectCast(MemberwiseClone(), Preset)
+            End Function
         End Class
         ''' <summary>
         ''' This is the one file read by ReadCustomPreset and rewritten by SaveCustomPreset.
@@ -936,8 +940,9 @@ Public Class Converter
 
                     ' A non-numeric preset bit rate such as "Auto" is taken from the source.
                     ' MediaInfo's BitRate is in bits per second, so "1500000" becomes 1500.
-                    ' Otherwise the first number after "bit rate" in the video Inform text is
-                    ' used, and then the number after "Overall bit rate" in the general section.
+                    ' Otherwise the number on the "Bit rate :" line of the video Inform text is
+                    ' used, and then the one on "Overall bit rate :" in the general section (not
+                    ' their "mode" lines); MediaInfo groups thousands with a space, "1 234 kb/s".
                     If IsNumeric(vbitrate) = False Then
                         '如果不是数值，从高级设置里取得
                         '如果高级设置没有设置视频比特率，则从视频信息里获取
@@ -948,15 +953,15 @@ Public Class Converter
                                 vbitrate = CInt(vBit / 1000)
                             Else
                                 Dim ss As String = .Inform
-                                Dim _tmp As String = Tools.regGet(ss, "bit[\s]+rate.*")
-                                _tmp = Tools.regGet(_tmp, "\d+")
+                                Dim _tmp As String = Tools.regGet(ss, "bit[\s]+rate\s*:.*")
+                                _tmp = Tools.regGet(_tmp, "\d[\d ]*").Replace(" ", "")
                                 If IsNumeric(_tmp) Then vbitrate = _tmp
 
                                 If _tmp = "" Then
                                     With cItem.MediaInfo.General(0)
                                         ss = .Inform
-                                        _tmp = Tools.regGet(ss, "Overall[\s]+bit[\s]+rate.*")
-                                        _tmp = Tools.regGet(_tmp, "\d+")
+                                        _tmp = Tools.regGet(ss, "Overall[\s]+bit[\s]+rate\s*:.*")
+                                        _tmp = Tools.regGet(_tmp, "\d[\d ]*").Replace(" ", "")
                                         If IsNumeric(_tmp) Then vbitrate = _tmp
                                     End With
                                 End If
@@ -1331,14 +1336,15 @@ Public Class Converter
                 If cItem.Subtitle.Enabled Then
                     With cItem.Subtitle
                         If .UseSubtitleID = False Then
-                            ' The delay is negated before it is passed: a Delay of 2 becomes
-                            ' "-subdelay -2". Encoding is a code-page number, so 1252 becomes
-                            ' "cp1252".
-                            subtiles = "-subpos " & .Pos & " -subdelay " & (.Delay * (-1)) & " -subfont-text-scale " & .Size & " -subcp cp" & .Encoding & " -font """ & .FontPath & """ -sub """ & .SubtitleFile & """"
+                            ' A Delay of 2 shows the subtitles 2 seconds later, as in the preview
+                            ' (Debian's mencoder drops every subtitle at a negative -subdelay).
+                            ' Encoding is a code-page number, so 1252 becomes "cp1252". A font file
+                            ' is read as a file only with fontconfig off; with none, fontconfig picks.
+                            subtiles = "-subpos " & .Pos & " -subdelay " & .Delay & " -subfont-text-scale " & .Size & " -subcp cp" & .Encoding & If(.FontPath <> "", " -nofontconfig -font """ & .FontPath & """", "") & " -sub """ & .SubtitleFile & """"
                         Else
                             ' With UseSubtitleID, an embedded subtitle track is chosen with -sid
                             ' instead of an external file.
-                            subtiles = "-subpos " & .Pos & " -subdelay " & (.Delay * (-1)) & " -subfont-text-scale " & .Size & "  -subcp cp" & .Encoding & " -font """ & .FontPath & """ -sid " & .SubtitleID
+                            subtiles = "-subpos " & .Pos & " -subdelay " & .Delay & " -subfont-text-scale " & .Size & "  -subcp cp" & .Encoding & If(.FontPath <> "", " -nofontconfig -font """ & .FontPath & """", "") & " -sid " & .SubtitleID
 
                         End If
                     End With
@@ -1541,7 +1547,8 @@ Public Class Converter
         ''' </summary>
         Public Sub New(ByVal videoMergeInfo As VideoMergeInfo, ByVal lblOutput As Label, ByVal progressTotal As ctl_progressbar, ByVal firstItem As ctl_convert_item)
             Debug("######### New [Merge] #########")
-            cPreset = videoMergeInfo.Preset
+            ' A copy: the gaps filled in below must not change the preset chosen for later runs.
+            cPreset = videoMergeInfo.Preset.Copy()
             cProfile = videoMergeInfo.Profile
             Me.cLable = lblOutput
 
@@ -1564,8 +1571,8 @@ Public Class Converter
                             vbitrate = CInt(vBit / 1000)
                         Else
                             Dim ss As String = .Inform
-                            Dim _tmp As String = Tools.GetRegExp(ss, "bit[\s]+rate.*")
-                            _tmp = Tools.GetRegExp(_tmp, "\d+")
+                            Dim _tmp As String = Tools.GetRegExp(ss, "bit[\s]+rate\s*:.*")
+                            _tmp = Tools.GetRegExp(_tmp, "\d[\d ]*").Replace(" ", "")
                             If IsNumeric(_tmp) Then vbitrate = _tmp
                         End If
                     End With
@@ -1582,7 +1589,8 @@ Public Class Converter
 
             isJoinAllVideoFiles = True
             joinProcessBar = progressTotal
-            joinProcessBar.Visible = True
+            ' Built on the convert thread: the bar is shown, and later moved, on its own thread.
+            joinProcessBar.Invoke(Sub() joinProcessBar.Visible = True)
             WhichConverter = which.Mencoder
 
             Dim outputFolder As String = Tools.CheckFolderPath(Config.ConvertPath)
@@ -1667,7 +1675,7 @@ Public Class Converter
                 ShowProgress(0)
 
                 Dim args As String
-                Dim outputMkv As String = Config.UserAppDataPath & "\tmp_" & System.IO.Path.GetRandomFileName & ".mkv"
+                Dim outputMkv As String = System.IO.Path.Combine(Config.UserAppDataPath, "tmp_" & System.IO.Path.GetRandomFileName & ".mkv")
                 Dim videoCount As Integer
                 Dim argsCompression As New System.Text.StringBuilder
                 With cItem.MediaInfo
@@ -1722,7 +1730,7 @@ Public Class Converter
                     Try
                         Debug(newline)
 
-                        cLable.Text = "Preparing=> " & newline
+                        cLable.BeginInvoke(Sub() cLable.Text = "Preparing=> " & newline)
                         If newline.StartsWith("progress:") Then
                             Dim pos As String = Tools.GetRegExp(newline, "\d+").Trim
                             If pos <> "" Then
@@ -1761,7 +1769,7 @@ Public Class Converter
                 ' The WAV name is passed relative to the working directory, which is
                 ' UserAppDataPath, while the full path is stored on the item.
                 Dim OutputAudioFile As String = "tmp_" & System.IO.Path.GetRandomFileName & ".wav"
-                Dim OutputAudioFullName As String = Config.UserAppDataPath & "\" & OutputAudioFile
+                Dim OutputAudioFullName As String = System.IO.Path.Combine(Config.UserAppDataPath, OutputAudioFile)
                 args = String.Format(" ""{0}"" -ao pcm:file={1} -vc null -vo null", input_file, OutputAudioFile)
                 Debug("##Dump audio: " & args)
                 process = New System.Diagnostics.Process
@@ -1812,7 +1820,7 @@ Public Class Converter
                         If pos <> "" Then
 
                             If IsNumeric(pos) Then
-                                cLable.Text = "Dump audio => " & newline
+                                cLable.BeginInvoke(Sub() cLable.Text = "Dump audio => " & newline)
 
                                 ' The total is PlayTime minus 10 ms. For PlayTime 232100 and "A:
                                 ' 197.8", 197800 of 232090 gives 85 percent. Positions at or past
@@ -2009,7 +2017,7 @@ Public Class Converter
 
             End Try
 
-            cLable.Text = Lang.commReady
+            cLable.BeginInvoke(Sub() cLable.Text = Lang.commReady)
         End Sub
         Private Sub DeleteTempFiles()
             '删除merge的文件
@@ -2081,7 +2089,7 @@ Public Class Converter
 
                             If newline.StartsWith("pos:") Then
                                 ''pos:    1.0s 0f (drop:0 run now:0) 1/ 76 2.8s 387kbps EDT
-                                cLable.Text = newline
+                                cLable.BeginInvoke(Sub() cLable.Text = newline)
 
                                 Dim pos As String = Tools.GetRegExp(newline, "\bpos:\s*\d*.?\d*").Replace("pos:", "").Trim
                                 If pos <> "" Then
@@ -2159,7 +2167,7 @@ Public Class Converter
                             ' Only ffmpeg status and summary lines update the label; all other
                             ' lines are logged and ignored.
                             If newline.StartsWith("frame") Or newline.StartsWith("size") Or newline.StartsWith("could") Or newline.StartsWith("video") Then
-                                cLable.Text = newline
+                                cLable.BeginInvoke(Sub() cLable.Text = newline)
                             Else
                                 Exit Sub
                             End If
@@ -2203,7 +2211,7 @@ Public Class Converter
                             Debug(newline)
 
                             If newline.StartsWith("frame") Or newline.StartsWith("size") Or newline.StartsWith("could") Or newline.StartsWith("video") Then
-                                cLable.Text = newline
+                                cLable.BeginInvoke(Sub() cLable.Text = newline)
                             Else
                                 Exit Sub
                             End If
@@ -2252,7 +2260,7 @@ Public Class Converter
                     ' When joining files, only the overall bar moves and no item status changes.
                     If isJoinAllVideoFiles Then
                         ' 合并视频时需要显示完成的进度
-                        joinProcessBar.Value = value
+                        joinProcessBar.BeginInvoke(Sub() joinProcessBar.Value = value)
                     Else
                         cItem.ProcessValue = value
 

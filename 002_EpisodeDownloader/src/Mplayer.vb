@@ -79,10 +79,10 @@ Namespace Zenvitor
 
             If subtitle IsNot Nothing AndAlso subtitle.Enabled Then
                 With subtitle
-                    ' Converter passes the delay negated, so the preview does the same.
-                    args.AppendFormat(" -subpos {0} -subdelay {1} -subfont-text-scale {2}", .Pos, Num(-.Delay), .Size)
+                    ' The same options as Converter passes, so the preview shows what the output gets.
+                    args.AppendFormat(" -subpos {0} -subdelay {1} -subfont-text-scale {2}", .Pos, Num(.Delay), .Size)
                     If .Encoding <> "" Then args.Append(" -subcp cp" & .Encoding)
-                    If .FontPath <> "" Then args.AppendFormat(" -font ""{0}""", .FontPath)
+                    If .FontPath <> "" Then args.AppendFormat(" -nofontconfig -font ""{0}""", .FontPath)
                     If .UseSubtitleID Then
                         args.Append(" -sid " & .SubtitleID)
                     ElseIf .SubtitleFile <> "" Then
@@ -231,10 +231,10 @@ Namespace Zenvitor
         End Sub
 
         ''' <summary>
-        ''' In seconds, negated like the -subdelay that Converter passes.
+        ''' In seconds, as the -subdelay that Converter passes: positive shows them later.
         ''' </summary>
         Public Sub SubtitleDelay(ByVal delay As Double)
-            SendCommand("sub_delay " & Num(-delay) & " 1")
+            SendCommand("sub_delay " & Num(delay) & " 1")
         End Sub
 
         ''' <summary>

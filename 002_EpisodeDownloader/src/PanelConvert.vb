@@ -112,7 +112,7 @@ Public Class PanelConvert
                             Case ctl_menu_item.ToolStripMenuItemEventType.No
                                 menu.Text = Lang.btnNoAudio
                             Case ctl_menu_item.ToolStripMenuItemEventType.Additional
-                                menu.Text = Lang.btnAddSubtitle
+                                menu.Text = Lang.btnAddAudio
                         End Select
                     Next
                     For Each obj In .cmsSubtitle.Items
@@ -309,6 +309,9 @@ Public Class PanelConvert
                 .Location = New System.Drawing.Point(X, Y)
                 Me.ProfileHide()
                 .InitSelectedProfileAndPreset(Config.ConvertProfileFormat, Config.ConvertPresetName)
+                ' Nothing saved yet (first start), or the saved preset is gone: the first format's
+                ' Default preset, so a conversion always has one.
+                If Ctl_profile_combobox1.Preset Is Nothing Then .InitSelectedProfileAndPreset(Func.ProfileConvert(0).Format, Array.Find(Func.ProfileConvert(0).Preset, Function(pr) pr.isDefault).PresetName)
             End With
 
         Catch ex As Exception
@@ -323,6 +326,9 @@ Public Class PanelConvert
     Private Sub PresetClick(ByVal Profile As Converter.Profile.ProfileInfo, ByVal Preset As Converter.Profile.Preset)
         Ctl_profile_combobox1.ChangeSelectedIndex(Profile, Preset)
         Me.ProfileHide()
+        ' Kept now: the box's own handler saves only when it is next pressed.
+        Config.ConvertProfileFormat = Profile.Format
+        Config.ConvertPresetName = Preset.PresetName
     End Sub
 
     Public Sub ProfileHide()
@@ -338,6 +344,7 @@ Public Class PanelConvert
                 Dim frm As New frmPresetEdit(.Profile, .Preset, False)
                 If frm.ShowDialog = DialogResult.OK Then
                     .ChangeSelectedIndex(frm.ProfileInfo, frm.Preset)
+                    Converter.Profile.SaveCustomPreset()
                 End If
             End With
         Catch ex As Exception
@@ -467,7 +474,8 @@ Public Class PanelConvert
     End Sub
 
     Private Sub CloseLoadingWindow()
-        Me.Invoke(DoSomething, New Object() {"close_loading_window", Nothing})
+        ' Queued, so it runs after the show that ShowLoadingWindow's thread queued before it.
+        Me.BeginInvoke(DoSomething, New Object() {"close_loading_window", Nothing})
     End Sub
 
     Private Sub PanelConvertItems_DragDrop(ByVal sender As System.Object, ByVal e As DragEventArgs) Handles PanelConvertItems.DragDrop
@@ -787,7 +795,8 @@ Public Class PanelConvert
                 'Merge to one file
                 StartMerge()
 
-                Change_Button_Status_When_Stop_Convert()
+                ' The buttons and the summary belong to the panel's thread.
+                Me.Invoke(New MethodInvoker(AddressOf Change_Button_Status_When_Stop_Convert))
 
                 ' This is set after the status reset, so a later stop in the same run cannot show
                 ' the summary a second time.

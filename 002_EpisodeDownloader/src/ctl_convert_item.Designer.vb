@@ -269,7 +269,6 @@ Partial Class ctl_convert_item
         Me.MyProgressBar1.Name = "MyProgressBar1"
         Me.MyProgressBar1.Size = New System.Drawing.Size(120, 7)
         Me.MyProgressBar1.TabIndex = 0
-        Me.MyProgressBar1.Value = 0
         Me.MyProgressBar1.Visible = False
         '
         'ctl_convert_item

@@ -497,9 +497,15 @@ Public Class ctl_player
         End With
     End Sub
 
-    Private MinSize As Size
+    ''' <summary>
+    ''' The smallest crop frame: room for the move handle, and never an empty crop.
+    ''' </summary>
+    Private MinSize As Size = New Size(32, 32)
 
-    Private LineColor As Color
+    ''' <summary>
+    ''' The frame lines' colour, as the designer draws them.
+    ''' </summary>
+    Private LineColor As Color = Color.Red
 
     Public Sub ShowAudioInfo()
         If Not Me.MediaInfo Is Nothing Then

@@ -160,6 +160,7 @@ Public Class ctl_profile
             Next
             sender.Profile.Preset = presets
         End With
+        Converter.Profile.SaveCustomPreset()
     End Sub
 
     Private Sub MouseEntered(ByVal sender As ctl_profile_right)
@@ -191,6 +192,7 @@ Public Class ctl_profile
                 Me.CurrentProfileInfo.Preset(length) = prs
                 ' Re-runs the hover logic so the right panel shows the added preset.
                 Me.profileleft_MouseHovered(Me.CurrentProfileLeft, Me.CurrentProfileInfo)
+                Converter.Profile.SaveCustomPreset()
             End If
         End With
     End Sub

@@ -48,7 +48,7 @@ Public Class frmConvert_Finished
         Me.Close()
     End Sub
 
-    Private Sub cbDoNoShow_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cbDoNoShow_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbDoNoShow.CheckedChanged
         Config.ConvertFinishedPrompt = Not cbDoNoShow(True)
     End Sub
 

@@ -246,8 +246,11 @@ Partial Public Class frmEditVideo
             ' The trackbar is in whole seconds. This is the same unit as time_sec in
             ' ShowPlayedTime and the value passed to SetSeek.
             Me.player_trackbar.Max = _duration
-            _trim.EndTime = _duration
-            _trim.StartTime = 0
+            ' A range kept from an earlier edit stays; an item not trimmed yet gets the whole length.
+            If _trim.EndTime = 0 Then
+                _trim.EndTime = _duration
+                _trim.StartTime = 0
+            End If
             ' The DateTimePicker needs a full date, so durations are shown as a time of day on
             ' today's date. Midnight is zero seconds, and a 5400-second duration becomes "…
             ' 01:30:00".
@@ -273,10 +276,9 @@ Partial Public Class frmEditVideo
             Me.dtpTrimEndTime.MaxDate = Date.Parse(time2)
             Me.dtpTrimEndTime.Value = CDate(time4)
 
-            ' The picker values are kept so later trim values share the same date base as the
-            ' pickers.
-            _trim.StartTime_DateTimePicker = Me.dtpTrimStartTime.Value
-            _trim.EndTime_DateTimePicker = Me.dtpTrimEndTime.Value
+            ' The whole length, on the pickers' date base, is kept for Reset.
+            _trim.StartTime_DateTimePicker = Date.Parse(time1)
+            _trim.EndTime_DateTimePicker = Date.Parse(time2)
 
             Me.cbTrim.Checked = _trim.Enabled
 

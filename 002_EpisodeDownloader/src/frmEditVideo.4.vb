@@ -661,6 +661,8 @@ Partial Public Class frmEditVideo
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         Try
+            ' Each key is judged alone; other keys go on to the focused box.
+            bHandled = False
             Select Case keyData
                 Case Keys.Up
                     If TrackBarVolume.Value < 10 Then

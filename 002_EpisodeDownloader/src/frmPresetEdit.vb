@@ -7,6 +7,11 @@ Public Class frmPresetEdit
     Property isAddNew As Boolean = False
     Property CheckAddPresetName As ArrayList = Nothing
     Private Opacity_Action As OpacityAction = OpacityAction.Loading
+    ''' <summary>
+    ''' The cancelled first close clears DialogResult, so the choice is kept here and set again on
+    ''' the final pass.
+    ''' </summary>
+    Private result As DialogResult = DialogResult.Cancel
 
     Sub New(ByVal _ProfileInfo As Converter.Profile.ProfileInfo, ByVal _Prest As Converter.Profile.Preset, Optional ByVal AddNew As Boolean = False)
         InitializeComponent()
@@ -274,6 +279,7 @@ Public Class frmPresetEdit
             .AudioSimpleRate = cbbAudioSampleRate.Text.Replace("Hz", "").Trim
             .AudioBitRate = cbbAudioBitrate.Text.Replace("Kbps", "").Trim
         End With
+        result = Windows.Forms.DialogResult.OK
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
@@ -295,6 +301,7 @@ Public Class frmPresetEdit
             e.Cancel = True
         Else
             e.Cancel = False
+            Me.DialogResult = result
         End If
     End Sub
     Private Sub TimerOpacity_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerOpacity.Tick
