@@ -23,7 +23,7 @@ Public Class RtmpSource
         Port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
         probe.Stop()
         File.WriteAllText(Path.Combine(Folder, "nginx.conf"), String.Join(vbLf,
-            "load_module /usr/lib/nginx/modules/ngx_rtmp_module.so;", "daemon off;",
+            "load_module /usr/lib/nginx/modules/ngx_rtmp_module.so;", "daemon off;", "master_process off;",
             "pid " & Path.Combine(Folder, "nginx.pid") & ";", "error_log " & Path.Combine(Folder, "error.log") & ";",
             "events { }", "rtmp { server { listen 127.0.0.1:" & Port & ";",
             "application vod { play " & Path.Combine(Folder, "videos") & "; } } }"))

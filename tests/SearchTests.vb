@@ -21,7 +21,9 @@ Public Class SearchTests
 
     Private Sub Search(ByVal key As String)
         main.ChangeTab(CurrentTab.Search)
-        ' A search of videos, whatever the show lists chose last.
+        ' A search of videos, whatever the show lists chose last: the user picks Video in the
+        ' type box (after shows were browsed, the search otherwise stays a show search).
+        panel.ctl_search_type.SearchType = SearchType.Episode
         panel.ctl_search_type.SearchType = SearchType.Video
         panel.SearchKey = key
         panel.StartSearch()

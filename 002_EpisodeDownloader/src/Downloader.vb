@@ -81,7 +81,7 @@ Public Class Downloader
                 li.URL = AV.urlSource
 
                 real_url = AV.urlVideo
-                If Func.AV.AllSupportedWebsites(Func.AV.CheckVideoType(url)).Contains("youtube") Then
+                If Func.AV.AllSupportedWebsites(Func.AV.CheckVideoType(url)).Contains("youtu") Then
                     If Not AV.YouTubeVideoUrls.itag37_HD_1080P = "" Or Not AV.YouTubeVideoUrls.itag22_HD_720P = "" Then
                         li.ShowHDPicture = True
                     Else
@@ -310,8 +310,9 @@ Public Class Downloader
                 End If
 
                 ' Lets pending window messages, such as a stop click, run between chunks when this
-                ' loop runs on the UI thread.
-                Application.DoEvents()
+                ' loop runs on the UI thread. On a download thread it would take the window
+                ' messages of the UI thread.
+                If Not li.InvokeRequired Then Application.DoEvents()
 
                 Try
                     fstr.Write(outbyte, 0, CInt(reads))
@@ -330,6 +331,7 @@ Public Class Downloader
             ' target already exists, the error is only logged and the data stays under the temp
             ' name.
             ShowStatus(DownloadStatus.Complete)
+            li.ShowSizeAndSpeed()
 
             reader.Close() : fstr.Close()
 

@@ -228,7 +228,7 @@ Public Class PanelDownload
                             ' The cached image file is named after the encoded URL. Reloading
                             ' relies on that file still existing, and the image folder is emptied
                             ' at the start of every save.
-                            img_url = Config.dirCacheDownloadImage + "\" + url
+                            img_url = Path.Combine(Config.dirCacheDownloadImage, url)
                             can_del = False
                             ' Only items in Complete status are saved with complete=True. Every
                             ' other item is marked Requesting here, and LoadDownloadTask brings it
@@ -334,7 +334,10 @@ Public Class PanelDownload
                 ' start already reach this panel.
                 AddHandler .SelectedChanged, AddressOf ItemDownload_Selected
                 AddHandler .DownloadStatusChanged, AddressOf ItemDownloadStatusChanged
-                If CheckCanStartDownload() Then
+                ' Without auto start the new task waits, paused, for the Start button.
+                If Not Config.DownloadAutoStart Then
+                    .Status = DownloadStatus.Paused
+                ElseIf CheckCanStartDownload() Then
                     item.StartDownload()
                 Else
                     .Status = DownloadStatus.Waitting
@@ -468,9 +471,9 @@ Public Class PanelDownload
             With Panel_Download
                 For Each item As ctl_download_item In .Controls
                     If item.Selected Then
-                        ' Every selected item that is not already Downloading is started, or put
-                        ' in Waitting when the limit is reached.
-                        If Not item.Status = DownloadStatus.Downloading Then
+                        ' Every selected item that is neither Downloading nor Complete is started,
+                        ' or put in Waitting when the limit is reached.
+                        If Not item.Status = DownloadStatus.Downloading And Not item.Status = DownloadStatus.Complete Then
                             If CheckCanStartDownload() Then
                                 item.StartDownload()
                             Else
@@ -507,8 +510,8 @@ Public Class PanelDownload
             With Panel_Download
                 For Each item As ctl_download_item In .Controls
                     If item.Selected Then
-                        ' Items in Error are left as they are.
-                        If Not item.Status = DownloadStatus.Error Then
+                        ' Items in Error or Complete are left as they are.
+                        If Not item.Status = DownloadStatus.Error And Not item.Status = DownloadStatus.Complete Then
                             item.StopDownload()
                         End If
                     End If

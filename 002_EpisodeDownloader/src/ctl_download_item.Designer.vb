@@ -70,7 +70,7 @@ Partial Class ctl_download_item
         Me.lblDownloadInfo.ForeColor = System.Drawing.Color.FromArgb(CType(CType(111, Byte), Integer), CType(CType(111, Byte), Integer), CType(CType(111, Byte), Integer))
         Me.lblDownloadInfo.Location = New System.Drawing.Point(85, 38)
         Me.lblDownloadInfo.Name = "lblDownloadInfo"
-        Me.lblDownloadInfo.Size = New System.Drawing.Size(120, 11)
+        Me.lblDownloadInfo.Size = New System.Drawing.Size(120, 12)
         Me.lblDownloadInfo.TabIndex = 2
         '
         'Panel_Image_BG_Black
@@ -173,12 +173,13 @@ Partial Class ctl_download_item
         Me.lblVideoTime.ForeColor = System.Drawing.Color.FromArgb(CType(CType(111, Byte), Integer), CType(CType(111, Byte), Integer), CType(CType(111, Byte), Integer))
         Me.lblVideoTime.Location = New System.Drawing.Point(85, 53)
         Me.lblVideoTime.Name = "lblVideoTime"
-        Me.lblVideoTime.Size = New System.Drawing.Size(120, 11)
+        Me.lblVideoTime.Size = New System.Drawing.Size(120, 12)
         Me.lblVideoTime.TabIndex = 5
         Me.lblVideoTime.Visible = False
         '
         'TimerDownloadInfo
         '
+        Me.TimerDownloadInfo.Enabled = True
         Me.TimerDownloadInfo.Interval = 1000
         '
         'ToolTip1

@@ -166,7 +166,7 @@ Public Class ctl_download_item
             ' The bar follows bytes only for non-RTMP, non-LiveTV types. RTMP is driven by
             ' RTMPDownloadPercent instead, and LiveTV hides the bar.
             If DownloadFrom <> DownloadType.RTMP And DownloadFrom <> DownloadType.LiveTV Then
-                MyProgressBar1.Value = CInt(value)
+                ShowProgress(CInt(value))
             End If
         End Set
         Get
@@ -178,7 +178,7 @@ Public Class ctl_download_item
             ' Only RTMP uses a percentage. RTMPE falls through to the byte-based DownloadBytes
             ' path.
             If DownloadFrom = DownloadType.RTMP Then
-                MyProgressBar1.Value = value
+                ShowProgress(value)
             End If
 
         End Set
@@ -231,10 +231,28 @@ Public Class ctl_download_item
             Select Case ActionType
                 Case "show_hd"
                     picHD.Visible = CBool(Args)
+                Case "show_progress"
+                    MyProgressBar1.Value = CInt(Args)
             End Select
         Catch ex As Exception
 
         End Try
+    End Sub
+
+    Private _progress_shown As Long = -1
+    ''' <summary>
+    ''' The bar draws itself as its value is set, so a download thread hands the value to the
+    ''' control's own thread, without waiting for it, each time the bar moves by a hundredth.
+    ''' </summary>
+    Private Sub ShowProgress(ByVal value As Integer)
+        If Me.InvokeRequired Then
+            Dim hundredths As Long = CLng(value) * 100 \ Math.Max(1, MyProgressBar1.Max)
+            If hundredths = _progress_shown Then Exit Sub
+            _progress_shown = hundredths
+            Me.BeginInvoke(DoSomething, "show_progress", value)
+        Else
+            Do_Something("show_progress", value)
+        End If
     End Sub
 #End Region
 
@@ -326,9 +344,11 @@ Public Class ctl_download_item
     End Sub
 
     ''' <summary>
-    ''' The download runs on its own thread, so the list stays responsive.
+    ''' The download runs on its own thread, so the list stays responsive. The item counts as
+    ''' Requesting from here on, so the next limit check already sees it.
     ''' </summary>
     Public Sub StartDownload()
+        Me.Status = DownloadStatus.Requesting
         Dim td As New System.Threading.Thread(AddressOf _downloader.StartDownload)
         td.IsBackground = True
         td.Start()
