@@ -80,6 +80,8 @@ Module Tools
         End Sub
 
         Private Shared Sub Play(ByVal wave As Stream)
+            ' Where there is no sound device, Mono's player never returns and keeps a thread busy.
+            If Not IsWindows AndAlso Not Directory.Exists("/dev/snd") Then Return
             Try
                 player = New Media.SoundPlayer(wave)
                 player.Play()
