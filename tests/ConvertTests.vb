@@ -27,9 +27,7 @@ Public Class ConvertMedia
     End Function
 
     Private Sub Make(ByVal name As String, ByVal args As String)
-        Using p = Process.Start(New ProcessStartInfo("ffmpeg", "-loglevel error -y " & args & " """ & Item(name) & """") With {.UseShellExecute = False})
-            p.WaitForExit()
-        End Using
+        UI.Ffmpeg(args & " """ & Item(name) & """")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -12,31 +12,26 @@ Public Class DownloadSite
     Implements IDisposable
 
     Public ReadOnly Property Folder As String = Path.Combine(UserFolder.Home, "download-sites")
-    Public ReadOnly Property Port As Integer
     ''' <summary>A long file (zeros after a real clip), so that a download can be stopped midway.</summary>
     Public Const BigSize As Long = 200 * 1024 * 1024
-    Private ReadOnly server As Process
     Private ReadOnly proxy As IWebProxy = WebRequest.DefaultWebProxy
+    Private ReadOnly site As SiteStandIn
+
+    Public ReadOnly Property Port As Integer
+        Get
+            Return site.Port
+        End Get
+    End Property
 
     Public Sub New()
         Dim videos As String = Path.Combine(Folder, "127.0.0.1", "videos")
         Directory.CreateDirectory(videos)
         Directory.CreateDirectory(Path.Combine(Folder, "www.break.com", "index"))
-        server = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SiteServer.exe") & """ """ & Folder & """ 0") With {
-            .UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim line As String = server.StandardOutput.ReadLine()
-        Port = CInt(line.Substring(line.LastIndexOf(" "c) + 1))
-        Dim drain As New Threading.Thread(Sub()
-                                              Do While server.StandardOutput.ReadLine() IsNot Nothing
-                                              Loop
-                                          End Sub)
-        drain.IsBackground = True
-        drain.Start()
-        WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", Port)
+        site = New SiteStandIn(Folder)
 
         For Each clip As String In {"one", "two", "big"}
-            Run("-f lavfi -i testsrc=duration=2:size=160x120:rate=10 -f lavfi -i sine=duration=2 -shortest -c:v flv1 -c:a mp3 -ar 44100 """ & Path.Combine(videos, clip & ".flv") & """")
-            Run("-f lavfi -i testsrc=size=96x72 -frames:v 1 """ & Path.Combine(videos, clip & ".jpg") & """")
+            UI.Ffmpeg("-f lavfi -i testsrc=duration=2:size=160x120:rate=10 -f lavfi -i sine=duration=2 -shortest -c:v flv1 -c:a mp3 -ar 44100 """ & Path.Combine(videos, clip & ".flv") & """")
+            UI.Ffmpeg("-f lavfi -i testsrc=size=96x72 -frames:v 1 """ & Path.Combine(videos, clip & ".jpg") & """")
             Page(clip, "Clip " & clip, clip)
         Next
         Using big As New FileStream(Path.Combine(videos, "big.flv"), FileMode.Open)
@@ -60,14 +55,8 @@ Public Class DownloadSite
             "<script>var sGlobalFileName='" & host & clip & "'; var sGlobalToken='t';</script></head></html>"))
     End Sub
 
-    Private Shared Sub Run(ByVal args As String)
-        Using p = Process.Start(New ProcessStartInfo("ffmpeg", "-loglevel error -y " & args) With {.UseShellExecute = False})
-            p.WaitForExit()
-        End Using
-    End Sub
-
     Public Sub Dispose() Implements IDisposable.Dispose
-        If Not server.HasExited Then server.Kill()
+        site.Dispose()
         WebRequest.DefaultWebProxy = proxy
         Directory.Delete(Folder, True)
     End Sub

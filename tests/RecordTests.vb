@@ -84,7 +84,7 @@ Public Class RecordTests
     <Fact>
     Public Sub RecordLink_CapturesAVideoFetchedThroughTheProxyAndItDownloads()
         Dim video As String = Path.Combine(folder, "big.mp4")
-        Process.Start(New ProcessStartInfo("ffmpeg", "-loglevel error -y -f lavfi -i testsrc2=duration=4:size=640x480:rate=25 -f lavfi -i sine=duration=4 -shortest -c:v mpeg4 -q:v 1 """ & video & """") With {.UseShellExecute = False}).WaitForExit()
+        UI.Ffmpeg("-f lavfi -i testsrc2=duration=4:size=640x480:rate=25 -f lavfi -i sine=duration=4 -shortest -c:v mpeg4 -q:v 1 """ & video & """")
         ClickRecord()
         Assert.True(FiddlerApplication.IsStarted())
         Assert.Equal(New FileInfo(video).Length, Browse(Url("big.mp4")).Length)

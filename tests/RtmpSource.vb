@@ -17,7 +17,7 @@ Public Class RtmpSource
 
     Public Sub New()
         Directory.CreateDirectory(Path.Combine(Folder, "videos"))
-        Run("ffmpeg", "-loglevel error -y -f lavfi -i testsrc=duration=6:size=320x240:rate=25 -f lavfi -i sine=duration=6 -shortest -c:v flv1 -c:a mp3 -ar 44100 """ & Path.Combine(Folder, "videos", "clip.flv") & """")
+        UI.Ffmpeg("-f lavfi -i testsrc=duration=6:size=320x240:rate=25 -f lavfi -i sine=duration=6 -shortest -c:v flv1 -c:a mp3 -ar 44100 """ & Path.Combine(Folder, "videos", "clip.flv") & """")
         Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         probe.Start()
         Port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
@@ -43,12 +43,6 @@ Public Class RtmpSource
             Return False
         End Try
     End Function
-
-    Private Shared Sub Run(ByVal program As String, ByVal args As String)
-        Using p = Process.Start(New ProcessStartInfo(program, args) With {.UseShellExecute = False})
-            p.WaitForExit()
-        End Using
-    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If Not server.HasExited Then server.Kill()

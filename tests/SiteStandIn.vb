@@ -1,8 +1,8 @@
 Imports System.Net
 
 ''' <summary>
-''' Starts stubs/SiteServer on a free port, serving the pages under tests/sites, and points this
-''' process's web requests at it, as http_proxy does for the program.
+''' Starts stubs/SiteServer on a free port, serving the pages under tests/sites (or a folder of a
+''' test's own), and points this process's web requests at it, as http_proxy does for the program.
 ''' </summary>
 Public Class SiteStandIn
     Implements IDisposable
@@ -12,8 +12,12 @@ Public Class SiteStandIn
     Private ReadOnly server As Process
 
     Public Sub New()
+        Me.New(SitesFolder)
+    End Sub
+
+    Friend Sub New(ByVal folder As String)
         Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SiteServer.exe")
-        server = Process.Start(New ProcessStartInfo("mono", """" & exe & """ """ & SitesFolder & """ 0") With {
+        server = Process.Start(New ProcessStartInfo("mono", """" & exe & """ """ & folder & """ 0") With {
             .UseShellExecute = False, .RedirectStandardOutput = True})
         Dim line As String = server.StandardOutput.ReadLine()
         Port = CInt(line.Substring(line.LastIndexOf(" "c) + 1))

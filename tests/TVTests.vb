@@ -14,7 +14,7 @@ Public Class TVTests
     Public Sub New(ByVal rtmp As RtmpSource)
         Dim flv As String = Path.Combine(rtmp.Folder, "videos", "tv.flv")
         If Not File.Exists(flv) Then
-            Process.Start(New ProcessStartInfo("ffmpeg", "-loglevel error -y -f lavfi -i testsrc=duration=12:size=320x240:rate=25 -f lavfi -i sine=duration=12 -shortest -c:v flv1 -c:a mp3 -ar 44100 """ & flv & """") With {.UseShellExecute = False}).WaitForExit()
+            UI.Ffmpeg("-f lavfi -i testsrc=duration=12:size=320x240:rate=25 -f lavfi -i sine=duration=12 -shortest -c:v flv1 -c:a mp3 -ar 44100 """ & flv & """")
         End If
         Dim list = <streams>
                        <%= From c In {"News One|English", "Comedy Channel|English", "Late Night|18+", "Music Hits|Music"} Let p = c.Split("|"c) Select

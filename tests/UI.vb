@@ -16,6 +16,13 @@ End Class
 
 ''' <summary>The forms run on the test's thread, which handles their messages here.</summary>
 Public Module UI
+    ''' <summary>Runs ffmpeg with args (its test sources make the media) and waits for it.</summary>
+    Public Sub Ffmpeg(ByVal args As String)
+        Using p = Process.Start(New ProcessStartInfo("ffmpeg", "-loglevel error -y " & args) With {.UseShellExecute = False})
+            p.WaitForExit()
+        End Using
+    End Sub
+
     ''' <summary>Handles the window messages for the given time, or until the condition holds.</summary>
     Public Function Pump(ByVal milliseconds As Integer, Optional ByVal until As Func(Of Boolean) = Nothing) As Boolean
         Dim watch = Stopwatch.StartNew()
