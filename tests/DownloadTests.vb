@@ -85,6 +85,8 @@ Public Class DownloadTests
         Me.site = site
         Me.rtmp = rtmp
         panel.Panel_Download.Controls.Clear()
+        ' As the program leaves an emptied list: check-all cleared (a pressed single row ticks it).
+        panel.cbCheckAll.Check(False) = False
         Config.DownloadPath = folder
         main.ChangeTab(CurrentTab.Download)
     End Sub

@@ -466,15 +466,16 @@ Public Class PanelConvert
     End Sub
 
     Private Sub ShowLoadingWindow()
-        Dim td As New Thread(AddressOf show_loading_window)
-        td.Start()
+        ' Queued at once, ahead of the close: a show posted later by a thread of its own could
+        ' come after the close and leave the window up.
+        Me.BeginInvoke(DoSomething, New Object() {"show_loading_window", Nothing})
     End Sub
     Private Sub show_loading_window()
         Me.Invoke(DoSomething, New Object() {"show_loading_window", Nothing})
     End Sub
 
     Private Sub CloseLoadingWindow()
-        ' Queued, so it runs after the show that ShowLoadingWindow's thread queued before it.
+        ' Queued, so it runs after the show that ShowLoadingWindow queued before it.
         Me.BeginInvoke(DoSomething, New Object() {"close_loading_window", Nothing})
     End Sub
 

@@ -25,6 +25,9 @@ Public Class frmYouTubePlayer
     Const WM_SYSCOMMAND As Integer = &H112
     Public Sub New()
         InitializeComponent()
+        ' LoadHTML's thread, started in Load, Invokes on this form: the handle must exist before
+        ' Show, as Mono sets it only after Load has run.
+        Me.CreateHandle()
     End Sub
     Public Sub ChangeLanguageText()
         btnClose.Title = Lang.btnClose
