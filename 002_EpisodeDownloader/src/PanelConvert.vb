@@ -470,9 +470,6 @@ Public Class PanelConvert
         ' come after the close and leave the window up.
         Me.BeginInvoke(DoSomething, New Object() {"show_loading_window", Nothing})
     End Sub
-    Private Sub show_loading_window()
-        Me.Invoke(DoSomething, New Object() {"show_loading_window", Nothing})
-    End Sub
 
     Private Sub CloseLoadingWindow()
         ' Queued, so it runs after the show that ShowLoadingWindow queued before it.
