@@ -42,4 +42,17 @@ Public Class LibraryTests
         Assert.Equal("http://media.abum.com/video/src/4711.flv", av.GetInfo("http://www.abum.com/4711/my-clip.html").urlVideo)
         Assert.Equal("Video ID Error", av.GetInfo("http://www.abum.com/my-clip.html").errInfo)
     End Sub
+
+    <Fact>
+    Public Sub Vimeo_FilesTheTallestLinkOfEachClassAndTakesHD()
+        Dim info As VideoInfo = av.GetInfo("http://vimeo.com/76543210")
+        Assert.Equal("", info.errInfo)
+        Assert.Equal("Harbour at Dawn " & ChrW(&H2013) & " Timelapse", info.Title)
+        Assert.Equal("http://vod-progressive.vimeocdn.com/76543210/1080p.mp4", info.urlVideo)
+        Assert.Equal(info.urlVideo, info.VimeoVideoUrls.urlHD)
+        Assert.Equal("http://vod-progressive.vimeocdn.com/76543210/540p.mp4", info.VimeoVideoUrls.urlSD)
+        Assert.Equal("http://vod-progressive.vimeocdn.com/76543210/240p.mp4", info.VimeoVideoUrls.urlLD)
+        Assert.NotNull(info.Image)
+        Assert.Equal("Video ID Error", av.GetInfo("http://vimeo.com/channels/staffpicks").errInfo)
+    End Sub
 End Class

@@ -103,6 +103,9 @@ Public Class SettingsTests
         Click(main.cmsMain.mAbout.lblTitle)
         Assert.True(main.PanelAbout1.Visible)
         Click(main.PanelReg1.btnOrder)
+        ' Under the mouse a share icon grows within its strip, so the click still lands on it.
+        GetType(Control).GetMethod("OnMouseEnter", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.Ctl_share1.picTwitter, {EventArgs.Empty})
+        Assert.True(main.Ctl_share1.picTwitter.Width > 20 AndAlso main.Ctl_share1.ClientRectangle.Contains(main.Ctl_share1.picTwitter.Bounds))
         Click(main.Ctl_share1.picTwitter)
         Using share As New frmShareIt(New ctl_download_item(DownloadType.URL, "http://www.youtube.com/watch?v=abc", "A clip"))
             share.Show()
@@ -135,6 +138,19 @@ Public Class SettingsTests
         UI.Pump(5000, Function() prompt IsNot Nothing)
         Assert.Equal(Lang.upLatestVersion, prompt)
         Assert.Contains("YouTube downloads mended.", Updates.UpdatesContent)
+        ' A feed naming a newer version: the offer appears, as Update.exe stands beside the exe, and
+        ' Yes opens the download page.
+        OpenedPages()
+        App.ID -= 1
+        Try
+            Answer(Of frmMsgbox)(Sub(f) Click(f.btnYes))
+            Updates.hasChecked = False
+            Click(main.cmsMain.mUpdate.lblTitle)
+            Assert.Contains(App.WebDownload, OpenedPages(App.WebDownload))
+        Finally
+            App.ID += 1
+            Updates.FoundNewVersion = False
+        End Try
         ' The report sent at exit: the stand-in answers "ok".
         Assert.True(Func.RP.StartReport(Reg.UserEmail))
     End Sub

@@ -64,6 +64,7 @@ Public Class GarvoVia
                 Select Case AllSupportedWebsites(i)
                     Case "youtube.com", "youtu.be" : info = YouTube.GetInfo(ToYouTubeWatchUrl(url))
                     Case "dailymotion.com" : info = Dailymotion.getInfo(url)
+                    Case "vimeo.com" : info = Vimeo.getInfo(url)
                     Case "blip.tv" : info = Blip.getInfo(url)
                     Case "facebook.com" : info = FaceBook.GetInfo(url, from)
                     Case "abum.com" : info = aBum.GetInfo(url)

@@ -261,6 +261,9 @@ Public Class ctl_download_item
         Try
             ' This call is required by the Windows Form Designer.
             InitializeComponent()
+            ' The download thread calls into the row as soon as it starts, which may be before the
+            ' list adds the row, so the row makes its handle here.
+            Me.CreateHandle()
 
             ' Add any initialization after the InitializeComponent() call.
             Me.URL = video_url

@@ -10,7 +10,11 @@ Public Class ctl_share
   End Sub
 
   Sub Init()
-
+    ' An icon rests at the designer's size and top; under the mouse it fills the strip's height.
+    size_mouse_leave = picGooglePlus.Size
+    top_mouse_leave = picGooglePlus.Top
+    size_mouse_enter = New Drawing.Size(Me.Height, Me.Height)
+    top_mouse_enter = 0
   End Sub
 
   Private Sub Click_Click(sender As Object, e As EventArgs) Handles picGooglePlus.Click, picTwitter.Click, picFacebook.Click, picLinkedIn.Click, picMySpace.Click

@@ -309,6 +309,10 @@ Public Class frmMain
             Config.SizeFrmMain = Me.Size
 
             Me.Hide()
+            ' The panels' loading windows are closed here, not left to Mono's finalizer after End.
+            For Each owned As Form In Me.OwnedForms
+                owned.Dispose()
+            Next
             NotifyIcon1.Visible = False
             ' This turns recording off so the system proxy is restored before the process ends.
             DisableRecord()
