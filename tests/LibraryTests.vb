@@ -45,6 +45,7 @@ Public Class LibraryTests
 
     <Fact>
     Public Sub Vimeo_FilesTheTallestLinkOfEachClassAndTakesHD()
+        GarvoVia.GarvoVia.ShowImage = True
         Dim info As VideoInfo = av.GetInfo("http://vimeo.com/76543210")
         Assert.Equal("", info.errInfo)
         Assert.Equal("Harbour at Dawn " & ChrW(&H2013) & " Timelapse", info.Title)
