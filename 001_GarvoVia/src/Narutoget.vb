@@ -117,7 +117,7 @@ Class Narutoget
             videoUrl = Tools.regGet(html, "http.*?&").Replace("&", "").Trim
             If EasyHttp.isValideVideoUrl(videoUrl, "octet-stream", "") Then Return videoUrl
         End If
-        Return videoUrl
+        Return ""
     End Function
 
 End Class
