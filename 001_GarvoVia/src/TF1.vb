@@ -65,6 +65,7 @@ Module TF1
             End With
             wResp = wr.GetResponse
             urlXmlHtml = wResp.ResponseUri.ToString
+            wResp.Close()
 
             If urlXmlHtml = "" Then
                 ResultInfo.errInfo = Func.ErrorMsg
