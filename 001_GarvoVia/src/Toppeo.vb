@@ -30,7 +30,8 @@ Module Toppeo
             flvName = urlDown.Substring(urlDown.LastIndexOf("/") + 1)
 
             ' The thumbnail path in the page is site-relative, so the host is put in front of it.
-            urlImg = "http://www.toppeo.com" + Tools.regGet(html, "/files/.*jpg").Replace(" ", "%20")
+            urlImg = Tools.regGet(html, "/files/.*jpg").Replace(" ", "%20")
+            If urlImg <> "" Then urlImg = "http://www.toppeo.com" + urlImg
             If Func.from = FromType.Download Then
                 If ShowImage Then
                     If urlImg <> "" Then
