@@ -12,7 +12,7 @@ Module Toutes_les_pubs
         Dim html, Title, imgUrl, imgID, urlDown, tmpPath As String
         Dim uri As System.Uri
         Try
-            If Not url.StartsWith("http://") Then
+            If Not url.StartsWith("http://") AndAlso Not url.StartsWith("https://") Then
                 url = "http://" + url
             End If
 
