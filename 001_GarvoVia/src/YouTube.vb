@@ -102,7 +102,7 @@ Public Class YouTube
                         ElseIf NewHash.ContainsKey("s") Then
                             Dim new_decryption_code As String = NewHash.Item("s")
 
-                            vInfo.addLogs(String.Format("signature length:{0} ({1}:{2}), itag={3}", new_decryption_code.Length, new_decryption_code.Split("."c)(0).Length, new_decryption_code.Split("."c)(1).Length, itag))
+                            vInfo.addLogs(String.Format("signature length:{0} ({1}:{2}), itag={3}", new_decryption_code.Length, new_decryption_code.Split("."c)(0).Length, (new_decryption_code & ".").Split("."c)(1).Length, itag))
 
                             Dim newDecryption As String = decrypt_signature(new_decryption_code)
 
