@@ -25,9 +25,8 @@ Module DotSub
 
                     ' The text after "=" in the image_src attribute is a site path, so the host is
                     ' prepended.
-                    ImageUrl = "http://dotsub.com" & ImageUrl.Substring(ImageUrl.IndexOf("=") + 1)
-
                     If ImageUrl <> "" Then
+                        ImageUrl = "http://dotsub.com" & ImageUrl.Substring(ImageUrl.IndexOf("=") + 1)
                         vInfo.urlImage = ImageUrl
                         vInfo.Image = Tools.GetImage(ImageUrl)
                     End If
