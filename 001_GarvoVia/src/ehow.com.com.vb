@@ -3,7 +3,7 @@ Module ehow
         Dim vInfo As New VideoInfo
         Try
 
-            If (Not url.StartsWith("http://")) Then
+            If (Not url.StartsWith("http://")) AndAlso (Not url.StartsWith("https://")) Then
                 url = "http://" & url
             End If
 
@@ -36,11 +36,12 @@ Module ehow
                         ' The file name is cut at its last dot. For example,
                         ' "3465455-scarlett_s_feline_fantasy_game_2.flv" gives
                         ' "3465455-scarlett_s_feline_fantasy_game_2".
-                        fName = fName.Substring(0, fName.LastIndexOf(".")).Trim
+                        Dim dotPos As Integer = fName.LastIndexOf(".")
+                        If dotPos >= 0 Then fName = fName.Substring(0, dotPos).Trim
 
                         ' The thumbnail is the first jpg link in the page whose URL contains the
                         ' video file name.
-                        imageUrl = Tools.regGet(str1, "http.*" & fName & ".*jpg")
+                        imageUrl = Tools.regGet(str1, "http.*" & System.Text.RegularExpressions.Regex.Escape(fName) & ".*jpg")
 
                     End If
                     If imageUrl <> "" Then
