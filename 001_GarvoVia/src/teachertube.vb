@@ -10,7 +10,7 @@ Module TeacherTube
         Try
             videoID = "" : Title = ""
 
-            For Each item As String In (url.Split("&"c))
+            For Each item As String In (url.Split(New Char() {"?"c, "&"c}))
 
                 If item.StartsWith("title=") Then
                     Title = Tools.RemoveInvalidChars(item.Substring(item.IndexOf("=") + 1))
