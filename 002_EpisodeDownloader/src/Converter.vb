@@ -835,11 +835,11 @@ Public Class Converter
                             brightness = bright * 0.01
                         End If
 
-                        ' Saturation 50 gives 2.0, -50 gives (1 - 0.5) / 100 = 0.005, and 0 leaves
+                        ' Saturation 50 gives 2.0, -50 gives 1 - 0.5 = 0.5, and 0 leaves
                         ' 1.
                         If satu <> 0 Then
                             If satu < 0 Then
-                                saturation = (1 - System.Math.Abs(satu) * 0.01) / 100
+                                saturation = 1 - System.Math.Abs(satu) * 0.01
                             Else
                                 saturation = (satu + 50) / 50
                             End If
@@ -1461,7 +1461,7 @@ Public Class Converter
 #End Region
                     Case which.FFMpeg
 #Region "ffmpeg args"
-                        If cProfile.Format = "Audio" Then
+                        If cProfile.Format <> "HTML5" Then
                             '-map_metadata
                             args = String.Format("{0} -i ""{1}"" {2}  -vn -y ""{3}""", trim, input_file, ac, output_file)
                         End If
@@ -1483,8 +1483,8 @@ Public Class Converter
 #End Region
                 End Select
 
-                ' Any exception returns an empty argument string, so the tool is then started with
-                ' no arguments.
+                ' Any exception returns an empty argument string, and StartConvert then marks the
+                ' item Error instead of starting the tool.
                 Return args.Trim
             Catch ex As Exception
                 Debug(ex.ToString)
@@ -1660,6 +1660,7 @@ Public Class Converter
                     ' This blocks until mkvmerge exits. The process field is set first, so
                     ' StopConvert can kill it.
                     .WaitForExit()
+                    .Dispose()
                 End With
 
             Catch ex As Exception
@@ -1707,6 +1708,7 @@ Public Class Converter
                     .BeginErrorReadLine()
 
                     .WaitForExit()
+                    .Dispose()
                     ' The dump path is recorded whatever mkvmerge's exit code was, and
                     ' DeleteTempFiles removes it afterwards.
                     cItem.AudioIsVorbis_DumpFileMKV = outputMkv
@@ -1791,6 +1793,7 @@ Public Class Converter
                     .BeginErrorReadLine()
 
                     .WaitForExit()
+                    .Dispose()
                     cItem.AudioIsVorbis_DumpFileWAV = OutputAudioFullName
                     Debug(OutputAudioFullName)
                 End With
@@ -1900,7 +1903,10 @@ Public Class Converter
                 '=========
                 CheckSpecialCase()
 
-                If stopped Then Exit Sub
+                If stopped Then
+                    DeleteTempFiles()
+                    Exit Sub
+                End If
 
                 ShowProgress(0)
 
@@ -1924,6 +1930,11 @@ Public Class Converter
 
                     Debug(cmd)
 
+                    If cmd = "" Then
+                        DeleteTempFiles()
+                        Throw New InvalidOperationException("No arguments were built.")
+                    End If
+
 
                     process = New System.Diagnostics.Process
                     With process
@@ -1943,6 +1954,7 @@ Public Class Converter
                         .BeginErrorReadLine()
 
                         .WaitForExit()
+                        .Dispose()
                         ' stopped is set by StopConvert before the kill, so a killed encode skips
                         ' the AMV header and MKV remux steps.
                         If stopped = False Then
@@ -1996,7 +2008,7 @@ Public Class Converter
 
             Catch ex As Exception
                 ' Any unexpected failure marks the item Error.
-                cItem.ConvertStatus = ConvertStatus.Error
+                If cItem IsNot Nothing Then cItem.ConvertStatus = ConvertStatus.Error
                 Debug(ex.ToString)
             End Try
         End Sub
