@@ -147,7 +147,7 @@ Public Class Downloader
                 ' Ask the server for bytes from the saved offset onward, so the response continues
                 ' the partial file.
                 If reslen > 0 Then
-                    .AddRange(CInt(reslen))
+                    .AddRange(reslen)
                 End If
                 Dim streferer = li.Referer
                 If Not streferer = "" Then
@@ -180,6 +180,7 @@ Public Class Downloader
         If stopped Then
             ShowStatus(DownloadStatus.Paused)
             req.Abort()
+            If fstr IsNot Nothing Then fstr.Close()
             Exit Sub
         End If
 
@@ -272,6 +273,7 @@ Public Class Downloader
                 ShowStatus(DownloadStatus.Error)
                 Debug("Error: video length is invalid.")
                 fstr.Close()
+                rps.Close()
                 Exit Sub
             End If
 
@@ -284,6 +286,7 @@ Public Class Downloader
             If stopped Then
                 ShowStatus(DownloadStatus.Paused)
                 reader.Close()
+                fstr.Close()
                 Exit Sub
             End If
             ShowStatus(DownloadStatus.Downloading)
@@ -343,6 +346,7 @@ Public Class Downloader
 
         Catch ex As WebException
             ShowStatus(DownloadStatus.Error)
+            If fstr IsNot Nothing Then fstr.Close()
             Debug(ex.Message)
             Exit Sub
         End Try
