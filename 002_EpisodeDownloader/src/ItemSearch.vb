@@ -85,11 +85,22 @@ Public Class ItemSearch
     ''' </summary>
     Sub LoadPic()
         Try
-            Pic.Load(_imageUrl)
-            _image = Pic.Image
+            Dim img As Image
+            Using wc As New System.Net.WebClient()
+                img = Image.FromStream(New System.IO.MemoryStream(wc.DownloadData(_imageUrl)))
+            End Using
+            If Me.IsHandleCreated Then
+                Me.BeginInvoke(New Action(Of Image)(AddressOf SetLoadedPic), img)
+            Else
+                sImage = img
+            End If
         Catch ex As Exception
 
         End Try
+    End Sub
+
+    Private Sub SetLoadedPic(ByVal img As Image)
+        sImage = img
     End Sub
 
     <Category("Custom Properties"), Description("标题")> _
