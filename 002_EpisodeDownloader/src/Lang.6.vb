@@ -5,8 +5,8 @@ Partial Class Lang
     ''' <summary>
     ''' Replaces every shared interface text with the values from the language file registered under
     ''' LangName, then refreshes the main window. Any failure ends in the Catch below. Either every
-    ''' text is loaded and the window refreshed, or the run stops at the first failure with only the
-    ''' earlier assignments made.
+    ''' text is loaded and the window refreshed, or the run stops at the first failure and the
+    ''' English texts are loaded in its place.
     ''' </summary>
     Public Shared Sub ChangeLanguage(ByVal LangName As String)
         Try
@@ -520,10 +520,11 @@ Partial Class Lang
             frmMain.ChangeLanguageText()
 
         Catch ex As Exception
-            ' Only the stored setting falls back. No English texts are loaded here and the main
-            ' window is not refreshed, so the shared texts keep whatever was assigned before the
-            ' failure. The exception is discarded.
+            ' The stored setting falls back to English and, unless English itself just failed,
+            ' the English texts are loaded and the main window refreshed. The exception is
+            ' discarded.
             Config.Language = "English"
+            If LangName <> "English" Then ChangeLanguage("English")
         End Try
     End Sub
 
