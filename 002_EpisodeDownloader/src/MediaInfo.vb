@@ -26,7 +26,11 @@ Public Class MediaInfo
 
         AddHandler p.ErrorDataReceived, AddressOf OutputDataHandler
         p.Start()
-        p.PriorityClass = ProcessPriorityClass.High
+        Try
+            p.PriorityClass = ProcessPriorityClass.High
+        Catch ex As InvalidOperationException
+        Catch ex As System.ComponentModel.Win32Exception
+        End Try
         p.BeginErrorReadLine()
         ' The parameterless WaitForExit also waits for the redirected-stream handlers to finish,
         ' so _media_info is complete once this returns.
