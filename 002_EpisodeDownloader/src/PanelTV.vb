@@ -78,9 +78,12 @@ Public Class PanelTV
     Private Sub cbLanguage_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbLanguage.SelectedIndexChanged
         Dim lng As String = cbLanguage.Text
         ' Init fills the list as "key ( value )", so the text before the first "(" is the key. For
-        ' example, "xx ( Name )" gives "xx". Text without "(" would make Substring throw.
-        lng = lng.Substring(0, lng.IndexOf("(")).Trim
-        Config.TVLanguage = lng
+        ' example, "xx ( Name )" gives "xx". Text without "(" leaves the saved language as it is.
+        Dim p As Integer = lng.IndexOf("(")
+        If p >= 0 Then
+            lng = lng.Substring(0, p).Trim
+            Config.TVLanguage = lng
+        End If
 
         With Panel_LiveTV
             .SuspendLayout()
