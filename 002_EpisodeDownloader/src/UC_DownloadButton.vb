@@ -47,8 +47,8 @@ Public Class UC_DownloadButton
         Set(ByVal value As Boolean)
             _isenable = value
 
-            ' Set Image first: until then _imageNorma is Nothing, so re-enabling clears the
-            ' designer icon.
+            ' If Image was never set, take the designer icon shown now as the unaltered image.
+            If _imageNorma Is Nothing Then _imageNorma = picStatus.Image
             If _isenable Then
                 lblText.ForeColor = Color.FromArgb(144, 144, 144)
                 picStatus.Image = _imageNorma
