@@ -258,19 +258,19 @@ Public Class UC_ListView
 
 
             With FlowLayoutPanel1
+                .SuspendLayout()
+                .Controls.Add(item)
+                .ResumeLayout()
+
                 ' *** Cấp quyền Scrollbar ***
-                If .Controls.Count >= 10 Then
+                If .Controls.Count >= 11 Then
                     ShowScrollbar = True
-                    ' The count is checked before the new item is added, so the scrollbar is set
+                    ' The count is checked after the new item is added, so the scrollbar is set
                     ' up when the eleventh item arrives. Maximum is the scrollable range: a panel
                     ' scroll maximum of 300 with a height of 214 gives 86.
                     UC_Scrollbar1.Maximum = .VerticalScroll.Maximum - .Height
                     .Refresh()
                 End If
-
-                .SuspendLayout()
-                .Controls.Add(item)
-                .ResumeLayout()
 
                 ' Tính số lượng
                 frmMain.NavConvert.Count = FlowLayoutPanel1.Controls.Count
