@@ -18,7 +18,7 @@ Public Class UC_PageNav
                     ' count keeps the value as given.
                     If value <= SearchCountPerPage Then
                         For Each pn As LinkLabel In .Controls
-                            Dim newfont As Font = New Font("Tahoma", 8, FontStyle.Regular)
+                            Dim newfont As Font = regularFont
                             pn.Font = newfont
                             pn.Enabled = False
                         Next
@@ -29,9 +29,9 @@ Public Class UC_PageNav
 
                     Dim p As Int16
                     ' Enables ceiling(count / 100) links, e.g. 250 enables links 1 to 3. Links
-                    ' past that keep their earlier state.
-                    For p = 0 To Math.Ceiling(_resultcount / SearchCountPerPage) - 1
-                        DirectCast(.Controls(p), LinkLabel).Enabled = True
+                    ' past that are disabled.
+                    For p = 0 To .Controls.Count - 1
+                        DirectCast(.Controls(p), LinkLabel).Enabled = (p < Math.Ceiling(_resultcount / SearchCountPerPage))
                     Next
                 End With
             Catch ex As Exception
@@ -50,12 +50,12 @@ Public Class UC_PageNav
                     ' The string is compared with the number. A page outside 1 to 10 matches no
                     ' link and leaves fonts unchanged.
                     If pn.Text = _page Then
-                        Dim newfont As Font = New Font("Tahoma", 10, FontStyle.Bold)
+                        Dim newfont As Font = boldFont
                         pn.Font = newfont
                         With FlowLayoutPanel1
                             For Each p As Control In .Controls
                                 If Not p.Equals(pn) Then
-                                    Dim newfont2 As Font = New Font("Tahoma", 8, FontStyle.Regular)
+                                    Dim newfont2 As Font = regularFont
                                     CType(p, LinkLabel).Font = newfont2
                                 End If
                             Next
@@ -68,6 +68,8 @@ Public Class UC_PageNav
     End Property
     Private _page As Integer = 1
     Private SearchCountPerPage As Integer = 100
+    Private boldFont As Font = New Font("Tahoma", 10, FontStyle.Bold)
+    Private regularFont As Font = New Font("Tahoma", 8, FontStyle.Regular)
 
     Private Sub UC_PageNav_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' The links must exist before ResultCount is set, since that setter indexes them. A count
@@ -107,12 +109,12 @@ Public Class UC_PageNav
     Private Sub myPageClick(ByVal sender As Object, ByVal e As EventArgs)
         Try
             Dim ll As LinkLabel = sender
-            Dim newfont As Font = New Font("Tahoma", 10, FontStyle.Bold)
+            Dim newfont As Font = boldFont
             ll.Font = newfont
             With FlowLayoutPanel1
                 For Each pn As Control In .Controls
                     If Not pn.Equals(ll) Then
-                        Dim newfont2 As Font = New Font("Tahoma", 8, FontStyle.Regular)
+                        Dim newfont2 As Font = regularFont
                         CType(pn, LinkLabel).Font = newfont2
                     End If
                 Next
