@@ -395,6 +395,9 @@ Public Class UC_ResizeControl
                     y = 0
                     .Height -= (.Top - parent_y)
                 End If
+                If .Width = .MinimumSize.Width And x >= 0 Then
+                    x = 0
+                End If
                 .Left += x
                 .Width -= x
                 .Height += y
@@ -432,7 +435,7 @@ Public Class UC_ResizeControl
                     x = 0
                     .Width -= (.Left - parent_x)
                 End If
-                If .Width = .MinimumSize.Width And x >= 0 Then
+                If .Width = .MinimumSize.Width And x < 0 Then
                     Exit Sub
                 End If
                 If .Height = .MinimumSize.Height And y >= 0 Then
