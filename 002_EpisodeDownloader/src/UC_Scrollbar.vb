@@ -24,8 +24,8 @@ Public Class UC_Scrollbar
     Dim _Value As Integer = 0
 
     ''' <summary>
-    ''' Value units per pixel of thumb travel. It stays 0 until Maximum is assigned, so dragging
-    ''' before then keeps Value at 0.
+    ''' Value units per pixel of thumb travel. It is recomputed from the current heights on each
+    ''' drag step.
     ''' </summary>
     Dim _PerValue As Double = 0
 
@@ -68,7 +68,7 @@ Public Class UC_Scrollbar
         End Get
         Set(ByVal Value As Integer)
             Me._Maximum = Value
-            ' Uses the current panel and thumb heights, so it is recomputed only here. Example:
+            ' Uses the current panel and thumb heights; dragging recomputes it as well. Example:
             ' 100 / 451 is about 0.222.
             Me._PerValue = _Maximum / (PanelMain.Height - TrackBar.Height)
             ' Moves the thumb to the new scale and raises Scroll.
@@ -124,6 +124,7 @@ Public Class UC_Scrollbar
                         .Top = _Y
                     End If
 
+                    _PerValue = _Maximum / (PanelMain.Height - .Height)
                     ' Written to the field, not the property, so the thumb is not moved again.
                     ' Example: Top 180 times 0.222 rounds to 40.
                     _Value = _PerValue * .Top
