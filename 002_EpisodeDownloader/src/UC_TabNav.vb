@@ -58,9 +58,7 @@ Public Class UC_TabNav
             ' Trim throws on Nothing. AutoSize updates the width at once, so the count sits 1
             ' pixel after the title, for example 64 + 105 + 1 = 170.
             Me.lblTitle.Text = value.Trim
-            If Me.ShowCount Then
-                Me.lblCount.Left = Me.lblTitle.Left + Me.lblTitle.Width + 1
-            End If
+            Me.lblCount.Left = Me.lblTitle.Left + Me.lblTitle.Width + 1
         End Set
     End Property
 
