@@ -15,7 +15,6 @@ Public Class Updates
     Public Shared Property DenyUsers() As String() = Nothing
     Private Shared Property Changelog() As String = ""
     Private Shared Sub Check()
-        If isChecking Then Exit Sub
         Try
             Dim AppUsers As String
             Dim AppID As String
@@ -42,17 +41,17 @@ Public Class Updates
                         Next
                     End If
                 End If
-                ' Compared as numbers: AppID "12.5" beats App.ID 12. Non-numeric text throws and
-                ' counts as no update.
-                If CDbl(AppID) > App.ID Then
+                ' Compared as numbers: AppID "12.5" beats App.ID 12. Non-numeric text throws.
+                If Double.Parse(AppID, System.Globalization.CultureInfo.InvariantCulture) > App.ID Then
                     FoundNewVersion = True
                 Else
                     FoundNewVersion = False
                 End If
             End With
         Catch ex As Exception
-            ' Network errors and missing nodes end here as no update.
+            ' Network errors and missing nodes end here and are passed on to the caller.
             FoundNewVersion = False
+            Throw
         End Try
     End Sub
     Public Shared Property isChecking As Boolean = False
@@ -67,6 +66,7 @@ Public Class Updates
             End If
         Else
             If isChecking Then Exit Sub
+            isChecking = True
             Dim t As New Thread(New ThreadStart(AddressOf _checkUpdates))
             t.Start()
         End If
@@ -75,10 +75,11 @@ Public Class Updates
         Try
             If Not hasChecked Then
                 Check()
-                ' Set even when Check failed, so later calls reuse the cached result and never
-                ' fetch again.
+                ' Set only after Check succeeded, so later calls reuse the cached result.
                 hasChecked = True
             End If
+            ' The fetch is over; the events below may wait on a dialog.
+            isChecking = False
             If FoundNewVersion Then
                 ' Raised on the background thread, so Windows Forms handlers must marshal to the
                 ' UI thread.
@@ -88,6 +89,8 @@ Public Class Updates
             End If
         Catch ex As Exception
             Tools.log(ex.ToString, True)
+        Finally
+            isChecking = False
         End Try
     End Sub
 End Class
