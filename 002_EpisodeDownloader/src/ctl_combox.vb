@@ -20,7 +20,10 @@ Public Class ctl_combox
             Return Me.ComboBox1.Items
         End Get
         Set(ByVal value As ComboBox.ObjectCollection)
-            Me.ComboBox1.Items.Add(value)
+            Dim newItems(value.Count - 1) As Object
+            value.CopyTo(newItems, 0)
+            Me.ComboBox1.Items.Clear()
+            Me.ComboBox1.Items.AddRange(newItems)
         End Set
     End Property
 
