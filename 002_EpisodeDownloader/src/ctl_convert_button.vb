@@ -55,8 +55,12 @@ Public Class ctl_convert_button
             If _isEnabled = False Then
                 picImage.Image = image_normal
                 lblTitle.ForeColor = colorTextDisable
+                Me.BackColor = colorDisabled_Border
+                PanelBG.BackColor = colorDisabled
             Else
                 lblTitle.ForeColor = colorTextNormal
+                Me.BackColor = colorNormal_Border
+                PanelBG.BackColor = colorNormal
             End If
         End Set
     End Property
