@@ -401,6 +401,7 @@ Public Class ctl_download_item
                     .Owner = frmMain
                     .Location = New Point(x, y)
                     .ShowDialog()
+                    .Dispose()
                 End With
             End If
         Catch ex As Exception
@@ -446,6 +447,7 @@ Public Class ctl_download_item
                 ' The log is copied when the dialog opens, so later entries do not appear in it.
                 .Logs = Me.DownloadLog.ToString
                 .ShowDialog()
+                .Dispose()
             End With
         Catch ex As Exception
             Tools.log(ex.ToString, True)
