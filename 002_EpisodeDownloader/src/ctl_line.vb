@@ -13,6 +13,8 @@ Public Class ctl_line
         g.DrawLine(P1, New Point(0, 0), New Point(Me.Width, 0))
         g.DrawLine(P2, New Point(0, 1), New Point(Me.Width, 1))
         g.DrawLine(P1, New Point(0, 2), New Point(Me.Width, 2))
+        P1.Dispose()
+        P2.Dispose()
     End Sub
 
     Sub New()
