@@ -13,6 +13,8 @@ Public Class ctl_line_v
         g.DrawLine(P1, New Point(0, 0), New Point(0, Me.Height))
         g.DrawLine(P2, New Point(1, 0), New Point(1, Me.Height))
         g.DrawLine(P1, New Point(2, 0), New Point(2, Me.Height))
+        P1.Dispose()
+        P2.Dispose()
     End Sub
 
     Sub New()
