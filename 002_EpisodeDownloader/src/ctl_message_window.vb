@@ -99,8 +99,8 @@ Public Class ctl_message_window
     End Property
 
     Private Sub Draw(ByVal g As Graphics)
-        Dim pen As New Pen(MycolorBorder, Me.MyBorderWidth)
-        Dim brushBackground As New SolidBrush(MycolorBackground)
+        Using pen As New Pen(MycolorBorder, Me.MyBorderWidth)
+        Using brushBackground As New SolidBrush(MycolorBackground)
         ' Only Top and Bottom are drawn; any other value leaves the control unpainted.
         Select Case Myorientation
             Case Orientation.Top
@@ -147,6 +147,8 @@ Public Class ctl_message_window
                 'right curve line
                 g.DrawLine(pen, curveTopPoint, New Point(curveRightLine.X, curveRightLine.Y + MyBorderWidth))
         End Select
+        End Using
+        End Using
 
     End Sub
 
