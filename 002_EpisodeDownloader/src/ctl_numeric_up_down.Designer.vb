@@ -57,7 +57,7 @@ Partial Class ctl_numeric_up_down
         Me.txtNum.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.txtNum.ForeColor = System.Drawing.Color.FromArgb(CType(CType(200, Byte), Integer), CType(CType(200, Byte), Integer), CType(CType(200, Byte), Integer))
         Me.txtNum.Location = New System.Drawing.Point(5, 5)
-        Me.txtNum.MaxLength = 3
+        Me.txtNum.MaxLength = 6
         Me.txtNum.Name = "txtNum"
         Me.txtNum.Size = New System.Drawing.Size(38, 13)
         Me.txtNum.TabIndex = 2
