@@ -133,10 +133,10 @@ Partial Public Class ctl_numeric_up_down
 #Region "Textbox"
 
     ''' <summary>
-    ''' Only digit characters get through, so minus signs and decimal points can't be typed.
+    ''' Only digit and control characters get through, so minus signs and decimal points can't be typed.
     ''' </summary>
     Private Sub txtNum_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtNum.KeyPress
-        If Not Char.IsDigit(e.KeyChar) Then
+        If Not Char.IsDigit(e.KeyChar) AndAlso Not Char.IsControl(e.KeyChar) Then
             e.Handled = True
         End If
     End Sub
@@ -160,6 +160,10 @@ Partial Public Class ctl_numeric_up_down
             txtNum.Text = Max
             btnDown.Enabled = True
             btnUp.Enabled = False
+        End If
+        If _num >= Min And _num <= Max Then
+            btnDown.Enabled = _num > Min
+            btnUp.Enabled = _num < Max
         End If
     End Sub
 
