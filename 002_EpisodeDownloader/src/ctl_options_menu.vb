@@ -26,6 +26,7 @@ Public Class ctl_options_menu
     End Property
 
     Private _selected As Boolean = False
+    Private _title_font As Font = Nothing
     Public Property Selected() As Boolean
         Get
             Return _selected
@@ -37,11 +38,15 @@ Public Class ctl_options_menu
                 Me.BackColor = color_selected
                 Dim _selected_font As New Font(Font.FontFamily, Font.Size, Drawing.FontStyle.Bold)
                 lblTitle.Font = _selected_font
+                If _title_font IsNot Nothing AndAlso _title_font IsNot lblTitle.Font Then _title_font.Dispose()
+                _title_font = lblTitle.Font
                 lblTitle.ForeColor = Color.White
             Else
                 Me.BackColor = color_unselected
                 Dim _unselected_font As New Font(Font.FontFamily, Font.Size, Drawing.FontStyle.Regular)
                 lblTitle.Font = _unselected_font
+                If _title_font IsNot Nothing AndAlso _title_font IsNot lblTitle.Font Then _title_font.Dispose()
+                _title_font = lblTitle.Font
                 lblTitle.ForeColor = Color.Silver
             End If
             Exit Property
