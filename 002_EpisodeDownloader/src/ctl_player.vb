@@ -401,7 +401,7 @@ Public Class ctl_player
 
                 If t - spaceTop - LineWidth <= minT Then t = minT + spaceTop + LineWidth
 
-                If l + .Width + spaceRight >= maxL Then l = maxL - spaceLeft - .Width
+                If l + .Width + spaceRight >= maxL Then l = maxL - spaceRight - .Width
 
                 If t + .Height + spaceBottom >= maxT Then t = maxT - spaceBottom - .Height
 
@@ -412,7 +412,7 @@ Public Class ctl_player
 
                 picTop.Left = .Left - spaceLeft - LineWidth
                 picTop.Top = .Top - spaceTop - LineWidth
-                picTop.Width = spaceLeft + .Width + spaceLeft + LineWidth * 2
+                picTop.Width = spaceLeft + .Width + spaceRight + LineWidth * 2
 
                 picLeft.Left = picTop.Left
                 picLeft.Top = picTop.Top + LineWidth
