@@ -54,6 +54,15 @@ Imports System.ComponentModel
         Dim B7 As New SolidBrush(Color7)
         g.FillRectangle(B7, New RectangleF(W - 1, 0, 1, 1))
 
+        B1.Dispose()
+        B2.Dispose()
+        B3.Dispose()
+        B4.Dispose()
+        B5.Dispose()
+        B6.Dispose()
+        B7.Dispose()
+        g.Dispose()
+
         Value = Value
     End Sub
 
@@ -117,6 +126,7 @@ Imports System.ComponentModel
     Private Sub myTrackBar_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles PFore.MouseUp, MyBase.MouseUp
         Dim ev As Integer = e.X
         Dim vvv As Integer = (ev * _Max) / Me.Width
+        If vvv < _Min Then vvv = _Min
         If vvv <= _Max Then
             Value = vvv
         End If
