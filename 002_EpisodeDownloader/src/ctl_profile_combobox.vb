@@ -46,7 +46,7 @@ Public Class ctl_profile_combobox
     ''' <summary>
     ''' Child controls take their own clicks, so each needs this handler.
     ''' </summary>
-    Private Sub ctl_profile_combobox_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown, btnDrop.MouseDown, picImage.MouseDown, lblTitle.MouseDown
+    Private Sub ctl_profile_combobox_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown, btnDrop.MouseDown, picImage.MouseDown, lblTitle.MouseDown, p.MouseDown, PanelContent.MouseDown, Panel2.MouseDown
         RaiseEvent SelectedIndexChanged()
     End Sub
 End Class
