@@ -152,8 +152,9 @@ Public Class ctl_download_item
         Set(ByVal value As Double)
             _TotalBytes = value
             ' CInt rounds to an Integer, and a total beyond Integer.MaxValue raises
-            ' OverflowException to the caller.
-            MyProgressBar1.Max = CInt(value)
+            ' OverflowException to the caller. A row saved before its size was known gives 0,
+            ' which leaves the bar's Max as it was.
+            If CInt(value) > MyProgressBar1.Min Then MyProgressBar1.Max = CInt(value)
         End Set
         Get
             Return _TotalBytes

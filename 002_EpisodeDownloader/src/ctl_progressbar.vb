@@ -12,7 +12,7 @@ Public Class ctl_progressbar
             Return _max
         End Get
         Set(ByVal value As Integer)
-            If _max > Min Then
+            If value > Min Then
                 _max = value
             Else
                 Throw New Exception("Max must grate than Min")
@@ -26,7 +26,7 @@ Public Class ctl_progressbar
             Return _min
         End Get
         Set(ByVal value As Integer)
-            If _min < Max Then
+            If value < Max Then
                 _min = value
             Else
                 Throw New Exception("Min must less than Max")
@@ -42,6 +42,12 @@ Public Class ctl_progressbar
         Set(ByVal value As Integer)
             ' The value is stored before any drawing starts, and drawing errors are dropped.
             Try
+                ' A smaller value repaints the whole bar, so the longer fill does not stay.
+                If value < _value Then
+                    _value = value
+                    Me.Invalidate()
+                    Exit Property
+                End If
                 _value = value
 
                 'Graphics Data
@@ -60,6 +66,8 @@ Public Class ctl_progressbar
                 ' Capping at W keeps a value above Max inside the one-pixel border.
                 If Num > W Then Num = W
                 Graphics.FillRectangle(Pen, New RectangleF(X, Y, CSng(Num), H))
+                Pen.Dispose()
+                Graphics.Dispose()
             Catch ex As Exception
             End Try
         End Set
@@ -106,6 +114,15 @@ Public Class ctl_progressbar
 
         Dim b7 As New SolidBrush(C7)
         Graphics.FillRectangle(b7, New RectangleF(W - 1, 0, 1, 1))
+
+        b1.Dispose()
+        b2.Dispose()
+        b3.Dispose()
+        b4.Dispose()
+        b5.Dispose()
+        b6.Dispose()
+        b7.Dispose()
+        Graphics.Dispose()
 
         ' Re-assigning Value redraws the green fill over the freshly painted frame. Without it, a
         ' repaint would leave only the frame.
