@@ -98,8 +98,11 @@ Public Class ctl_search_type
             ' Values past the last item are ignored, and no event is raised for them.
             If value <= cmbSource.Items.Count - 1 Then
                 _SearchType = value
-                cmbSource.SelectedIndex = value
-                RaiseEvent SelectedIndexChanged(Me, Nothing)
+                If cmbSource.SelectedIndex <> value Then
+                    cmbSource.SelectedIndex = value
+                Else
+                    RaiseEvent SelectedIndexChanged(Me, Nothing)
+                End If
             End If
         End Set
     End Property
