@@ -54,9 +54,12 @@
         End Get
         Set(ByVal value As String)
             ' A Nothing value throws here, because Trim is called on it.
-            Me.txtContent.Text = value.Trim
-            ' Handlers get Nothing for e and must not read it.
-            RaiseEvent TextChanged(Me, Nothing)
+            If Me.txtContent.Text = value.Trim Then
+                ' Handlers get Nothing for e and must not read it.
+                RaiseEvent TextChanged(Me, Nothing)
+            Else
+                Me.txtContent.Text = value.Trim
+            End If
         End Set
     End Property
 
