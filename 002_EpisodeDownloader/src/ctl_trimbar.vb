@@ -11,7 +11,7 @@ Public Class ctl_trimbar
         ' as passed.
         canMove_Mark = True
         _value = value
-        Pos2Value()
+        Value2Pos()
         RaiseEvent ValueChanged(value)
         canMove_Mark = False
     End Sub
@@ -19,7 +19,7 @@ Public Class ctl_trimbar
     Private _min As Integer = 0
     Private _max As Integer = 100
     Private _range_min As Integer = 0
-    Private _range_max As Integer = 0
+    Private _range_max As Integer = _max
     Private _range_show As Boolean = True
     Private _range_enable As Boolean = True
     Private WidthMark As Integer = 0
@@ -110,7 +110,7 @@ Public Class ctl_trimbar
         Set(ByVal value As Integer)
             If value <= Min Then value = Min
             ' A value at or above SelectedRangeMax falls back to Min rather than being clamped.
-            ' Since _range_max starts at 0, set SelectedRangeMax before SelectedRangeMin.
+            ' Since _range_max starts at the initial Max, set SelectedRangeMax first when lowering it.
             If value >= SelectedRangeMax Then value = Min
             _range_min = value
             Range2Pos()
@@ -373,7 +373,10 @@ Public Class ctl_trimbar
 
     Private Sub picTrackBar_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles picTrackBar.MouseDown, picTrakbarTracked.MouseDown
 
-        btnMark.Left = e.X + btnMark.Width / 2
+        Dim movex As Integer = picTrackBar.Left + e.X - btnMark.Width / 2
+        If movex <= picTrackBar.Left Then movex = picTrackBar.Left
+        If movex >= picTrackBar.Left + picTrackBar.Width - btnMark.Width Then movex = picTrackBar.Left + picTrackBar.Width - btnMark.Width
+        btnMark.Left = movex
         picTrakbarTracked.Width = btnMark.Left - picTrakbarTracked.Left
         ' One click fires both ValueChanging (from Pos2Value) and ValueChanged.
         Pos2Value()
