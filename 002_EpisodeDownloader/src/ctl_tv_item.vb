@@ -94,6 +94,7 @@ Public Class ctl_tv_item
                     result = False
                 End If
             End With
+            frm.Dispose()
         Else
             result = True
         End If
@@ -117,6 +118,7 @@ Public Class ctl_tv_item
                 .ShowDialog()
 
                 Config.DownloadShowTipsLiveTv = Not .isChecked
+                .Dispose()
             End With
         End If
     End Sub
@@ -145,6 +147,7 @@ Public Class ctl_tv_item
             player = Nothing
         End If
 
+        If Not preview_rtmp_process Is Nothing Then preview_rtmp_process.Dispose()
         preview_rtmp_process = New Process()
         With preview_rtmp_process.StartInfo
             .FileName = rtmp_dump_dll
@@ -190,8 +193,9 @@ Public Class ctl_tv_item
         If Not String.IsNullOrEmpty(outLine.Data) Then
             Dim data = outLine.Data.ToString().Trim().ToLower()
             If data <> "" Then
-                If Not player Is Nothing Then
-                    player.ReceiveRTMPOutput(data)
+                Dim currentPlayer As frmFullPlayer = player
+                If Not currentPlayer Is Nothing AndAlso Not currentPlayer.IsDisposed Then
+                    currentPlayer.ReceiveRTMPOutput(data)
                 End If
             End If
         End If
