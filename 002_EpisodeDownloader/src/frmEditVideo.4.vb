@@ -273,8 +273,9 @@ Partial Public Class frmEditVideo
         Try
 
             Dim XmlDoc As New XmlDocument
-            Dim fs As Stream = GetResource("ANSI-Code-Page.xml")
-            XmlDoc.Load(fs)
+            Using fs As Stream = GetResource("ANSI-Code-Page.xml")
+                XmlDoc.Load(fs)
+            End Using
             Dim nods As XmlNodeList = XmlDoc.SelectNodes("/root/item")
 
             With cbCodePage
