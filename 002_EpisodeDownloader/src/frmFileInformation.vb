@@ -51,8 +51,8 @@ Public Class frmFileInformation
                 If valid Then
 
                     ' For WM_NCHITTEST, LParam packs the screen X in the low 16 bits and Y in the
-                    ' high 16 bits.
-                    Dim pos As New Point(m.LParam.ToInt32 And &HFFFF, m.LParam.ToInt32 >> 16 And &HFFFF)
+                    ' high 16 bits, both signed.
+                    Dim pos As New Point(m.LParam.ToInt32 << 16 >> 16, m.LParam.ToInt32 >> 16)
                     pos = PointToClient(pos)
 
                     ' A maximized window reports no resize borders.
