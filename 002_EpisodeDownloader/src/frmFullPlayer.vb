@@ -48,7 +48,7 @@ Partial Public Class frmFullPlayer
                 ' LParam holds the cursor in screen coordinates, x in the low 16 bits and y in the
                 ' high 16 bits, e.g. &H00C80064 gives (100, 200). PointToClient then converts it
                 ' to form coordinates.
-                Dim p As New Point(((CInt(m.LParam) And 65535)), (CInt(m.LParam) >> 16) And 65535)
+                Dim p As New Point(((CInt(m.LParam) << 16) >> 16), CInt(m.LParam) >> 16)
                 p = MyBase.PointToClient(p)
 
                 ' No resize zones while maximized. Corners win over sides, e.g. a point within 10
@@ -226,7 +226,7 @@ Partial Public Class frmFullPlayer
                         Dim largeW As Integer = VideoWidth * 2
                         Dim largeH As Integer = VideoHeight * 2
 
-                        If largeW + constW <= ScreenWidth And largeH <= ScreenHeight Then
+                        If largeW + constW <= ScreenWidth And largeH + constH <= ScreenHeight Then
                             newSize = New Size(largeW + constW, largeH + constH)
                         Else
                             max = True
@@ -236,7 +236,7 @@ Partial Public Class frmFullPlayer
                         ' 641 / 2 = 320.5 becomes 320.
                         Dim smallW As Integer = VideoWidth / 2
                         Dim smallH As Integer = VideoHeight / 2
-                        If smallW + constW <= ScreenWidth And smallH <= ScreenHeight Then
+                        If smallW + constW <= ScreenWidth And smallH + constH <= ScreenHeight Then
                             newSize = New Size(smallW + constW, smallH + constH)
                         Else
                             max = True
@@ -770,8 +770,8 @@ Partial Public Class frmFullPlayer
     End Sub
 
     ''' <summary>
-    ''' Cleared on KeyDown. ProcessCmdKey returns it, and True keeps the key from reaching child
-    ''' controls.
+    ''' Cleared at the start of each ProcessCmdKey call and on KeyDown. ProcessCmdKey returns it,
+    ''' and True keeps the key from reaching child controls.
     ''' </summary>
     Private bHandled As Boolean = False
 
@@ -781,6 +781,7 @@ Partial Public Class frmFullPlayer
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
         Try
+            bHandled = False
             Select Case keyData
                 Case Keys.Up
                     If MyVolume1.Value < 10 Then
@@ -835,7 +836,9 @@ Partial Public Class frmFullPlayer
                     btnVolume_MouseDown(Nothing, Nothing)
                     bHandled = True
                 Case Keys.Space
-                    PlayVideo()
+                    If Me._init Then
+                        PlayVideo()
+                    End If
                     bHandled = True
                 Case Keys.Enter
                     If full_mode Then
