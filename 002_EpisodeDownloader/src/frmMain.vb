@@ -731,6 +731,8 @@ Public Class frmMain
 
             ' The proxy is stopped and the system proxy setting cleared, so the machine is not
             ' left pointing at a closed port 8888.
+            RemoveHandler FiddlerApplication.ResponseHeadersAvailable, AddressOf FiddlerApplication_ResponseHeadersAvailable
+            RemoveHandler FiddlerApplication.BeforeReturningError, AddressOf FiddlerApplication_BeforeReturningError
             FiddlerApplication.Shutdown()
             Tools.Proxy.ClearProxySetting()
         Catch ex As Exception
@@ -825,24 +827,6 @@ Public Class frmMain
                         End If
 
                         'Add to Download List
-                        With PanelDownload1
-                            For Each ctl As ctl_download_item In .Panel_Download.Controls
-                                Dim DownloadURL As String = ctl.URL
-                                ' When a range was stripped, duplicates are found by comparing the
-                                ' parsed query with range and cm2 ignored. Otherwise only an exact
-                                ' URL match counts as a duplicate.
-                                If isAudioOnly Then
-                                    If DownloadURL.Contains("youtube.com/videoplayback?") Then
-                                        Dim CanRecord_Video As Boolean = IsEqualSortedList(ParseUrl(DownloadURL), ParseUrl(URL))
-                                        ' Exit Sub leaves the whole handler, so a media URL
-                                        ' already in the download list is never offered twice.
-                                        If CanRecord_Video Then Exit Sub
-                                    End If
-                                Else
-                                    If DownloadURL = URL Then Exit Sub
-                                End If
-                            Next
-                        End With
 
 
                         Try
@@ -858,6 +842,7 @@ Public Class frmMain
                                 .Item("Cookie") = Cookie
                                 .Item("UserAgent") = UserAgent
                                 .Item("DownloadType") = DownloadType.Record
+                                .Item("isAudioOnly") = isAudioOnly
                             End With
 
                             Invoke(DoSomething, New Object() {"show_found_media_file_window", SortedList_DownloadItem})
@@ -927,7 +912,7 @@ Public Class frmMain
         Try
             ' An existing browser window is reused and brought forward. An empty url only shows
             ' the window.
-            If frmWebbrowser Is Nothing Then
+            If frmWebbrowser Is Nothing OrElse frmWebbrowser.IsDisposed Then
                 frmWebbrowser = New frmWebbrowser
                 With frmWebbrowser
                     .Show()
@@ -953,6 +938,7 @@ Public Class frmMain
                 frmTrialReminder.ShowDialog()
             Case "show_found_media_file_window"
                 Dim listDownloadItem As SortedList = Args
+                If IsInDownloadList(CStr(listDownloadItem.Item("URL")), CBool(listDownloadItem.Item("isAudioOnly"))) Then Exit Sub
                 ChangeTab(CurrentTab.Download)
                 PanelDownload1.AddToDownload(DownloadType.Record, CStr(listDownloadItem.Item("URL")), CStr(listDownloadItem.Item("FileName")), Nothing, CStr(listDownloadItem.Item("Cookie")), CStr(listDownloadItem.Item("Referer")), CStr(listDownloadItem.Item("UserAgent")), "")
                 If Config.RecordShowMediaFoundNotice Then
@@ -974,6 +960,28 @@ Public Class frmMain
 
         End Select
     End Sub
+
+    Private Function IsInDownloadList(ByVal URL As String, ByVal isAudioOnly As Boolean) As Boolean
+        With PanelDownload1
+            For Each ctl As ctl_download_item In .Panel_Download.Controls
+                Dim DownloadURL As String = ctl.URL
+                ' When a range was stripped, duplicates are found by comparing the
+                ' parsed query with range and cm2 ignored. Otherwise only an exact
+                ' URL match counts as a duplicate.
+                If isAudioOnly Then
+                    If DownloadURL.Contains("youtube.com/videoplayback?") Then
+                        Dim CanRecord_Video As Boolean = IsEqualSortedList(ParseUrl(DownloadURL), ParseUrl(URL))
+                        ' Returning True here means a media URL already in the
+                        ' download list is never offered twice.
+                        If CanRecord_Video Then Return True
+                    End If
+                Else
+                    If DownloadURL = URL Then Return True
+                End If
+            Next
+        End With
+        Return False
+    End Function
 
 #Region "Convert_Download_Panel_Control_Manager"
     Private Sub PanelConvert1_ConvertItemAdded(sender As ctl_convert_item, panel As Panel) Handles PanelConvert1.ConvertItemAdded
