@@ -154,6 +154,8 @@ Public Class frmYouTubePlayer
                     Me.WebBrowser1.Navigate(path)
             End Select
         Catch ex As Exception
+            Tools.log(ex.ToString, True)
+            Tools.MsgBox.Show(ex.Message, MsgboxType.Critical, False, False)
         End Try
     End Sub
     Private Shared Function HtmlText(ByVal value As Object) As String
@@ -233,6 +235,7 @@ Public Class frmYouTubePlayer
                         End With
                         ' Ticking the box in the tip turns off later tips.
                         Config.DownloadShowTipsSearch = Not AddSuccess.isChecked
+                        AddSuccess.Dispose()
                         AddSuccess = Nothing
                     End If
                 End If
