@@ -80,8 +80,8 @@ Public Class myPlayer
 #End Region
 
     Public Sub LoadVideo(ByVal fileName As String)
-        ' Any exception is swallowed, and the steps already done stay in effect; _playing may
-        ' already be True with no file set.
+        ' On any exception the play state is reset to stopped and the exception is passed on to
+        ' the caller.
         Try
             UC_VideoPlayer1.Stop()
             btnPlay.Image = My.Resources.pauseplay1
@@ -121,7 +121,10 @@ Public Class myPlayer
             End With
             _isStop = False
         Catch ex As Exception
-
+            _playing = False
+            btnPlay.Image = My.Resources.play_1
+            btnVolume.Enabled = False
+            Throw
         End Try
     End Sub
     Private Sub btnPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPlay.Click
