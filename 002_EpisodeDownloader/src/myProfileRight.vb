@@ -23,7 +23,12 @@ Public Class myProfileRight
 
             With Panel_Right_Main
                 .SuspendLayout()
+                Dim oldItems(.Controls.Count - 1) As Control
+                .Controls.CopyTo(oldItems, 0)
                 .Controls.Clear()
+                For Each oldItem As Control In oldItems
+                    If TypeOf oldItem Is ItemDetail Then oldItem.Dispose()
+                Next
                 .Refresh()
                 Dim ItemContDetail As Integer = 0
                 ' This first pass only counts matching settings, so width and scrollbar can be
