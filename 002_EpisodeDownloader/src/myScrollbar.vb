@@ -70,7 +70,11 @@ Public Class myScrollbar
                 ' at Max 100 each unit is 0.99. Value 50 puts Top at 49.5, rounded to 50.
                 Dim perValue As Double = CDbl(Me.Height - ScrollBar.Height) / Max
                 With ScrollBar
-                    .Top = perValue * _value
+                    If _max = 0 Then
+                        .Top = 0
+                    Else
+                        .Top = perValue * _value
+                    End If
                     RaiseEvent myValueChanged()
                 End With
             Catch ex As Exception
@@ -87,21 +91,19 @@ Public Class myScrollbar
                 With ScrollBar
                     ' e.Y is relative to the thumb, so this centres the thumb on the cursor.
                     Dim Y As Integer = .Top + e.Y - (.Height / 2)
-                    ' At either end the thumb is clamped, and the sub exits before updating the
-                    ' value or raising myScroll.
+                    ' At either end the thumb is clamped, and the value is updated from the
+                    ' clamped position before raising myScroll.
                     If Y <= 0 Then
-                        .Top = 0
-                        Exit Sub
+                        Y = 0
                     End If
                     If Y >= Me.Height - .Height Then
-                        .Top = Me.Height - .Height
-                        Exit Sub
+                        Y = Me.Height - .Height
                     End If
                     .Top = Y
                     Dim perValue As Double = CDbl(Me.Height - ScrollBar.Height) / Max
-                    ' This is the inverse of the setter mapping, rounded up. Top 49 at 0.99 per
-                    ' unit gives 49.49, so the value becomes 50.
-                    _value = Math.Ceiling(.Top / perValue)
+                    ' This is the inverse of the setter mapping, rounded to nearest. Top 49 at 0.99
+                    ' per unit gives 49.49, so the value becomes 49.
+                    _value = Math.Round(.Top / perValue)
                     RaiseEvent myScroll(sender, e)
                 End With
             End If
