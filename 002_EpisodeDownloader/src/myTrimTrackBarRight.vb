@@ -63,7 +63,7 @@ Public Class myTrimTrackbarRight
                 ' handle at 58.
                 PercentBar = (Me.Width - pFore.Width) / TrackBarMax
                 ForePos = PercentBar * value
-                If ForePos >= TrackBarMax Then
+                If ForePos >= PBG.Width - pFore.Width Then
                     pFore.Left = PBG.Left + PBG.Width - pFore.Width
                     picRed.Left = pFore.Left + pFore.Width - 1
                 Else
