@@ -40,6 +40,7 @@ Public Class myTrimTrackbarLeft
             Return TrackBarValue
         End Get
         Set(ByVal Value As Integer)
+            TrackBarValue = Value
             If Value = 0 Then
                 pFore.Left = PBG.Left
                 picRed.Left = PBG.Left - picRed.Width + 1
@@ -49,7 +50,7 @@ Public Class myTrimTrackbarLeft
                 ' which is 1.16 px per unit.
                 Dim bb As Double = aa / TrackBarMax
                 Dim tt = bb * Value
-                If tt >= TrackBarMax Then
+                If Value >= TrackBarMax Then
                     pFore.Left = PBG.Left + PBG.Width - pFore.Width
                     picRed.Left = pFore.Left - picRed.Width + 1
                     Exit Property
