@@ -38,8 +38,11 @@ Public Class myUpDown
     End Property
     Public Property Value() As Integer
         Get
-            ' The text is converted implicitly, so non-numeric or empty text makes this getter
-            ' throw.
+            ' The text is converted implicitly. Non-numeric or empty text reads as 0, the
+            ' same value that KeyUp and LostFocus put in the box.
+            If Not IsNumeric(txtNum.Text.Trim) Then
+                Return 0
+            End If
             Return txtNum.Text.Trim
         End Get
         Set(ByVal Num As Integer)
@@ -152,9 +155,13 @@ Public Class myUpDown
                 Exit Sub
             End If
             If IsNumeric(txtNum.Text.Trim) Then
-                ' Decimal text is rounded on the way in, so "1.5" becomes 2. ValueChanged is
-                ' raised for any numeric text, even when the setter rejected it as above Max.
+                ' Decimal text is rounded on the way in, so "1.5" becomes 2. Text above Max is
+                ' replaced by Max, and that new text raises ValueChanged.
                 Value = txtNum.Text.Trim
+                If Value > _max Then
+                    txtNum.Text = _max
+                    Exit Sub
+                End If
                 RaiseEvent ValueChanged(sender, e)
             End If
         Catch ex As Exception
