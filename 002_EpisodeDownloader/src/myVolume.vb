@@ -43,10 +43,10 @@ Public Class myVolume
         With Panel1
             If e.X <= Me.Width Then
                 .Visible = True
-                .Width = e.X
+                .Width = Math.Max(e.X, 0)
                 ' About 4.1 pixels per step across the 41-pixel width, so X 20 rounds to 5 and X
                 ' 41 to 10; the setter then resizes the panel again.
-                Value = Convert.ToInt32(e.X / 4.1)
+                Value = Convert.ToInt32(Math.Max(e.X, 0) / 4.1)
                 RaiseEvent Scroll(sender, e)
             End If
 
