@@ -37,7 +37,8 @@ Module ESPNVideo
             Dim xn = xmlDoc.SelectSingleNode("/playlist/channel/item")
             If Func.from = FromType.Download Then
                 If GarvoVia.ShowImage Then
-                    Dim ImageUrl As String = "http://assets.espn.go.com" & xn("thumbnailurl").InnerText
+                    Dim ImageUrl As String = xn("thumbnailurl").InnerText
+                    If ImageUrl <> "" Then ImageUrl = "http://assets.espn.go.com" & ImageUrl
 
                     If ImageUrl <> "" Then
                         vInfo.urlImage = ImageUrl
