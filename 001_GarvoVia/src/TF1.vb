@@ -75,9 +75,9 @@ Module TF1
 
             ID = "" : urlDown = ""
 
-            ' videoId= must be its own &-separated item; if it is absent, ID stays empty and the
+            ' videoId= must be its own ?- or &-separated item; if it is absent, ID stays empty and the
             ' content request goes to the bare interface path.
-            For Each item As String In urlXmlHtml.Split("&"c)
+            For Each item As String In urlXmlHtml.Split(New Char() {"?"c, "&"c})
                 If item.StartsWith("videoId=") Then
                     ID = item.Substring(item.IndexOf("=") + 1).Trim
                     Exit For
