@@ -397,6 +397,7 @@ Public Class ctl_search_item
                                 Else
                                     Config.DownloadShowTipsSearch = Not .isChecked
                                 End If
+                                .Dispose()
 
                             End With
                         End If
@@ -441,6 +442,7 @@ Public Class ctl_search_item
                             .Owner = frmMain
                             .ShowDialog()
                             Config.DownloadShowTipsSearch = Not .isChecked
+                            .Dispose()
                         End With
                     End If
                 End If

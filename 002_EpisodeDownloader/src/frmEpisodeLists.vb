@@ -575,6 +575,7 @@ Partial Public Class frmEpisodeLists
                         .ShowDialog()
                         ' Ticking the popup's box turns the tip off for later downloads.
                         Config.DownloadShowTipsEpisode = Not .isChecked
+                        .Dispose()
                     End With
                 End If
             End If
