@@ -97,7 +97,7 @@ Public Class myTrackBar
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Dim x As Integer = e.X
             Dim v As Integer = x * _max / Me.Width
-            If v <= _max Then
+            If v >= _min And v <= _max Then
                 Me.Value = v
             End If
         End If
@@ -107,7 +107,7 @@ Public Class myTrackBar
     Private Sub myTrackBar_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp, PFore.MouseUp
         Dim x As Integer = e.X
         Dim v As Integer = x * _max / Me.Width
-        If v <= _max Then
+        If v >= _min And v <= _max Then
             Me.Value = v
         End If
         ' myScroll fires only on release, not while dragging.
