@@ -96,7 +96,9 @@ Public Class ctl_profile
                         If lngth > lngth2 Then
                             Try
                                 For i = 0 To (lngth - lngth2) - 1
-                                    .Controls.Remove(.Controls(i))
+                                    Dim surplus As Control = .Controls(i)
+                                    .Controls.Remove(surplus)
+                                    surplus.Dispose()
                                 Next
                             Catch ex As Exception
                                 .Controls.Clear()
