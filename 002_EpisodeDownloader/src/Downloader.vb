@@ -407,6 +407,7 @@ Public Class Downloader
                 End If
             End If
             Debug("ExitCode=> " & .ExitCode)
+            .Dispose()
         End With
 
     End Sub
@@ -440,6 +441,7 @@ Public Class Downloader
 
             ' RTMP status comes only from the dumper's output lines; the exit code is just logged.
             Debug("ExitCode=> " & .ExitCode)
+            .Dispose()
         End With
     End Sub
 
