@@ -224,10 +224,10 @@ Public Class frmMain
 
                 If (caption) Then
                     ' WM_NCHITTEST packs the screen position into LParam, with X in the low 16
-                    ' bits and Y in the high 16 bits. PointToClient then turns it into form
-                    ' coordinates.
-                    Dim pos As Point = New Point(CType(m.LParam, Int32) And &HFFFF, _
-                                CType(m.LParam, Int32) >> 16 And &HFFFF)
+                    ' bits and Y in the high 16 bits, both signed. PointToClient then turns it into
+                    ' form coordinates.
+                    Dim pos As Point = New Point(CType(m.LParam, Int32) << 16 >> 16, _
+                                CType(m.LParam, Int32) >> 16)
 
                     pos = Me.PointToClient(pos)
 
