@@ -42,10 +42,11 @@ Partial Public Class ctl_numeric_up_down
 
     ''' <summary>
     ''' Read from the text box rather than _value, so typed digits count; the trimmed text is
-    ''' converted to Integer on return.
+    ''' converted to Integer on return, and empty or non-numeric text reads as Min.
     ''' </summary>
     Public Property Value() As Integer
         Get
+            If Not IsNumeric(txtNum.Text.Trim) Then Return Min
             Return txtNum.Text.Trim
         End Get
         Set(value As Integer)
