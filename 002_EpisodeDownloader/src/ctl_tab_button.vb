@@ -62,12 +62,9 @@ Public Class ctl_tab_button
         End Get
         Set(value As String)
             ' Trim throws on Nothing. The count sits one pixel after the auto-sized title, e.g.
-            ' Left 64 plus Width 105 gives 170. This happens only while ShowCount is on, so
-            ' switching it on later keeps the old position.
+            ' Left 64 plus Width 105 gives 170.
             lblTitle.Text = value.Trim
-            If ShowCount Then
-                lblCount.Left = lblTitle.Left + lblTitle.Width + 1
-            End If
+            lblCount.Left = lblTitle.Left + lblTitle.Width + 1
         End Set
     End Property
 
