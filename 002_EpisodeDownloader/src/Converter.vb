@@ -702,7 +702,7 @@ Public Class Converter
                             ' The source rate is passed as the input -fps only when it is 100 or
                             ' less. A larger reported rate is dropped and the tool works out the
                             ' rate itself.
-                            If CDbl(rawFPS) > 100 Then
+                            If Double.Parse(rawFPS, Globalization.CultureInfo.InvariantCulture) > 100 Then
                                 videoRateOption = ""
                             Else
                                 videoRateOption = " -fps " & rawFPS
@@ -1830,7 +1830,7 @@ Public Class Converter
                                 ' the total are not shown.
                                 Dim total As Long = CLng(cItem.MediaInfo.General(0).PlayTime - 10)
 
-                                Dim videoNowpos As Long = CLng(CDbl(pos) * 1000)
+                                Dim videoNowpos As Long = CLng(Double.Parse(pos, Globalization.CultureInfo.InvariantCulture) * 1000)
                                 If videoNowpos < total Then
 
                                     Dim percent As Integer = System.Math.Truncate(videoNowpos / total * 100)
@@ -2112,7 +2112,7 @@ Public Class Converter
                                         ' ShowProgress takes an Integer, so the percent is
                                         ' rounded: 99.6 becomes 100 and, with canComplete, marks
                                         ' the item Complete.
-                                        percent = CDbl(pos) / duration_seconds * 100
+                                        percent = Double.Parse(pos, Globalization.CultureInfo.InvariantCulture) / duration_seconds * 100
                                         If percent <= 100 Then
                                             ' Completion is held back for MKV because a remux
                                             ' still follows the encode.
@@ -2237,7 +2237,7 @@ Public Class Converter
                                     Exit Sub
                                 Else
                                     If IsNumeric(pos) Then
-                                        Dim nowSeconds As Single = CDbl(pos) / duration_seconds * 100
+                                        Dim nowSeconds As Single = Double.Parse(pos, Globalization.CultureInfo.InvariantCulture) / duration_seconds * 100
 
                                         Debug(nowSeconds.ToString)
                                         If nowSeconds <= 100 Then

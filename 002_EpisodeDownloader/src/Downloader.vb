@@ -477,7 +477,7 @@ Public Class Downloader
                     If IsNumeric(kbSize) Then
                         ' Converts kilobytes at a factor of 1000, not 1024, so 1.5 kb becomes
                         ' 1500.
-                        kbSize = CDbl(kbSize) * 1000
+                        kbSize = Double.Parse(kbSize, System.Globalization.CultureInfo.InvariantCulture) * 1000
                         li.RTMPDownloadSize = kbSize
                     End If
 
