@@ -5,7 +5,7 @@ Imports EpisodeDownloader
 ''' <summary>
 ''' The media the Convert tab works on, made once with ffmpeg's test sources: two short clips, a
 ''' subtitle, a 70-second Matroska clip (past the trial's 60 seconds; its video stream tells no bit
-''' rate), one with two audio tracks, and a file that is no media.
+''' rate), one with two audio tracks, one with sound alone, and a file that is no media.
 ''' </summary>
 Public Class ConvertMedia
     Implements IDisposable
@@ -18,6 +18,7 @@ Public Class ConvertMedia
         Make("b.avi", "-f lavfi -i testsrc2=duration=4:size=352x288:rate=25 -f lavfi -i sine=frequency=440:duration=4 -shortest")
         Make("long.mkv", "-f lavfi -i testsrc=duration=70:size=160x120:rate=10 -f lavfi -i sine=duration=70 -shortest -c:v libx264 -c:a libvorbis")
         Make("two.mkv", "-f lavfi -i testsrc=duration=3:size=160x120:rate=10 -f lavfi -i sine=duration=3 -f lavfi -i anullsrc=r=44100:cl=mono -t 3 -map 0 -map 1 -map 2 -c:v libx264 -c:a mp3")
+        Make("tone.mp3", "-f lavfi -i sine=duration=3")
         File.WriteAllText(Path.Combine(Folder, "a.srt"), "1" & vbLf & "00:00:00,500 --> 00:00:03,000" & vbLf & "Hello" & vbLf)
         File.WriteAllText(Path.Combine(Folder, "notmedia.mp4"), "no media")
     End Sub
@@ -225,6 +226,7 @@ Public Class ConvertTests
                                                Raise(f.player.picLeft, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
                                                MainWindow.Click(f.cbEffect)
                                                f.nudcontrast.Value = 40
+                                               f.nudsaturation.Value = -50
                                                f.nudSubtitleDelay.Value = 1
                                                MainWindow.Click(f.btnOK)
                                            End Sub)
@@ -233,7 +235,7 @@ Public Class ConvertTests
         Assert.True(row.Trim.Enabled And row.Crop.Enabled And row.Effect.Enabled)
         Assert.Equal({1, 3}, {row.Trim.StartTime, row.Trim.EndTime})
         Assert.InRange(row.Crop.Left, 2, 318)
-        Assert.Equal(40, row.Effect.Contrast)
+        Assert.Equal({40, -50}, {row.Effect.Contrast, row.Effect.Saturation})
 
         ' Opened again, the editor shows the range kept, not the whole length.
         Dim shown As Integer() = Nothing
@@ -251,7 +253,7 @@ Public Class ConvertTests
         Assert.InRange(CInt(New MediaInfoWrapper.MediaInfo(row.OutputFullName).General(0).PlayTime), 1800, 2300)
         Dim log As String = row.Log.ToString
         Assert.Contains(String.Format("crop={0}:{1}:{2}:{3}", row.Crop.Width, row.Crop.Height, row.Crop.Left, row.Crop.Top), log)
-        Assert.Contains("eq2=1.0:1.4:0:1", log)
+        Assert.Contains("eq2=1.0:1.4:0:0.5", log)
         Assert.Contains("-ss 1 -endpos 2", log)
         Assert.Contains("-subdelay 1 ", log)
     End Sub
@@ -325,6 +327,8 @@ Public Class ConvertTests
                                                                                          End Sub))
         Dim mp3 As String = Args("long.mkv", "Audio", "MP3")
         Assert.Matches("^-ss 0 -t 60 -i "".*long\.mkv"" -acodec libmp3lame +-ac 2 -ab 192k -ar 44100 +-vn -y "".*long\.mp3""$", mp3)
+        ' A file with sound alone goes to ffmpeg under a video profile too.
+        Assert.Matches("^-i "".*tone\.mp3"" .*-vn -y "".*tone\.avi""$", Args("tone.mp3", "AVI", "DivX - Same as source"))
         Assert.Contains("-nosound", Args("a.mp4", "MP4", "H.264 - Same as source", Sub(r) r.Audio.Enable = False))
         Assert.Contains("-aid 1 ", Args("two.mkv", "AVI", "XVID - 640x480", Sub(r)
                                                                              r.Audio.UseAudioID = True

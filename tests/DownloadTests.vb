@@ -239,14 +239,20 @@ Public Class DownloadTests
         Assert.True(Finished(one))
         Dim big As ctl_download_item = Paste(site.PageUrl("big"))
         Assert.True(UI.Pump(30000, Function() big.DownloadBytes > 0))
+        ' A row that never started is saved before its size is known.
+        Config.DownloadAutoStart = False
+        Paste(site.PageUrl("two"))
+        Config.DownloadAutoStart = True
         ' As frmMain's exit does; the running row is stopped on the way.
         panel.SaveDownloadTask()
         UI.Pump(500)
         Using started As New PanelDownload
             started.Init()
             Dim restored As ctl_download_item() = started.Panel_Download.Controls.Cast(Of ctl_download_item).ToArray
-            Assert.Equal({"Clip one", "Clip big"}, restored.Select(Function(r) r.Title))
-            Assert.Equal({DownloadStatus.Complete, DownloadStatus.Paused}, restored.Select(Function(r) r.Status).ToArray)
+            Assert.Equal({"Clip one", "Clip big"}, restored.Take(2).Select(Function(r) r.Title))
+            Assert.Equal({DownloadStatus.Complete, DownloadStatus.Paused, DownloadStatus.Paused}, restored.Select(Function(r) r.Status).ToArray)
+            ' Started, it takes the size the download reports.
+            restored(2).TotalBytes = 4096
             Assert.Equal(one.FullName, restored(0).FullName)
             Assert.Equal(96, restored(0).Image.Width)
             Assert.Equal(New FileInfo(big.TempName).Length, restored(1).DownloadBytes)

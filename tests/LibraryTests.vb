@@ -14,6 +14,9 @@ Public Class LibraryTests
         Assert.Equal("My Test Video", info.Title)
         Assert.StartsWith("http://r4---sn-test.googlevideo.com/videoplayback?id=Ab3dEf9hIjK&itag=22", info.urlVideo)
         Assert.Equal("http://www.youtube.com/watch?v=Ab3dEf9hIjK", info.urlSource)
+        ' A ciphered signature with no dot in it keeps its stream.
+        Dim noDot As VideoInfo = av.GetInfo("http://www.youtube.com/watch?v=NoDotSig001")
+        Assert.StartsWith("http://r4---sn-test.googlevideo.com/videoplayback?id=NoDotSig001&itag=22", noDot.urlVideo)
     End Sub
 
     <Fact>
@@ -41,6 +44,8 @@ Public Class LibraryTests
         ' aBum builds the link from the numeric id without a request, and refuses an address with none.
         Assert.Equal("http://media.abum.com/video/src/4711.flv", av.GetInfo("http://www.abum.com/4711/my-clip.html").urlVideo)
         Assert.Equal("Video ID Error", av.GetInfo("http://www.abum.com/my-clip.html").errInfo)
+        ' TeacherTube takes the title that follows the "?".
+        Assert.Equal("Toothpaste", av.GetInfo("http://www.teachertube.com/viewVideo.php?title=Toothpaste&video_id=195254").Title)
     End Sub
 
     <Fact>

@@ -56,6 +56,12 @@ Public Class TVTests
         Channel("Music", "Music Hits")
         Assert.Equal({"Music Hits"}, main.PanelTV1.Panel_LiveTV.Controls.OfType(Of ctl_tv_item)().Where(Function(c) c.Visible).Select(Function(c) c.TVInfo.title))
         Assert.Equal("Music", Config.TVLanguage)
+        ' A saved language the list no longer has selects nothing and shows no channel.
+        Config.TVLanguage = "Gone"
+        main.PanelTV1.cbLanguage.Text = ""
+        main.PanelTV1.Init()
+        Assert.Equal(4, main.NavLiveTV.Count)
+        Assert.DoesNotContain(main.PanelTV1.Panel_LiveTV.Controls.OfType(Of ctl_tv_item)(), Function(c) c.Visible)
     End Sub
 
     <Fact>
