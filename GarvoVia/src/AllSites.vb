@@ -187,23 +187,23 @@ Public Class bild_de
         Dim info = New VideoInfo()
 
         Try
-            Dim s2 As String
+            Dim html As String
 
             Dim vUrl As String
-            s2 = EasyHttp.Send(url, "", EasyHttp.HTTPMethod.GET, "", Nothing, "")
-            Dim title As [String] = Tools.getTitle(s2)
+            html = EasyHttp.Send(url, "", EasyHttp.HTTPMethod.GET, "", Nothing, "")
+            Dim title As [String] = Tools.getTitle(html)
 
             ' The greedy pattern runs to the last quote the match can reach. The next line drops
             ' the "xmlsrc=" prefix and every quote character.
-            vUrl = Tools.regGet(s2, "xmlsrc=http.*""")
+            vUrl = Tools.regGet(html, "xmlsrc=http.*""")
             vUrl = vUrl.Replace("xmlsrc=", "").Replace("""", "")
 
 
             ' Picture and video come from the img and src attributes of this second document, not
             ' from the page.
-            Dim s1 = EasyHttp.Send(vUrl, "", EasyHttp.HTTPMethod.GET, "", Nothing, "")
-            Dim urlImage = Tools.copyBetween(s1, "img=""", """")
-            Dim urlVideo = Tools.copyBetween(s1, "src=""", """")
+            Dim playerXml = EasyHttp.Send(vUrl, "", EasyHttp.HTTPMethod.GET, "", Nothing, "")
+            Dim urlImage = Tools.copyBetween(playerXml, "img=""", """")
+            Dim urlVideo = Tools.copyBetween(playerXml, "src=""", """")
 
 
             If GarvoVia.ShowImage Then
@@ -310,7 +310,7 @@ Module Break
                 Return info
             End If
             If Func.from = FromType.Download Then
-                Dim title = Tools.getTitle(s).ToString().Replace("nbsp;Video", "")
+                Dim title = Tools.getTitle(s).Replace("nbsp;Video", "")
 
                 If title <> "" Then
                     info.Title = title
@@ -327,7 +327,6 @@ Module Break
             Dim sUrl As String = ""
             Dim sUrlHD As String = ""
             Dim token As String = ""
-            Dim urlVideo As String = ""
             ' Example: "sGlobalToken='abc'" becomes "sGlobalToken=abc" once the quotes go, and
             ' then "abc" after the prefix is removed on the next line.
             token = Tools.regGet(s, "sGlobalToken='.*?'").Replace("'", "")
@@ -336,8 +335,7 @@ Module Break
             If sUrl <> "" Then
                 ' The standard file is preferred and the HD name is only looked at when it is
                 ' missing. Here the token is appended to the link itself.
-                urlVideo = sUrl + ".flv?" + token
-                info.urlVideo = urlVideo
+                info.urlVideo = sUrl + ".flv?" + token
                 Return info
             End If
 
@@ -363,10 +361,10 @@ Public Class bundesliga_de
 
         Try
             ' The "/?f=/de/bundesliga-tv" part is stripped before the page is fetched.
-            Dim url_1 = url.Replace("/?f=/de/bundesliga-tv", "")
+            Dim pageUrl = url.Replace("/?f=/de/bundesliga-tv", "")
 
             Dim s As [String]
-            s = EasyHttp.Send(url_1, "", EasyHttp.HTTPMethod.GET, "", Nothing, "")
+            s = EasyHttp.Send(pageUrl, "", EasyHttp.HTTPMethod.GET, "", Nothing, "")
             Dim title = Tools.RemoveInvalidChars(Tools.copyBetween(s, "<div class=""title"">", "</div>"))
             ' The id is copied while still URL-encoded, between "%3Fflv%3D" ("?flv=") and "%26img"
             ' ("&img"). UrlDecode at the end decodes it inside the full link.

@@ -28,8 +28,8 @@ Module ESPNVideo
             Dim flashvars As String = Tools.regGet(str1, "flashvars.player.*""").Replace("""", "")
             ' The player name is the text after the last "=" in the flashvars.player line.
             flashvars = flashvars.Substring(flashvars.LastIndexOf("=") + 1).Trim()
-            Dim Newxml = "http://sports.espn.go.com/videohub/mpf/config/player/playlist.xml?id=" & id & "&player=" & flashvars
-            str1 = EasyHttp.Send(Newxml, "", EasyHttp.HTTPMethod.GET, "", Nothing, "")
+            Dim playlistUrl = "http://sports.espn.go.com/videohub/mpf/config/player/playlist.xml?id=" & id & "&player=" & flashvars
+            str1 = EasyHttp.Send(playlistUrl, "", EasyHttp.HTTPMethod.GET, "", Nothing, "")
             Dim xmlDoc As New XmlDocument()
             xmlDoc.Load(Tools.GetStream(str1))
             ' Only the first item is used. If the feed has none, xn is Nothing, the first member
@@ -53,16 +53,16 @@ Module ESPNVideo
 
             Dim url1 As String = ""
 
-            Dim psf = xn("asseturl")
+            Dim assetNode = xn("asseturl")
 
             ' The "high" attribute is preferred over the element text.
-            If psf.HasAttribute("high") Then
-                url1 = psf.Attributes("high").Value.Trim
+            If assetNode.HasAttribute("high") Then
+                url1 = assetNode.Attributes("high").Value.Trim
             Else
-                url1 = psf.InnerText.Trim
+                url1 = assetNode.InnerText.Trim
             End If
 
-            psf = Nothing
+            assetNode = Nothing
 
             'http://brsseavideo-ak.espn.go.com/motion/mp4files/2012/0124/5679956.m4v
 

@@ -76,7 +76,7 @@ Public Class EasyHttp
                 ' so callers must check for that prefix.
                 RetVal = "Exception:" & ex.Message
                 ' When the body could not be sent, no response is read.
-                GoTo RetrunResult '( 新增goto )
+                GoTo RetrunResult
             Finally
                 If Not webStream Is Nothing Then webStream.Close() '传输完毕
             End Try

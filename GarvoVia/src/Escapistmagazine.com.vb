@@ -16,11 +16,11 @@ Module Escapistmagazine
 
             ' The page links a config script. The media link is found only inside it, and it is
             ' fetched below.
-            Dim url1 As String = Tools.getUrl(Tools.regGet(str1, "\bconfig=http://.*/config/.*js?"""))
+            Dim configUrl As String = Tools.getUrl(Tools.regGet(str1, "\bconfig=http://.*/config/.*js?"""))
             'http://www.escapistmagazine.com/videos/view/qtindies-presents-experimental/1031-Console-Reviews-Hitman-Absolution
             '.../ -->%5D/%7B1%7D.mp4
 
-            If url1 = "" Then
+            If configUrl = "" Then
                 ' Without a config link there is nothing further to fetch.
                 vInfo.errInfo = Func.ErrorMsg
                 Return vInfo
@@ -54,7 +54,7 @@ Module Escapistmagazine
 
             ' str1 is overwritten with the config script. Title and image were already taken from
             ' the page.
-            str1 = EasyHttp.Send(url1, "", EasyHttp.HTTPMethod.GET, "", Nothing, "")
+            str1 = EasyHttp.Send(configUrl, "", EasyHttp.HTTPMethod.GET, "", Nothing, "")
 
             If str1 = "" Then
                 vInfo.errInfo = Func.ErrorMsg

@@ -11,7 +11,7 @@ Class Myvideo
         ' The id is the first run of digits between slashes. For example, ".../watch/12345/name"
         ' gives "12345".
         Dim id As String = Tools.regGet(Tools.regGet(url, "/\d+/"), "\d+")
-        Dim imgsource As String
+        Dim videoSource As String
         Dim sourcehtml As String = File.ReadAllText("g:\myvideo.de")
         Dim title As String = Tools.getTitle(sourcehtml)
         Dim flashvars As String
@@ -24,8 +24,8 @@ Class Myvideo
         Dim Hash As New Hashtable
         Try
             ' When the page has a source tag, the flashvars path below is skipped.
-            imgsource = Tools.regGet(sourcehtml, "source src='(.+?)[.]([^.]+)'")
-            If imgsource <> "" Then
+            videoSource = Tools.regGet(sourcehtml, "source src='(.+?)[.]([^.]+)'")
+            If videoSource <> "" Then
             Else
                 Hash = New Hashtable()
                 encxml = ""
@@ -71,11 +71,11 @@ Class Myvideo
                 ' Each pair of hex digits becomes one char. For example, "4a0f" gives chars 0x4A
                 ' and 0x0F.
                 Dim data As String = Hex2Binary(crypted_data)
-                Dim md5_value_1 As String = Tools.Md5FromString(id)
+                Dim idMd5 As String = Tools.Md5FromString(id)
                 ' The RC4 key is md5(GK & md5(id)), so it differs for every video id.
-                Dim md5_value_2 As String = Tools.Md5FromString(GK & md5_value_1)
+                Dim rc4Key As String = Tools.Md5FromString(GK & idMd5)
 
-                Dim body As String = __rc4crypt(data, md5_value_2)
+                Dim body As String = __rc4crypt(data, rc4Key)
                 temp = ""
                 connectionurl = Tools.regGet(body, "connectionurl='(.*?)'")
                 If connectionurl <> "" Then
@@ -110,8 +110,7 @@ Class Myvideo
         Loop While (z <= 255)
         keylength = key.Length
         k = key.ToCharArray
-        Dim a As Integer = 0
-        For i As Integer = a To box.Length - 1
+        For i As Integer = 0 To box.Length - 1
             x = (x + box(i) + compat_ord(k(i Mod keylength))) Mod 256
             temp_swap = box(i)
             box(i) = box(x)
@@ -119,9 +118,7 @@ Class Myvideo
         Next
         x = 0
         y = 0
-        Dim out As String
         For Each c As Char In data
-            out = c
             x = (x + 1) Mod 256
             y = (y + box(x)) Mod 256
             Dim c1 As Char = box(x)
@@ -129,7 +126,7 @@ Class Myvideo
             box(x) = c2
             box(y) = c1
             ' Each output char is the input code XOR the keystream value. Chr accepts only 0..255.
-            cipher = cipher & Chr(compat_ord(out) Xor box((box(x) + box(y)) Mod 256))
+            cipher = cipher & Chr(compat_ord(c) Xor box((box(x) + box(y)) Mod 256))
         Next
         Return cipher
     End Function
@@ -142,19 +139,19 @@ Class Myvideo
         Dim a As Integer
         Dim b As String
         Dim c As String
-        Dim d As Integer
+        Dim code As Integer
         Dim u As Char
-        Dim k As New System.Text.StringBuilder
+        Dim sb As New System.Text.StringBuilder
         For a = 0 To hexvalue.Length - 1 Step 2
             arr.Add(hexvalue.Substring(a, 2))
         Next
         For Each b In arr
-            d = System.Convert.ToInt32(b, 16)
-            c = Char.ConvertFromUtf32(d)
-            u = ChrW(d)
-            k.Append(u)
+            code = System.Convert.ToInt32(b, 16)
+            c = Char.ConvertFromUtf32(code)
+            u = ChrW(code)
+            sb.Append(u)
         Next
-        Return k.ToString
+        Return sb.ToString
     End Function
 
     ''' <summary>
@@ -165,13 +162,13 @@ Class Myvideo
         If (hexvalue.Length Mod 2) <> 0 Then
             hexvalue = "0" & hexvalue
         End If
-        Dim a As Integer = hexvalue.Length \ 2
-        Dim byteValue(a - 1) As Byte
-        Dim ay As Integer
+        Dim byteCount As Integer = hexvalue.Length \ 2
+        Dim byteValue(byteCount - 1) As Byte
+        Dim i As Integer
         Dim strTemp As String
-        For ay = 0 To a - 1
-            strTemp = hexvalue.Substring(2 * ay, 2)
-            byteValue(ay) = System.Convert.ToByte(strTemp, 16)
+        For i = 0 To byteCount - 1
+            strTemp = hexvalue.Substring(2 * i, 2)
+            byteValue(i) = System.Convert.ToByte(strTemp, 16)
         Next
         Return System.Convert.ToBase64String(byteValue)
     End Function

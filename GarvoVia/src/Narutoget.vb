@@ -26,9 +26,9 @@ Class Narutoget
 
 
             Dim mhttp As New Hashtable
-            Dim as3Urls As ArrayList = Tools.regGetAll(html, "unescape\(.*?\)")
-            If as3Urls IsNot Nothing AndAlso as3Urls.Count > 0 Then
-                For Each s1 As String In as3Urls
+            Dim unescapeCalls As ArrayList = Tools.regGetAll(html, "unescape\(.*?\)")
+            If unescapeCalls IsNot Nothing AndAlso unescapeCalls.Count > 0 Then
+                For Each s1 As String In unescapeCalls
                     ' The text is URL-decoded first so that getUrl can find the address inside the
                     ' escaped call.
                     s1 = Tools.UrlDecode(s1)
@@ -43,9 +43,9 @@ Class Narutoget
             End If
 
 
-            Dim rp As String = ""
+            Dim videoUrl As String = ""
             ' Candidates are tried in page order, and the first non-empty link ends the search. If
-            ' none answers, rp stays empty.
+            ' none answers, videoUrl stays empty.
             For Each s1 As String In arr
 
                 ' New Uri throws on a relative or malformed address, which ends the whole lookup
@@ -54,26 +54,26 @@ Class Narutoget
                 videoDomain = uri.Host
                 path = uri.AbsolutePath
                 If path.Contains("medias") Then
-                    rp = getVideoUrlFromMedias(s1)
-                    If rp <> "" Then
+                    videoUrl = getVideoUrlFromMedias(s1)
+                    If videoUrl <> "" Then
                         Exit For
                     End If
                 End If
                 If path.Contains("googplayer") Then
-                    rp = getVideoUrlFromGoogle(s1)
-                    If rp <> "" Then
+                    videoUrl = getVideoUrlFromGoogle(s1)
+                    If videoUrl <> "" Then
                         Exit For
                     End If
                 End If
                 If videoDomain.Contains("videoweed.es") Then
-                    rp = getVideoUrlFromVideoweed(s1)
-                    If rp <> "" Then
+                    videoUrl = getVideoUrlFromVideoweed(s1)
+                    If videoUrl <> "" Then
                         Exit For
                     End If
                 End If
             Next
             ' No error text is set here, so a failed lookup shows only an empty urlVideo.
-            vInfo.urlVideo = rp
+            vInfo.urlVideo = videoUrl
             Return vInfo
         Catch ex As Exception
             vInfo.errInfo = "Excepion:" + ex.Message

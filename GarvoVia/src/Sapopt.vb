@@ -3,7 +3,7 @@ Module Sapopt
         Dim vInfo As New VideoInfo
         Dim html As String
         Dim title As String
-        Dim Image As String
+        Dim imageUrl As String
         Dim flv As String
         Try
             html = EasyHttp.Send(url, "", EasyHttp.HTTPMethod.GET, "", Nothing, "")
@@ -19,10 +19,10 @@ Module Sapopt
             If from = FromType.Download Then
                 If ShowImage Then
                     ' The thumbnail is taken from the image_src link tag.
-                    Image = Tools.getUrl(Tools.regGet(html, "image_src.*http.*/>"))
-                    If Image <> "" Then
-                        vInfo.urlImage = Image
-                        vInfo.Image = Tools.GetImage(Image)
+                    imageUrl = Tools.getUrl(Tools.regGet(html, "image_src.*http.*/>"))
+                    If imageUrl <> "" Then
+                        vInfo.urlImage = imageUrl
+                        vInfo.Image = Tools.GetImage(imageUrl)
                     End If
                 End If
                 title = Tools.getTitle(html)

@@ -7,7 +7,7 @@ Imports System.Web.HttpUtility
 Module TF1
     Public Function GetInfo(ByVal url As String) As VideoInfo
         Dim ResultInfo As New VideoInfo
-        Dim html, Title, urlSwf, urlXmlHtml, ID, urlXml, urlDown, urlImage As String
+        Dim html, Title, urlSwf, finalUrl, ID, playerUrl, urlDown, urlImage As String
         Dim wr As HttpWebRequest
         Dim wResp As HttpWebResponse
         Try
@@ -43,9 +43,9 @@ Module TF1
             ' separates it from the width argument.
             urlSwf = Tools.regGet(html, "http://www.wat.tv/swfpu/.*,width").Replace("""", "")
 
-            urlXml = ""
+            playerUrl = ""
             If urlSwf <> "" Then
-                urlXml = urlSwf.Substring(0, urlSwf.IndexOf(",")).Trim
+                playerUrl = urlSwf.Substring(0, urlSwf.IndexOf(",")).Trim
 
             Else
                 ResultInfo.errInfo = Func.ErrorMsg
@@ -53,21 +53,21 @@ Module TF1
             End If
 
 
-            urlXmlHtml = ""
+            finalUrl = ""
 
             ' Only the final address after redirects is used, because its query string carries
             ' videoId; the response body is not read.
-            wr = System.Net.WebRequest.Create(urlXml)
+            wr = System.Net.WebRequest.Create(playerUrl)
             With wr
                 .Method = "GET"
                 .UserAgent = "Mozilla/4.0 (compatible; MSIE 6.0; Windows NT 5.2; SV1; .NET CLR 1.1.4322)"
                 .AllowAutoRedirect = True
             End With
             wResp = wr.GetResponse
-            urlXmlHtml = wResp.ResponseUri.ToString
+            finalUrl = wResp.ResponseUri.ToString
             wResp.Close()
 
-            If urlXmlHtml = "" Then
+            If finalUrl = "" Then
                 ResultInfo.errInfo = Func.ErrorMsg
                 Return ResultInfo
             End If
@@ -77,7 +77,7 @@ Module TF1
 
             ' videoId= must be its own ?- or &-separated item; if it is absent, ID stays empty and the
             ' content request goes to the bare interface path.
-            For Each item As String In urlXmlHtml.Split(New Char() {"?"c, "&"c})
+            For Each item As String In finalUrl.Split(New Char() {"?"c, "&"c})
                 If item.StartsWith("videoId=") Then
                     ID = item.Substring(item.IndexOf("=") + 1).Trim
                     Exit For

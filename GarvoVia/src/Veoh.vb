@@ -6,18 +6,18 @@ Imports System.Xml
 Module Veoh
     Public Function getInfo(ByVal url As String) As VideoInfo
         Dim ResultInfo As New VideoInfo
-        Dim urlApi, retH, xmldoc, tmpUrl, permlinkId, Title, urlImage As String
+        Dim urlApi, html, xmlText, tmpUrl, permlinkId, Title, urlImage As String
         Dim NodeVideoList As XmlNode
 
         Try
 
-            retH = EasyHttp.Send(url)
+            html = EasyHttp.Send(url)
 
-            Title = Tools.getTitle(retH)
+            Title = Tools.getTitle(html)
 
-            urlImage = Tools.getUrl(Tools.regGet(retH, "meta[\s]+name=.*og:image.*content=.*http.*"))
+            urlImage = Tools.getUrl(Tools.regGet(html, "meta[\s]+name=.*og:image.*content=.*http.*"))
 
-            tmpUrl = Tools.getUrl(Tools.regGet(retH, "meta[\s]+name=.*og:video.*content=.*http.*"))
+            tmpUrl = Tools.getUrl(Tools.regGet(html, "meta[\s]+name=.*og:video.*content=.*http.*"))
             ' The ID is the permalinkId= value in the og:video address; without it, an empty
             ' result with no error text is returned.
             permlinkId = Tools.regGet(tmpUrl, "permalinkId=\w+").Replace("permalinkId=", "").Trim
@@ -25,13 +25,13 @@ Module Veoh
             If permlinkId = "" Then Return ResultInfo
             urlApi = String.Format("http://www.veoh.com/api/findByPermalink?permalink={0}", permlinkId)
 
-            xmldoc = EasyHttp.Send(urlApi)
-            If xmldoc = "" Then
+            xmlText = EasyHttp.Send(urlApi)
+            If xmlText = "" Then
                 ResultInfo.errInfo = Func.ErrorMsg
                 Return ResultInfo
             End If
-            If xmldoc.StartsWith("Exception") Then
-                ResultInfo.errInfo = xmldoc
+            If xmlText.StartsWith("Exception") Then
+                ResultInfo.errInfo = xmlText
                 Return ResultInfo
             End If
 
@@ -39,7 +39,7 @@ Module Veoh
             ' With XmlResolver set to Nothing, the parser resolves no external DTDs or entities
             ' named in the response.
             newxml.XmlResolver = Nothing
-            newxml.Load(Tools.GetStream(xmldoc))
+            newxml.Load(Tools.GetStream(xmlText))
 
             NodeVideoList = newxml.SelectSingleNode("/rsp/videoList")
 

@@ -40,7 +40,7 @@ Public Class YouTube
             Dim hQuery As Hashtable = Nothing
 
 
-            Dim hTableVideoUrls As New Hashtable
+            Dim videoInfoFields As New Hashtable
 
 
             Dim signatures As ytSignature() = Nothing
@@ -59,22 +59,22 @@ Public Class YouTube
                 Return vInfo
             End If
 
-            hTableVideoUrls = compat_parse_qs(result)
+            videoInfoFields = compat_parse_qs(result)
 
-            If hTableVideoUrls.ContainsKey("title") Then
+            If videoInfoFields.ContainsKey("title") Then
                 If VideoTitle = "" Then
-                    VideoTitle = Tools.RemoveInvalidChars(Tools.UrlDecode(hTableVideoUrls("title")))
+                    VideoTitle = Tools.RemoveInvalidChars(Tools.UrlDecode(videoInfoFields("title")))
                 End If
             End If
 
-            If hTableVideoUrls.ContainsKey("thumbnail_url") Then
+            If videoInfoFields.ContainsKey("thumbnail_url") Then
                 If VideoThumnail = "" Then
-                    VideoThumnail = Tools.UrlDecode(hTableVideoUrls("thumbnail_url"))
+                    VideoThumnail = Tools.UrlDecode(videoInfoFields("thumbnail_url"))
                 End If
             End If
 
-            If hTableVideoUrls.ContainsKey("url_encoded_fmt_stream_map") Then
-                Dim query_url_encoded_fmt_stream_map As String = hTableVideoUrls("url_encoded_fmt_stream_map").ToString
+            If videoInfoFields.ContainsKey("url_encoded_fmt_stream_map") Then
+                Dim query_url_encoded_fmt_stream_map As String = videoInfoFields("url_encoded_fmt_stream_map").ToString
                 If Not query_url_encoded_fmt_stream_map.Contains(",") Then
                     query_url_encoded_fmt_stream_map = Tools.UrlDecode(query_url_encoded_fmt_stream_map)
                 End If
@@ -82,8 +82,8 @@ Public Class YouTube
 
                 hQuery = New Hashtable
 
-                For Each q_u_e_f_s_m As String In query_url_encoded_fmt_stream_maps
-                    Dim NewHash As Hashtable = compat_parse_qs(q_u_e_f_s_m)
+                For Each streamEntry As String In query_url_encoded_fmt_stream_maps
+                    Dim NewHash As Hashtable = compat_parse_qs(streamEntry)
                     If NewHash.ContainsKey("itag") AndAlso NewHash.ContainsKey("url") Then
                         Dim itag As String = NewHash.Item("itag")
 
@@ -100,14 +100,14 @@ Public Class YouTube
                             sb_url.Append(String.Format("&signature={0}", NewHash.Item("sig")))
 
                         ElseIf NewHash.ContainsKey("s") Then
-                            Dim new_decryption_code As String = NewHash.Item("s")
+                            Dim encryptedSig As String = NewHash.Item("s")
 
-                            vInfo.addLogs(String.Format("signature length:{0} ({1}:{2}), itag={3}", new_decryption_code.Length, new_decryption_code.Split("."c)(0).Length, (new_decryption_code & ".").Split("."c)(1).Length, itag))
+                            vInfo.addLogs(String.Format("signature length:{0} ({1}:{2}), itag={3}", encryptedSig.Length, encryptedSig.Split("."c)(0).Length, (encryptedSig & ".").Split("."c)(1).Length, itag))
 
-                            Dim newDecryption As String = decrypt_signature(new_decryption_code)
+                            Dim decryptedSig As String = decrypt_signature(encryptedSig)
 
 
-                            sb_url.Append(String.Format("&signature={0}", newDecryption))
+                            sb_url.Append(String.Format("&signature={0}", decryptedSig))
 
                             Try
 
@@ -121,8 +121,8 @@ Public Class YouTube
                                 signatures(idx) = New ytSignature
                                 With signatures(idx)
                                     .itag = itag
-                                    .sigDecryptedByLocal = newDecryption
-                                    .sigEncrypted = new_decryption_code
+                                    .sigDecryptedByLocal = decryptedSig
+                                    .sigEncrypted = encryptedSig
                                 End With
 
                             Catch ex As Exception
@@ -150,8 +150,8 @@ Public Class YouTube
 
 
             Else
-                If hTableVideoUrls.ContainsKey("reason") Then
-                    Dim reason As String = Tools.UrlDecode(hTableVideoUrls.Item("reason"))
+                If videoInfoFields.ContainsKey("reason") Then
+                    Dim reason As String = Tools.UrlDecode(videoInfoFields.Item("reason"))
                     VideoTitle = Tools.RemoveInvalidChars(reason)
                     vInfo.errInfo = reason
                 End If
@@ -211,10 +211,10 @@ Public Class YouTube
                                 Dim hEncryptedDecrypted As New Hashtable
 
                                 For Each item As XmlNode In items
-                                    Dim qt As String = item.Attributes("encrypted").Value.Trim
-                                    Dim orig As String = item.Attributes("decrypted").Value.Trim
-                                    If Not hEncryptedDecrypted.ContainsKey(qt) Then
-                                        hEncryptedDecrypted.Add(qt, orig)
+                                    Dim encrypted As String = item.Attributes("encrypted").Value.Trim
+                                    Dim decrypted As String = item.Attributes("decrypted").Value.Trim
+                                    If Not hEncryptedDecrypted.ContainsKey(encrypted) Then
+                                        hEncryptedDecrypted.Add(encrypted, decrypted)
                                     End If
                                 Next
 
@@ -406,13 +406,13 @@ Public Class YouTube
     Public Shared Function decrypt_signature(ByVal content As String) As String
 
         Dim chars() As Char = content.ToCharArray
-        Dim cache_length As Integer = content.Length
+        Dim sigLength As Integer = content.Length
 
-        Dim e As New System.Text.StringBuilder
+        Dim sb As New System.Text.StringBuilder
 
 
         Dim f() As String = Nothing
-        Select Case cache_length
+        Select Case sigLength
             Case 79
                 f = {"54", "77:54", "39", "53:39", "78", "38:34", "0", "33:29", "34", "28:9", "29", "8:0", "9"}
             Case 81
@@ -459,13 +459,13 @@ Public Class YouTube
                     If idx2 = "" Then
                         idx2 = chars.Length
                     End If
-                    e.Append(Tools.get_sequence(chars, idx1, idx2))
+                    sb.Append(Tools.get_sequence(chars, idx1, idx2))
                 Else
-                    e.Append(chars(Integer.Parse(part)))
+                    sb.Append(chars(Integer.Parse(part)))
                 End If
             Next
 
-            Return e.ToString
+            Return sb.ToString
 
 
         Else

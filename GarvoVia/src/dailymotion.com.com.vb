@@ -16,29 +16,28 @@ Class Dailymotion
 
             'image url
             Dim urlImage As [String] = ""
-            Dim ArrUrlImage As ArrayList = Nothing
+            Dim qualityLinks As ArrayList = Nothing
 
 
             '"stream_h264_sd_url":"http://www.dailymotion.com/sec(37074c9e77464b2b81118ea19f26f2db)/video/x14c8mx_the-accentures-outsiders-for-asp-as-please-dont-drive_music",
 
-            Dim ldURL As [String] = Tools.regGet(result, "(ld|sd|hq|hd720|hd1080)URL")
+            Dim qualityKey As [String] = Tools.regGet(result, "(ld|sd|hq|hd720|hd1080)URL")
 
 
             ' The flashvars block is only searched when the page names a quality URL key.
-            ' Otherwise ArrUrlImage stays Nothing and the embed page fallback below runs. Despite
-            ' its name, ArrUrlImage holds quality/link pairs, not image links.
-            If ldURL <> "" Then
+            ' Otherwise qualityLinks stays Nothing and the embed page fallback below runs.
+            If qualityKey <> "" Then
                 ' The block is URL-decoded first because the quoted keys and links inside it are
                 ' percent-encoded.
                 Dim flashvars As [String] = Tools.UrlDecode(Tools.regGet(result, "flashvars\s+=[\s\S]+?\}"))
 
-                ArrUrlImage = Tools.regGetAll(flashvars, """(ld|sd|hq|hd720|hd1080)URL"":""http.*?""")
+                qualityLinks = Tools.regGetAll(flashvars, """(ld|sd|hq|hd720|hd1080)URL"":""http.*?""")
 
             End If
 
 
             ''http://www.dailymotion.com/video/x89s0e_pink-durag-i-keep-it-pimpin_music
-            If ArrUrlImage Is Nothing OrElse ArrUrlImage.Count = 0 Then
+            If qualityLinks Is Nothing OrElse qualityLinks.Count = 0 Then
                 Dim vId As [String] = ""
                 ' A "#video=" fragment takes priority over the path.
                 If url.Contains("#video=") Then
@@ -95,23 +94,23 @@ Class Dailymotion
 
             Dim videoObj = New VideoInfo.Dailymotion()
 
-            If ArrUrlImage Is Nothing OrElse ArrUrlImage.Count = 0 Then
+            If qualityLinks Is Nothing OrElse qualityLinks.Count = 0 Then
                 ' This is the embed page format, with keys such as "stream_h264_sd_url".
-                ArrUrlImage = Tools.regGetAll(result, """stream_[\w]+_url"":"".*?""")
+                qualityLinks = Tools.regGetAll(result, """stream_[\w]+_url"":"".*?""")
             End If
 
-            For Each _s As [String] In ArrUrlImage
+            For Each _s As [String] In qualityLinks
                 videoInfo.addLogs(_s)
                 Dim str As [String] = _s
                 str = str.Replace(""":""", "#").Replace("""", "").Replace("\", "").Trim()
                 videoInfo.addLogs(" #" & str)
 
                 If str.Contains("#") Then
-                    Dim ww As [String]() = str.Split(New Char() {"#"c})
+                    Dim parts As [String]() = str.Split(New Char() {"#"c})
 
                     ' A key with no quality token gives "", which is stored as sd below.
-                    Dim key As [String] = Tools.regGet(ww(0), "(ld|sd|hq|hd720|hd1080|hd)")
-                    Dim vUrl As [String] = ww(1)
+                    Dim key As [String] = Tools.regGet(parts(0), "(ld|sd|hq|hd720|hd1080|hd)")
+                    Dim vUrl As [String] = parts(1)
 
                     If vUrl <> "" Then
                         Try

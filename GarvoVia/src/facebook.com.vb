@@ -26,14 +26,14 @@ Class FaceBook
 
             Dim videoUrl As String = ""
 
-            Dim urlVideo As String = Tools.UrlDecode(Tools.regGet(str1, "\[\[""params"".*?\]").Replace("\u0025", "%"))
+            Dim paramsJson As String = Tools.UrlDecode(Tools.regGet(str1, "\[\[""params"".*?\]").Replace("\u0025", "%"))
 
-            If urlVideo <> "" Then
+            If paramsJson <> "" Then
 
                 If GarvoVia.ShowImage Then
                     ' Thumbnail errors are swallowed so that the video link can still be returned.
                     Try
-                        Dim ImageUrl As String = Tools.getUrl(Tools.regGet(urlVideo, """thumbnail_src"":""http.*?""").Replace("\", ""))
+                        Dim ImageUrl As String = Tools.getUrl(Tools.regGet(paramsJson, """thumbnail_src"":""http.*?""").Replace("\", ""))
 
                         If ImageUrl <> "" Then
                             vInfo.urlImage = ImageUrl
@@ -43,7 +43,7 @@ Class FaceBook
                     End Try
                 End If
 
-                Dim arrList As ArrayList = Tools.regGetAll(urlVideo, """(sd_src|hd_src)"":""http.*?""")
+                Dim arrList As ArrayList = Tools.regGetAll(paramsJson, """(sd_src|hd_src)"":""http.*?""")
                 If arrList IsNot Nothing AndAlso arrList.Count > 0 Then
                     For Each match As String In arrList
                         match = match.Replace("""", "").Replace("\", "").Trim

@@ -3,7 +3,7 @@ Module photobucket
         Dim vInfo As New VideoInfo
         Dim html As String
         Dim title As String
-        Dim Image As String
+        Dim imageUrl As String
         Dim Flv As String
         Try
             html = EasyHttp.Send(url, "", EasyHttp.HTTPMethod.GET, "", Nothing, "")
@@ -23,10 +23,10 @@ Module photobucket
                 If ShowImage Then
                     ' The pattern is greedy, so it spans from the first "http" to the last "jpg"
                     ' on that line.
-                    Image = Tools.regGet(html, "http.*jpg")
-                    If Image <> "" Then
-                        vInfo.urlImage = Image
-                        vInfo.Image = Tools.GetImage(Image)
+                    imageUrl = Tools.regGet(html, "http.*jpg")
+                    If imageUrl <> "" Then
+                        vInfo.urlImage = imageUrl
+                        vInfo.Image = Tools.GetImage(imageUrl)
                     End If
                 End If
                 title = Tools.getTitle(html)

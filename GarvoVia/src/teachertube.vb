@@ -16,14 +16,12 @@ Module TeacherTube
                     Title = Tools.RemoveInvalidChars(item.Substring(item.IndexOf("=") + 1))
                 End If
 
-                Dim tmp As String
                 If item.Contains("=") Then
                     ' Any purely numeric part of any key=value item becomes the ID, and the last
                     ' one seen wins, e.g. video_id=195254 gives 195254.
-                    For Each _var As String In (item.Split("="c))
-                        tmp = _var
-                        If IsNumeric(tmp) Then
-                            videoID = tmp
+                    For Each part As String In (item.Split("="c))
+                        If IsNumeric(part) Then
+                            videoID = part
                         End If
                     Next
                 End If

@@ -1,19 +1,19 @@
 Public Class v_ifeng_com
     Public Shared Function getInfo(ByVal url As String) As VideoInfo
         Dim RInfo As New VideoInfo
-        Dim html, videoID, Title, ImgUrl, VideoUrl, varUrl, DirID1, DirID2 As String
+        Dim html, xmlUrl, Title, ImgUrl, VideoUrl, slug, DirID1, DirID2 As String
         Try
             ' The slug is the file name before .shtml. Without one, an empty result with no error
             ' text is returned.
-            varUrl = Tools.regGet(url, "[\w\-]+.shtml").Replace(".shtml", "").Trim
+            slug = Tools.regGet(url, "[\w\-]+.shtml").Replace(".shtml", "").Trim
 
-            If varUrl <> "" Then
+            If slug <> "" Then
                 ' The folders come from the slug's last two characters, e.g. abc123 gives 2 and
                 ' 23. A one-character slug throws and ends in the Catch.
-                DirID1 = varUrl.Substring(varUrl.Length - 2, 1)
-                DirID2 = varUrl.Substring(varUrl.Length - 2, 2)
-                videoID = String.Format("http://v.ifeng.com/video_info_new/{0}/{1}/{2}.xml", DirID1, DirID2, varUrl)
-                html = EasyHttp.Send(videoID)
+                DirID1 = slug.Substring(slug.Length - 2, 1)
+                DirID2 = slug.Substring(slug.Length - 2, 2)
+                xmlUrl = String.Format("http://v.ifeng.com/video_info_new/{0}/{1}/{2}.xml", DirID1, DirID2, slug)
+                html = EasyHttp.Send(xmlUrl)
 
                 Title = Tools.RemoveInvalidChars(Tools.copyBetween(html, "Name=""", """"))
 
