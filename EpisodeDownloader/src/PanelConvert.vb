@@ -22,7 +22,7 @@ Public Class PanelConvert
     ''' <summary>
     ''' Stops the finish summary from appearing twice in one run.
     ''' </summary>
-    Private AleardyShowedFinishedPrompt As Boolean = False
+    Private AlreadyShowedFinishedPrompt As Boolean = False
     ''' <summary>
     ''' Set by DoStopConvert, reset at each start, and read by DoConvert between items.
     ''' </summary>
@@ -679,7 +679,7 @@ Public Class PanelConvert
         ' changes only the text box.
         Config.ConvertPath = CheckFolderPath(txtOutput.Content.Trim)
         isConverting = True
-        AleardyShowedFinishedPrompt = False
+        AlreadyShowedFinishedPrompt = False
 
         btnConvert.Title = Lang.btnStop
         cbMergeToOneFile.Enabled = False
@@ -721,7 +721,7 @@ Public Class PanelConvert
 
             ' The summary needs all three: not shown yet in this run, not stopped by the user, and
             ' Config.ConvertFinishedPrompt on. Only the success count is passed on.
-            If Not AleardyShowedFinishedPrompt Then
+            If Not AlreadyShowedFinishedPrompt Then
                 With PanelConvertItems
                     If Not GlobalConvertStop Then
                         If Config.ConvertFinishedPrompt Then
@@ -798,7 +798,7 @@ Public Class PanelConvert
 
                 ' This is set after the status reset, so a later stop in the same run cannot show
                 ' the summary a second time.
-                AleardyShowedFinishedPrompt = True
+                AlreadyShowedFinishedPrompt = True
 
             End With
         Catch ex As Exception
@@ -904,7 +904,7 @@ Public Class PanelConvert
             Change_Button_Status_When_Stop_Convert()
             ' This is set after the status reset, so the worker's own later call to
             ' Change_Button_Status_When_Stop_Convert shows no summary for a stopped run.
-            AleardyShowedFinishedPrompt = True
+            AlreadyShowedFinishedPrompt = True
 
         Catch ex As Exception
             log(ex.ToString, True)
@@ -1126,8 +1126,7 @@ Public Class PanelConvert
 
     Private Sub FileInformationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileInformationToolStripMenuItem.Click
         If Not currentSelectedItem Is Nothing Then
-            Dim FullName As String = currentSelectedItem.InputFullName
-            ShowFileInformation(FullName)
+            ShowFileInformation(currentSelectedItem.InputFullName)
         End If
     End Sub
 

@@ -190,7 +190,7 @@ Public Class PanelDownload
     ' Save Download Task State
     Public Sub SaveDownloadTask()
         Try
-            Dim can_del As Boolean
+            Dim is_complete As Boolean
             Try
                 For Each item As ctl_download_item In Panel_Download.Controls
                     If item.Status = DownloadStatus.Requesting Or item.Status = DownloadStatus.Downloading Then
@@ -229,12 +229,12 @@ Public Class PanelDownload
                             ' relies on that file still existing, and the image folder is emptied
                             ' at the start of every save.
                             img_url = Path.Combine(Config.dirCacheDownloadImage, url)
-                            can_del = False
+                            is_complete = False
                             ' Only items in Complete status are saved with complete=True. Every
                             ' other item is marked Requesting here, and LoadDownloadTask brings it
                             ' back as Paused.
                             If .Status = DownloadStatus.Complete Then
-                                can_del = True
+                                is_complete = True
                             Else
                                 .Status = DownloadStatus.Requesting
                             End If
@@ -244,7 +244,7 @@ Public Class PanelDownload
                             ' The attribute names cross over. "image" holds the cached image file
                             ' path and "img_url" holds the item's ImageUrl. LoadDownloadTask reads
                             ' them back the same crossed way, so both sides must change together.
-                            Dim item_child = String.Format("<item full=""{0}"" size=""{1}"" type=""{2}"" url=""{3}"" image=""{4}"" title=""{5}"" img_url=""{6}"" complete=""{7}""/>", full, total_size, download_type, url, img_url, title, img, can_del) + vbCrLf
+                            Dim item_child = String.Format("<item full=""{0}"" size=""{1}"" type=""{2}"" url=""{3}"" image=""{4}"" title=""{5}"" img_url=""{6}"" complete=""{7}""/>", full, total_size, download_type, url, img_url, title, img, is_complete) + vbCrLf
                             sb.Append(vbTab + item_child)
                         End If
                     End With
@@ -381,8 +381,8 @@ Public Class PanelDownload
                 cbCheckAll.Enabled = True
                 CheckAllToolStripMenuItem.Enabled = True
 
-                Dim has_downloading As Boolean = False
-                Dim has_requested As Boolean = False
+                Dim has_complete As Boolean = False
+                Dim has_running As Boolean = False
                 Dim has_stop As Boolean = False
                 Dim i As Integer = 0
                 Dim target As ctl_download_item = Nothing
@@ -390,17 +390,17 @@ Public Class PanelDownload
                     If item.Selected Then
                         With item
                             Select Case .Status
-                                ' Complete sets has_downloading, Waitting and Downloading set
-                                ' has_requested, and Paused, Error and Requesting set has_stop.
+                                ' Complete sets has_complete, Waitting and Downloading set
+                                ' has_running, and Paused, Error and Requesting set has_stop.
                                 ' The flags add up, so a mixed selection enables the union of
                                 ' their buttons.
                                 Case DownloadStatus.Complete
-                                    If Not has_downloading Then
-                                        has_downloading = True
+                                    If Not has_complete Then
+                                        has_complete = True
                                     End If
                                 Case DownloadStatus.Waitting, DownloadStatus.Downloading
-                                    If Not has_requested Then
-                                        has_requested = True
+                                    If Not has_running Then
+                                        has_running = True
                                     End If
                                 Case DownloadStatus.Paused, DownloadStatus.Error, DownloadStatus.Requesting
                                     If Not has_stop Then
@@ -420,7 +420,7 @@ Public Class PanelDownload
                 If i > 0 Then
                     RemoveToolStripMenuItem.Enabled = True
                     OpenFolderToolStripMenuItem.Enabled = True
-                    If has_downloading Then
+                    If has_complete Then
                         btnRemove.IsEnabled = True
                         btnPlay.IsEnabled = True
                         btnConvert.IsEnabled = True
@@ -430,7 +430,7 @@ Public Class PanelDownload
                             btnPlay.IsEnabled = True
                         End If
                     End If
-                    If has_requested Then
+                    If has_running Then
                         btnPause.IsEnabled = True
                         btnRemove.IsEnabled = True
                         If i = 1 Then
@@ -782,7 +782,7 @@ Public Class PanelDownload
     ' Show or Hide Vertical Scroll
     Public Sub ShowOrHideVerticalScroll()
         Try
-            Dim num_w, num_h, num_y As Integer
+            Dim rows, per_row, content_height As Integer
             With Panel_Download
                 ' The panel's own scroll bar is kept hidden, and UC_Scrollbar1 is shown in its
                 ' place.
@@ -790,17 +790,16 @@ Public Class PanelDownload
                 .VerticalScroll.Visible = False
                 If .Controls.Count > 0 Then
                     Dim item = .Controls(0)
-                    ' This assumes every item has the size and margins of the first one. num_h is
-                    ' items per row, num_w is rows, and num_y is the content height. Example:
+                    ' This assumes every item has the size and margins of the first one. Example:
                     ' width 705 and slot 350 give 2 per row; 7 items give 4 rows; a row of 106
                     ' gives 424, which is under 469, so the bar is hidden.
-                    num_h = Math.Truncate(.Width / (item.Width + item.Margin.Left + item.Margin.Right))
-                    num_w = Math.Ceiling(.Controls.Count / num_h)
-                    num_y = (item.Height + item.Margin.Top + item.Margin.Bottom) * num_w
-                    If num_y > .Height Then
+                    per_row = Math.Truncate(.Width / (item.Width + item.Margin.Left + item.Margin.Right))
+                    rows = Math.Ceiling(.Controls.Count / per_row)
+                    content_height = (item.Height + item.Margin.Top + item.Margin.Bottom) * rows
+                    If content_height > .Height Then
                         UC_Scrollbar1.Visible = True
                         ' The range is the height hidden below the visible area.
-                        UC_Scrollbar1.Maximum = num_y - .Height
+                        UC_Scrollbar1.Maximum = content_height - .Height
                         .AutoScroll = True
                     Else
                         UC_Scrollbar1.Visible = False
@@ -835,15 +834,15 @@ Public Class PanelDownload
     ' Resize Panel Width And Show Vertical Scroll When Resize End
     Public Sub ResizeEnd()
         Try
-            Dim num_h As Integer
+            Dim per_row As Integer
             With Panel_Download
                 If .Controls.Count > 3 Then
                     Dim item = .Controls(0)
-                    num_h = Math.Truncate(.Width / (item.Width + item.Margin.Left + item.Margin.Right))
+                    per_row = Math.Truncate(.Width / (item.Width + item.Margin.Left + item.Margin.Right))
                     ' Width for all whole columns plus 20. For example, width 705 and slot 350
                     ' give 2 columns and 720, so the panel grows by 15. The width only ever grows
                     ' here.
-                    Dim new_width = (item.Width + item.Margin.Left + item.Margin.Right) * num_h + 20
+                    Dim new_width = (item.Width + item.Margin.Left + item.Margin.Right) * per_row + 20
                     If new_width >= .Width Then
                         .Width += new_width - .Width
                     End If

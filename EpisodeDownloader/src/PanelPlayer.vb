@@ -1,8 +1,7 @@
 Public Class PanelPlayer
     Sub LoadVideo(ByVal fileName As String)
         ' The title shows the name without its folder.
-        Dim sName As String = IO.Path.GetFileName(fileName)
-        lblTitle.Text = sName
+        lblTitle.Text = IO.Path.GetFileName(fileName)
         MyPlayer1.LoadVideo(fileName)
         With Me
             ' Read only after the player has loaded the file.

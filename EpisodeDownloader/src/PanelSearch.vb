@@ -142,7 +142,7 @@ Partial Class PanelSearch
                                     ' The tile keeps this type, and btnGetMore_Click copies it
                                     ' back into current_search_type. It must stay the value that
                                     ' _StartSearch treats as a video search.
-                                    results(index).SearchType = 1
+                                    results(index).SearchType = SearchType.Video
                                     results(index).Duration = .Duration
                                     results(index).YouTubeEntry = m
                                     AddHandler results(index).MyMouseEnter, AddressOf SearchItemMouseEntered
@@ -183,7 +183,7 @@ Partial Class PanelSearch
                             Dim _NextPage As Integer = Math.Ceiling(_PanelSearchResult.Controls.Count / Me.items_count_per_page)
                             Dim btnGetMore As New ctl_get_more
                             With btnGetMore
-                                .SearchType = 1
+                                .SearchType = SearchType.Video
                                 .NextPage = _NextPage
 
 
@@ -196,7 +196,7 @@ Partial Class PanelSearch
                         ShowOrHideVerticalScroll()
                         SearchResult = Nothing
 
-                        current_search_type = 1
+                        current_search_type = SearchType.Video
                         btnDownloadAllVideos.isEnabled = True
 
                         ' Images are fetched on a separate thread so the panel is usable while
@@ -260,7 +260,7 @@ Partial Class PanelSearch
                                 If results(index) Is Nothing Then
                                     results(index) = New ctl_search_item("episode", _title, .ImageUrl, episodes_count)
                                 End If
-                                results(index).SearchType = 0
+                                results(index).SearchType = SearchType.Episode
                                 results(index).ShowInfo = DirectCast(m.Value, Shows.Show)
                                 AddHandler results(index).MyMouseEnter, AddressOf SearchItemMouseEntered
                                 AddHandler results(index).SelectedChanged, AddressOf SearchItemSelectedChanged
@@ -302,7 +302,7 @@ Partial Class PanelSearch
                             With btnGetMore
                                 ' This must stay the value that _StartSearch treats as an episode
                                 ' search, so paging resumes the same kind of search.
-                                .SearchType = 0
+                                .SearchType = SearchType.Episode
                                 .NextPage = _NextPage
 
                                 AddHandler .MyClick, AddressOf btnGetMore_Click
@@ -354,7 +354,6 @@ Partial Class PanelSearch
         IsExistKeyInSortedList = False
         For Each _item As DictionaryEntry In list
             Dim _key As String = _item.Key
-            Dim _value As String = _item.Value
             If _key = key Then
                 Return True
             End If
@@ -403,13 +402,13 @@ Partial Class PanelSearch
                     Next
                 End If
 
-                Dim _sharp_count As Integer = 0
+                Dim _letter_count As Integer = 0
                 For Each m As DictionaryEntry In _ListAlphabet
-                    _sharp_count = _sharp_count + m.Value
+                    _letter_count = _letter_count + m.Value
                 Next
                 ' "#" counts the shows whose title does not start with A to Z. For example, 120
                 ' shows with 100 starting with a letter gives "#" a count of 20.
-                _ListAlphabet.Add("#", Shows.ShowInfos.Length - _sharp_count)
+                _ListAlphabet.Add("#", Shows.ShowInfos.Length - _letter_count)
 
 
                 With Me.cmbEpisodeAZ
@@ -615,12 +614,11 @@ Partial Class PanelSearch
                             For Each _show_info As Shows.Show In Shows.ShowInfos
                                 ' Any title whose first character IsLetter rejects is grouped
                                 ' under "#", so that it matches the "#" entry of the letter combo.
-                                Dim _title As String = _show_info.Title.Substring(0, 1).ToLower()
-                                If IsLetter(_title) = False Then
-                                    _title = "#"
+                                Dim _initial As String = _show_info.Title.Substring(0, 1).ToLower()
+                                If IsLetter(_initial) = False Then
+                                    _initial = "#"
                                 End If
-                                Dim k As String = _show_info.Title.ToLower().Trim()
-                                If _title = _key Then
+                                If _initial = _key Then
                                     ' Every match is counted, but only matches at or after
                                     ' search_start are collected. total_count therefore ends up as
                                     ' the full number of matches, which decides whether a Get More
@@ -637,7 +635,6 @@ Partial Class PanelSearch
                             Next
                         Case "by_category"
                             For Each _show_info As Shows.Show In Shows.ShowInfos
-                                Dim k As String = _show_info.Title.ToLower().Trim()
                                 Dim c As String = _show_info.Category
 
                                 If c = SearchKey Then
@@ -772,13 +769,13 @@ Partial Class PanelSearch
                 Dim col As Integer = Math.Truncate(.Width / (c.Width + c.Margin.Left + c.Margin.Right))
                 Dim per_line_width As Integer = (c.Width + c.Margin.Left + c.Margin.Right) * col + 20
                 Dim rows As Integer = Math.Ceiling(.Controls.Count / col)
-                Dim per_line_height As Integer = (c.Height + c.Margin.Top + c.Margin.Bottom) * rows
+                Dim content_height As Integer = (c.Height + c.Margin.Top + c.Margin.Bottom) * rows
 
-                If per_line_height > .Height Then
+                If content_height > .Height Then
                     UC_Scrollbar1.Visible = True
                     ' For example, 13 rows of 156 px give 2028. With a 469 px panel, Maximum is
                     ' 1559, the distance the content can scroll.
-                    UC_Scrollbar1.Maximum = per_line_height - .Height
+                    UC_Scrollbar1.Maximum = content_height - .Height
                     ' The native scrollbar stays hidden and UC_Scrollbar1 takes its place.
                     ' AutoScroll is turned on so VerticalScroll.Value can still be set.
                     .VerticalScroll.Visible = False

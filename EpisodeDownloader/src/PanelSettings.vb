@@ -379,10 +379,8 @@ Public Class PanelSettings
         ' Change language marks
         For Each entry As DictionaryEntry In Lang.Languages
             Dim entryLang As String = entry.Key
-            Dim flag As Image
             If entryLang = langName Then
-                flag = entry.Value
-                picFlag.Image = flag
+                picFlag.Image = entry.Value
             End If
         Next
 

@@ -47,7 +47,6 @@ Public Class PanelTV
 
         ''Create controls and show them to the panel.
         For i As Integer = 0 To TV.Streams.Length - 1
-            Dim Stream As LiveTVInfo = TV.Streams(i)
             Dim Item As New ctl_tv_item(TV.Streams(i))
             ' Items stay hidden until the language filter below shows the matching ones.
             Item.Visible = False
@@ -57,7 +56,6 @@ Public Class PanelTV
 
             ReDim Preserve Items(i)
             Items(i) = Item
-            Stream = Nothing
         Next
 
         ''Set line count for NavDownload
@@ -173,10 +171,10 @@ Public Class PanelTV
                 ' Number of items per line. For example, a 705-pixel panel with 220-pixel items
                 ' and 3-pixel side margins fits Truncate(705 / 226) = 3, so 10 visible items need
                 ' Ceiling(10 / 3) = 4 lines.
-                Dim iRowCount As Integer = Math.Truncate(.Width / (ctl_first.Width + ctl_first.Margin.Left + ctl_first.Margin.Right))
-                Dim iColCount As Integer = Math.Ceiling(count / iRowCount)
+                Dim itemsPerRow As Integer = Math.Truncate(.Width / (ctl_first.Width + ctl_first.Margin.Left + ctl_first.Margin.Right))
+                Dim rowCount As Integer = Math.Ceiling(count / itemsPerRow)
 
-                Dim height As Integer = (ctl_first.Height + ctl_first.Margin.Top + ctl_first.Margin.Bottom) * iColCount
+                Dim height As Integer = (ctl_first.Height + ctl_first.Margin.Top + ctl_first.Margin.Bottom) * rowCount
 
                 If height >= .Height Then
                     UC_Scrollbar1.Visible = True

@@ -123,7 +123,6 @@ Partial Public Class Shows
 
             For i As Integer = 0 To showList.Count - 1
                 ReDim Preserve ShowInfos(i)
-                ShowInfos(i) = New Show
                 ShowInfos(i) = showList.GetByIndex(i)
             Next
 

@@ -43,7 +43,6 @@ Public Class TV
         ' entry.
         For Each de As DictionaryEntry In Languages
             Dim k As String = de.Key
-            Dim v As String = de.Value
 
             If k = lang Then
                 Languages.Item(k) += 1

@@ -24,7 +24,7 @@ Public Class UC_DownloadButton
     ''' Unaltered image kept for re-enabling, since picStatus holds the greyed copy while disabled;
     ''' it starts as Nothing, not the designer icon.
     ''' </summary>
-    Private _imageNorma As Image = Nothing
+    Private _imageNormal As Image = Nothing
 
     Public Property Image() As Image
         Get
@@ -33,7 +33,7 @@ Public Class UC_DownloadButton
         End Get
         Set(ByVal value As Image)
             ' Assigning while disabled shows the image ungreyed until IsEnabled is set again.
-            _imageNorma = value
+            _imageNormal = value
             picStatus.Image = value
         End Set
     End Property
@@ -48,14 +48,14 @@ Public Class UC_DownloadButton
             _isenable = value
 
             ' If Image was never set, take the designer icon shown now as the unaltered image.
-            If _imageNorma Is Nothing Then _imageNorma = picStatus.Image
+            If _imageNormal Is Nothing Then _imageNormal = picStatus.Image
             If _isenable Then
                 lblText.ForeColor = Color.FromArgb(144, 144, 144)
-                picStatus.Image = _imageNorma
+                picStatus.Image = _imageNormal
             Else
                 lblText.ForeColor = Color.FromArgb(88, 88, 88)
                 ' GetGrayImage is called anew on every disable, always from the stored image.
-                picStatus.Image = GetGrayImage(_imageNorma)
+                picStatus.Image = GetGrayImage(_imageNormal)
             End If
         End Set
     End Property

@@ -18,8 +18,7 @@ Public Class UC_PageNav
                     ' count keeps the value as given.
                     If value <= SearchCountPerPage Then
                         For Each pn As LinkLabel In .Controls
-                            Dim newfont As Font = regularFont
-                            pn.Font = newfont
+                            pn.Font = regularFont
                             pn.Enabled = False
                         Next
                         Exit Property
@@ -50,13 +49,11 @@ Public Class UC_PageNav
                     ' The string is compared with the number. A page outside 1 to 10 matches no
                     ' link and leaves fonts unchanged.
                     If pn.Text = _page Then
-                        Dim newfont As Font = boldFont
-                        pn.Font = newfont
+                        pn.Font = boldFont
                         With FlowLayoutPanel1
                             For Each p As Control In .Controls
                                 If Not p.Equals(pn) Then
-                                    Dim newfont2 As Font = regularFont
-                                    CType(p, LinkLabel).Font = newfont2
+                                    CType(p, LinkLabel).Font = regularFont
                                 End If
                             Next
                         End With
@@ -109,13 +106,11 @@ Public Class UC_PageNav
     Private Sub myPageClick(ByVal sender As Object, ByVal e As EventArgs)
         Try
             Dim ll As LinkLabel = sender
-            Dim newfont As Font = boldFont
-            ll.Font = newfont
+            ll.Font = boldFont
             With FlowLayoutPanel1
                 For Each pn As Control In .Controls
                     If Not pn.Equals(ll) Then
-                        Dim newfont2 As Font = regularFont
-                        CType(pn, LinkLabel).Font = newfont2
+                        CType(pn, LinkLabel).Font = regularFont
                     End If
                 Next
             End With

@@ -146,11 +146,11 @@ Public Class UC_ResizeControl
         End If
     End Sub
 
-    Private Sub HideSquare(ByVal ShowSquare As Panel)
+    Private Sub HideSquare(ByVal keepVisible As Panel)
         ' During a drag only the grabbed handle stays visible; ShowSquare brings the rest back on
         ' mouse up.
         For Each obj As Panel In Me.Controls
-            If Not obj.Equals(ShowSquare) Then
+            If Not obj.Equals(keepVisible) Then
 				obj.Visible=false
             End If
         Next

@@ -19,9 +19,9 @@ Public Class UC_VideoPlayer
     Private _length As Long = 0, _played_length As Long = 0
 
     Private _sub As Zenvitor.SubtitleInfo = Nothing
-    Private _adu As Zenvitor.AudioInfo = Nothing
+    Private _audio As Zenvitor.AudioInfo = Nothing
 
-    Private _img As Zenvitor.EffectInfo = Nothing
+    Private _effect As Zenvitor.EffectInfo = Nothing
 
     Private _width As Integer = 0, _height As Integer = 0
     Private _sub_scal As Double = 5, _sub_pos As Double = 100, _sub_delay As Double = 0
@@ -127,19 +127,19 @@ Public Class UC_VideoPlayer
     End Property
     Public Property CurrentImage() As Zenvitor.EffectInfo
         Get
-            Return _img
+            Return _effect
         End Get
         Set(ByVal value As Zenvitor.EffectInfo)
-            _img = value
+            _effect = value
 
         End Set
     End Property
     Public Property CurrentAudio() As Zenvitor.AudioInfo
         Get
-            Return _adu
+            Return _audio
         End Get
         Set(ByVal value As Zenvitor.AudioInfo)
-            _adu = value
+            _audio = value
         End Set
     End Property
     Public Property CurrentSubtitle() As Zenvitor.SubtitleInfo
@@ -242,7 +242,7 @@ Public Class UC_VideoPlayer
             Return _sub_scal
         End Get
         Set(ByVal value As Double)
-            ' Ignored entirely while no player instance exists.
+            ' Ignored entirely while no player is running.
             If Not _mp.HasExited Then
                 _sub_scal += value
                 _mp.SubtitleSize(value)
@@ -314,7 +314,7 @@ Public Class UC_VideoPlayer
         Else
             ' A fresh start restarts the second counter from zero.
             _played_length = 0
-            _mp.CreatMplayerArguments(New MediaInfoWrapper.MediaInfo(_fileName), _img, _sub, _adu, Nothing, False, _volume)
+            _mp.CreatMplayerArguments(New MediaInfoWrapper.MediaInfo(_fileName), _effect, _sub, _audio, Nothing, False, _volume)
             _mp.Play()
             Timer1.Enabled = True
         End If

@@ -418,10 +418,10 @@ Public Class VideoDownload
             TotalDownloadedByte = StartPos
             Dim intSize As Long
             ' The VB array bound is the top index, so this buffer holds 4097 bytes.
-            Dim by(4096) As Byte
+            Dim buffer(4096) As Byte
             ' The first read happens before the status becomes Downloading, so a server that sends
             ' nothing leaves the item in Requesting.
-            intSize = download.Read(by, 0, by.Length)
+            intSize = download.Read(buffer, 0, buffer.Length)
             ShowStatus(DownloadStatus.Downloading)
             timer = New Threading.Timer(timerDelegate)
             ' Speed and percent refresh once a second on a thread-pool thread, reading the
@@ -445,7 +445,7 @@ Public Class VideoDownload
                 ' thread.
                 System.Windows.Forms.Application.DoEvents()
                 Try
-                    myfile.Write(by, 0, intSize)
+                    myfile.Write(buffer, 0, intSize)
                 Catch ex As Exception
                     ShowStatus(DownloadStatus.ErrorDownload)
                     ShowLog("Error: " & ex.Message)
@@ -455,7 +455,7 @@ Public Class VideoDownload
                 End Try
 
                 Try
-                    intSize = download.Read(by, 0, CInt(by.Length))
+                    intSize = download.Read(buffer, 0, buffer.Length)
                 Catch ex As Exception
                     ShowStatus(DownloadStatus.ErrorDownload)
                     ShowLog("Error: This may be caused by your network connection, please download it later.")

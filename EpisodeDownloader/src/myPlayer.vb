@@ -10,7 +10,7 @@ Public Class myPlayer
     ''' <summary>
     ''' Read from the media info in LoadVideo and passed to the full-screen form.
     ''' </summary>
-    Private W, H As Integer
+    Private _videoWidth, _videoHeight As Integer
 
 #Region " Properties "
     ''' <summary>
@@ -91,11 +91,11 @@ Public Class myPlayer
             Dim m As MetaData = mediaInfoReader.GetMediaInfo
             _duration = m.Duration
 
-            W = m.Width
-            H = m.Height
+            _videoWidth = m.Width
+            _videoHeight = m.Height
 
             ' For example, 1280 and 720 give "1280x720".
-            VideoResolution = W & "x" & H
+            VideoResolution = _videoWidth & "x" & _videoHeight
 
             VideoDuration = FormatTimeFromSecondsToHHMMSS(_duration)
 
@@ -106,8 +106,8 @@ Public Class myPlayer
             With UC_VideoPlayer1
                 ' Full screen is offered only when both dimensions are known. An audio-only file
                 ' or a failed read gives 0 and disables the button.
-                If W > 0 And H > 0 Then
-                    .ResizeVideoAspect(W, H)
+                If _videoWidth > 0 And _videoHeight > 0 Then
+                    .ResizeVideoAspect(_videoWidth, _videoHeight)
                     btnFull.Enabled = True
                 Else
                     btnFull.Enabled = False

@@ -57,10 +57,10 @@ Public Class myProgressBar
                 ' Two pixels are left for the one-pixel inset on each side, and scaling uses Max
                 ' only. With Width 120 and Max 100, each unit is 1.18 px, so a value of 50 gives a
                 ' 59 px bar.
-                Dim singleDevide As Double = (Me.Width - 2) / Max
-                Dim fore As Double = singleDevide * value
-                If fore <= Me.Width Then
-                    Me.PFore.Width = CInt(fore)
+                Dim pixelsPerUnit As Double = (Me.Width - 2) / Max
+                Dim barWidth As Double = pixelsPerUnit * value
+                If barWidth <= Me.Width Then
+                    Me.PFore.Width = CInt(barWidth)
                 Else
                     Me.PFore.Width = Me.Width - 1
                 End If

@@ -71,11 +71,11 @@ Public Class myProgressBarConvert
                 ' Scaling uses Max alone over the width less 2 pixels, without subtracting Min.
                 ' With width 331 and Max 100 each unit is 3.29 pixels, so 50 gives a width of
                 ' about 164.
-                Dim _w As Double = CDbl(Me.Width - 2) / CDbl(Max)
-                Dim _x As Double = _w * Value
+                Dim pixelsPerUnit As Double = (Me.Width - 2) / Max
+                Dim barWidth As Double = pixelsPerUnit * Value
 
-                If _x <= Me.Width Then
-                    PFore.Width = _x
+                If barWidth <= Me.Width Then
+                    PFore.Width = barWidth
                 Else
                     PFore.Width = Me.Width - 1
                 End If

@@ -68,7 +68,7 @@ Public Class myScrollbar
 
                 ' Min is not subtracted. With height 154 and thumb 55 the travel is 99 pixels, so
                 ' at Max 100 each unit is 0.99. Value 50 puts Top at 49.5, rounded to 50.
-                Dim perValue As Double = CDbl(Me.Height - ScrollBar.Height) / Max
+                Dim perValue As Double = (Me.Height - ScrollBar.Height) / Max
                 With ScrollBar
                     If _max = 0 Then
                         .Top = 0
@@ -100,7 +100,7 @@ Public Class myScrollbar
                         Y = Me.Height - .Height
                     End If
                     .Top = Y
-                    Dim perValue As Double = CDbl(Me.Height - ScrollBar.Height) / Max
+                    Dim perValue As Double = (Me.Height - ScrollBar.Height) / Max
                     ' This is the inverse of the setter mapping, rounded to nearest. Top 49 at 0.99
                     ' per unit gives 49.49, so the value becomes 49.
                     _value = Math.Round(.Top / perValue)
@@ -158,18 +158,18 @@ Public Class myScrollbar
         Try
             With Me
                 If e.Delta > 0 Then
-                    Dim _sub As Integer = .Value - 10
-                    If _sub <= 0 Then
+                    Dim newValue As Integer = .Value - 10
+                    If newValue <= 0 Then
                         .Value = 0
                     Else
-                        .Value = _sub
+                        .Value = newValue
                     End If
                 Else
-                    Dim _sub As Integer = .Value + 10
-                    If _sub >= .Max Then
+                    Dim newValue As Integer = .Value + 10
+                    If newValue >= .Max Then
                         .Value = .Max
                     Else
-                        .Value = _sub
+                        .Value = newValue
                     End If
                 End If
             End With

@@ -44,7 +44,7 @@ Public Class mySearchDuration
     ''' <summary>
     ''' Load replaces the designer's green background with the idle look.
     ''' </summary>
-    Private Sub mySource_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub mySearchDuration_Load(sender As Object, e As EventArgs) Handles Me.Load
         Me.BackColor = unknowColor
         btnList.Image = unkonwList
         With cmbSource

@@ -62,15 +62,15 @@ Public Class myTrackBar
 
                 ' Minus the two one-pixel borders. Example: width 93, Max 100 gives 0.91 px per
                 ' unit, so 30 draws 27 px.
-                Dim OnePixel As Double = (Me.Width - 2) / _max
-                Dim TestedValue As Double = OnePixel * value
+                Dim PixelsPerUnit As Double = (Me.Width - 2) / _max
+                Dim BarWidth As Double = PixelsPerUnit * value
 
                 ' Within one pixel of full is drawn full, so rounding leaves no gap at the right
                 ' end.
-                If Math.Abs(TestedValue - (Me.Width - 2)) <= 1 Then
+                If Math.Abs(BarWidth - (Me.Width - 2)) <= 1 Then
                     PFore.Width = Me.Width - 2
                 Else
-                    PFore.Width = OnePixel * value
+                    PFore.Width = PixelsPerUnit * value
                 End If
 
             Catch ex As Exception

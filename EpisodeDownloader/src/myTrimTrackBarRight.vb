@@ -50,7 +50,7 @@ Public Class myTrimTrackbarRight
             Return TrackBarValue
         End Get
         Set(ByVal value As Integer)
-            Dim PercentBar As Double
+            Dim PixelsPerUnit As Double
             Dim ForePos As Double
             ' Setting Value from code never raises Scroll; only dragging does.
             TrackBarValue = value
@@ -61,8 +61,8 @@ Public Class myTrimTrackbarRight
                 ' Pixels per unit across the handle's travel, scaled from zero, so Min plays no
                 ' part. With the designer sizes, (130 - 14) / 100 = 1.16, and Value 50 puts the
                 ' handle at 58.
-                PercentBar = (Me.Width - pFore.Width) / TrackBarMax
-                ForePos = PercentBar * value
+                PixelsPerUnit = (Me.Width - pFore.Width) / TrackBarMax
+                ForePos = PixelsPerUnit * value
                 If ForePos >= PBG.Width - pFore.Width Then
                     pFore.Left = PBG.Left + PBG.Width - pFore.Width
                     picRed.Left = pFore.Left + pFore.Width - 1
@@ -102,11 +102,11 @@ Public Class myTrimTrackbarRight
                     pFore.Left = PointPos
                     picRed.Left = .Left + .Width
 
-                    Dim PercentBar As Double
-                    PercentBar = (Me.Width - .Width) / TrackBarMax
+                    Dim PixelsPerUnit As Double
+                    PixelsPerUnit = (Me.Width - .Width) / TrackBarMax
                     ' Reverses the setter's mapping: 58 / 1.16 gives 50, rounded to the nearest
                     ' Integer.
-                    TrackBarValue = (PointPos - PBG.Left) / PercentBar
+                    TrackBarValue = (PointPos - PBG.Left) / PixelsPerUnit
                     RaiseEvent Scroll(sender, e)  '激活事件
                 End If
             End If

@@ -45,18 +45,18 @@ Public Class myTrimTrackbarLeft
                 pFore.Left = PBG.Left
                 picRed.Left = PBG.Left - picRed.Width + 1
             Else
-                Dim aa = (Me.Width - pFore.Width)
+                Dim travel = (Me.Width - pFore.Width)
                 ' Max must not be zero. Example: Width 130, thumb 14 gives 116 px over Max 100,
                 ' which is 1.16 px per unit.
-                Dim bb As Double = aa / TrackBarMax
-                Dim tt = bb * Value
+                Dim pixelsPerUnit As Double = travel / TrackBarMax
+                Dim thumbOffset = pixelsPerUnit * Value
                 If Value >= TrackBarMax Then
                     pFore.Left = PBG.Left + PBG.Width - pFore.Width
                     picRed.Left = pFore.Left - picRed.Width + 1
                     Exit Property
                 End If
                 ' Assigning the Double to Left rounds it; Value 50 puts the thumb 58 px in.
-                pFore.Left = PBG.Left + tt
+                pFore.Left = PBG.Left + thumbOffset
                 picRed.Left = pFore.Left - picRed.Width + 1
             End If
         End Set
@@ -80,17 +80,17 @@ Public Class myTrimTrackbarLeft
     Private Sub pFore_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pFore.MouseMove
         With pFore
             If e.Button = Windows.Forms.MouseButtons.Left Then
-                Dim thisctxAsPoint As Integer = sender.Left + e.X - .Width / 2
+                Dim newLeft As Integer = sender.Left + e.X - .Width / 2
                 ' Positions past either end are ignored rather than clamped.
-                If thisctxAsPoint <= PBG.Left - 1 Or thisctxAsPoint >= PBG.Left + PBG.Width - pFore.Width - 1 Then Exit Sub
-                pFore.Left = thisctxAsPoint
+                If newLeft <= PBG.Left - 1 Or newLeft >= PBG.Left + PBG.Width - pFore.Width - 1 Then Exit Sub
+                pFore.Left = newLeft
                 picRed.Left = .Left - picRed.Width
 
-                Dim aa = Me.Width - .Width
-                Dim bb As Double = aa / TrackBarMax
-                Dim tt As Double = thisctxAsPoint - PBG.Left
+                Dim travel = Me.Width - .Width
+                Dim pixelsPerUnit As Double = travel / TrackBarMax
+                Dim thumbOffset As Double = newLeft - PBG.Left
                 ' 58 px / 1.16 = 50; Convert.ToInt64 rounds halves to even.
-                TrackBarValue = Convert.ToInt64(tt / bb)
+                TrackBarValue = Convert.ToInt64(thumbOffset / pixelsPerUnit)
                 RaiseEvent Scroll(sender, e)
             End If
         End With

@@ -21,12 +21,12 @@ Public Class myVolume
             Else
                 Panel1.Visible = True
                 ' At Width 41 a step is 3.9 pixels, so 5 gives 19.5, drawn as 20.
-                Dim ProFore_Calc As Double = (Me.Width - 2) / 10
-                Dim ProFore_Width As Double = ProFore_Calc * value
-                If Math.Abs(ProFore_Width - (Me.Width - 2)) <= 1 Then
+                Dim PixelsPerStep As Double = (Me.Width - 2) / 10
+                Dim BarWidth As Double = PixelsPerStep * value
+                If Math.Abs(BarWidth - (Me.Width - 2)) <= 1 Then
                     Panel1.Width = Me.Width - 2
                 Else
-                    Panel1.Width = ProFore_Calc * value
+                    Panel1.Width = PixelsPerStep * value
                 End If
             End If
         End Set
