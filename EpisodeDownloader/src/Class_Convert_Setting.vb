@@ -443,7 +443,7 @@ Public Class ConvertSetting
     Private _Channels As String = String.Empty
     Private _VideoEncoder As String = String.Empty
     Private _AudioEncoder As String = String.Empty
-    Private _Volume As String = String.Empty.Trim
+    Private _Volume As String = String.Empty
 
     Public Property Default_VideoAspect() As String
         Get

@@ -552,11 +552,11 @@ Public Class Converter
     Public Class Convert
 
 
-        Private mencoder_path As String = Application.StartupPath & "\ZenvitorVC.dll"
-        Private ffmpeg_path As String = Application.StartupPath & "\ZenvitorAC.dll"
-        Private mkvmerge_path As String = Application.StartupPath & "\ZenvitorMC.dll"
-        Private amvconvert_path As String = Application.StartupPath & "\ZenvitorAMV.dll"
-        Private mplayer_path As String = Application.StartupPath & "\ZenvitorPlayer.dll"
+        Private mencoder_path As String = Application.StartupPath & "\" & Func.MencoderName
+        Private ffmpeg_path As String = Application.StartupPath & "\" & Func.FFMpegName
+        Private mkvmerge_path As String = Application.StartupPath & "\" & Func.MKVMergeName
+        Private amvconvert_path As String = Application.StartupPath & "\" & Func.AMVConverter
+        Private mplayer_path As String = Application.StartupPath & "\" & Func.MplayerName
         Private Const Const_Auto As String = "Auto"
         Private Const Const_Original As String = "Original"
         Private Const Const_Default As String = "Default"
@@ -933,10 +933,10 @@ Public Class Converter
                 Case which.Mencoder
 #Region "Mencoder"
                     Dim vbitrate As String = cPreset.VideoBitRate
-                    Dim vb1, vb2, vb3 As String
-                    vb1 = ""
-                    vb2 = ""
-                    vb3 = ""
+                    Dim lavcBitrate, x264Bitrate, xvidBitrate As String
+                    lavcBitrate = ""
+                    x264Bitrate = ""
+                    xvidBitrate = ""
 
                     ' A non-numeric preset bit rate such as "Auto" is taken from the source.
                     ' MediaInfo's BitRate is in bits per second, so "1500000" becomes 1500.
@@ -973,9 +973,9 @@ Public Class Converter
                     ' no number was found, no bitrate option is added and the encoder default
                     ' applies.
                     If IsNumeric(vbitrate) Then
-                        vb1 = ":vbitrate=" & vbitrate
-                        vb2 = ":bitrate=" & vbitrate
-                        vb3 = ":bitrate=" & vbitrate
+                        lavcBitrate = ":vbitrate=" & vbitrate
+                        x264Bitrate = ":bitrate=" & vbitrate
+                        xvidBitrate = ":bitrate=" & vbitrate
                     End If
 
 
@@ -992,33 +992,33 @@ Public Class Converter
                     '''''''''''''''''''''''''
                     '处理视频缩放 颜色设置
                     '''''''''''''''''''''''''
-                    Dim _vcMencp_Vf_Deinterlace As String = ""
+                    Dim videoFilter As String = ""
 
                     If vcMencp_Scale <> "" And vcMencp_Effect = "" Then
                         '如同有缩放设置，没有颜色设置
-                        _vcMencp_Vf_Deinterlace = "-vf " & vcMencp_Scale & _vcMencp_Vf_Deinterlace
+                        videoFilter = "-vf " & vcMencp_Scale & videoFilter
                     End If
                     If vcMencp_Scale = "" And vcMencp_Effect <> "" Then
                         '如果有颜色设置，没有缩放设置
-                        _vcMencp_Vf_Deinterlace = "-vf " & vcMencp_Effect & _vcMencp_Vf_Deinterlace
+                        videoFilter = "-vf " & vcMencp_Effect & videoFilter
                     End If
                     If vcMencp_Scale <> "" And vcMencp_Effect <> "" Then
                         '缩放设置和颜色设置同时设置
-                        _vcMencp_Vf_Deinterlace = "-vf " & vcMencp_Scale & "," & vcMencp_Effect & _vcMencp_Vf_Deinterlace
+                        videoFilter = "-vf " & vcMencp_Scale & "," & vcMencp_Effect & videoFilter
                     End If
                     If vcMencp_Scale = "" And vcMencp_Effect = "" Then
                         '设置都不设置
-                        _vcMencp_Vf_Deinterlace = ""
+                        videoFilter = ""
 
                     End If
 
                     ' harddup is always appended as the last filter, so every mencoder command has
                     ' a -vf option even when there is no scale or effect. Scale always comes
                     ' before the colour filter.
-                    If _vcMencp_Vf_Deinterlace <> "" Then
-                        _vcMencp_Vf_Deinterlace &= ",harddup"
+                    If videoFilter <> "" Then
+                        videoFilter &= ",harddup"
                     Else
-                        _vcMencp_Vf_Deinterlace = "-vf harddup"
+                        videoFilter = "-vf harddup"
                     End If
 
                     Dim vcMencp_Vfps As String = ""
@@ -1028,59 +1028,59 @@ Public Class Converter
 
 
 
-                    Dim Audio_CPU_Core_Count As String = ""
+                    Dim threadsOption As String = ""
 
                     ' The thread count is added only when the configured core count is numeric,
                     ' and it is never added for FLV, WMV1, WMV or H.263.
                     If IsNumeric(Config.ConvertUseCPUCoreCount) Then
-                        Audio_CPU_Core_Count = ":threads=" & Config.ConvertUseCPUCoreCount
+                        threadsOption = ":threads=" & Config.ConvertUseCPUCoreCount
                     End If
 
                     Select Case VideoCodec
                         Case "H.264"
-                            vc = _vcMencp_Vf_Deinterlace & vcMencp_Vfps & " -ovc x264 -x264encopts me=umh:level_idc=40:keyint=250:frameref=2:bframes=0:nocabac:subq=5:global_header" & Audio_CPU_Core_Count & vb2 & vcMencp_vf
+                            vc = videoFilter & vcMencp_Vfps & " -ovc x264 -x264encopts me=umh:level_idc=40:keyint=250:frameref=2:bframes=0:nocabac:subq=5:global_header" & threadsOption & x264Bitrate & vcMencp_vf
                             ' Sony presets replace the whole H.264 option set, not just single
                             ' values.
                             If cProfile.Format = "Sony" Then
-                                vc = _vcMencp_Vf_Deinterlace & vcMencp_Vfps & " -ovc x264 -x264encopts global_header:subq=7:b_adapt=2:partitions=all:me=umh:frameref=3:bframes=3:weight_b:b_pyramid=none:8x8dct=no" & Audio_CPU_Core_Count & vb2 & vcMencp_vf
+                                vc = videoFilter & vcMencp_Vfps & " -ovc x264 -x264encopts global_header:subq=7:b_adapt=2:partitions=all:me=umh:frameref=3:bframes=3:weight_b:b_pyramid=none:8x8dct=no" & threadsOption & x264Bitrate & vcMencp_vf
 
                             End If
 
                         Case "XVID"
-                            vc = _vcMencp_Vf_Deinterlace & vcMencp_Vfps & " -ovc xvid -xvidencopts max_key_interval=250:max_bframes=2:me_quality=6:vhq=2:bvhq=1" & Audio_CPU_Core_Count & vb3 & vcMencp_supp_c
+                            vc = videoFilter & vcMencp_Vfps & " -ovc xvid -xvidencopts max_key_interval=250:max_bframes=2:me_quality=6:vhq=2:bvhq=1" & threadsOption & xvidBitrate & vcMencp_supp_c
                         Case "DIVX"
-                            vc = _vcMencp_Vf_Deinterlace & vcMencp_Vfps & " -ovc lavc -ffourcc DX50 -lavcopts vcodec=mpeg4:mbd=2:v4mv" & Audio_CPU_Core_Count & vb1 & vcMencp_supp_c
+                            vc = videoFilter & vcMencp_Vfps & " -ovc lavc -ffourcc DX50 -lavcopts vcodec=mpeg4:mbd=2:v4mv" & threadsOption & lavcBitrate & vcMencp_supp_c
                         Case "MPEG4"
-                            vc = _vcMencp_Vf_Deinterlace & vcMencp_Vfps & " -ovc lavc -lavcopts vcodec=mpeg4:aglobal=1:vglobal=1:keyint=250:vhq:mbd=1:vqmax=10:lmax=10:turbo" & Audio_CPU_Core_Count & vb1 & vcMencp_supp_c
+                            vc = videoFilter & vcMencp_Vfps & " -ovc lavc -lavcopts vcodec=mpeg4:aglobal=1:vglobal=1:keyint=250:vhq:mbd=1:vqmax=10:lmax=10:turbo" & threadsOption & lavcBitrate & vcMencp_supp_c
                         Case "MPEG1"
                             Dim dvd_svcd_vcd_constraints As String = get_dvd_svcd_vcd_constraints()
-                            vc = _vcMencp_Vf_Deinterlace & vcMencp_Vfps & " -ovc lavc -lavcopts " & " vcodec=mpeg1video" & Audio_CPU_Core_Count & dvd_svcd_vcd_constraints & vb1 & vcMencp_supp_c
+                            vc = videoFilter & vcMencp_Vfps & " -ovc lavc -lavcopts " & " vcodec=mpeg1video" & threadsOption & dvd_svcd_vcd_constraints & lavcBitrate & vcMencp_supp_c
 
                         Case "MPEG2"
                             Dim dvd_svcd_vcd_constraints As String = get_dvd_svcd_vcd_constraints()
-                            vc = _vcMencp_Vf_Deinterlace & vcMencp_Vfps & " -ovc lavc " & " -lavcopts " & " vcodec=mpeg2video" & Audio_CPU_Core_Count & dvd_svcd_vcd_constraints & vb1 & vcMencp_supp_c
+                            vc = videoFilter & vcMencp_Vfps & " -ovc lavc " & " -lavcopts " & " vcodec=mpeg2video" & threadsOption & dvd_svcd_vcd_constraints & lavcBitrate & vcMencp_supp_c
                         Case "MSMPEG4"
-                            vc = _vcMencp_Vf_Deinterlace & vcMencp_Vfps & " -ovc lavc -ffourcc DIV2 -lavcopts vcodec=msmpeg4" & Audio_CPU_Core_Count & vb1 & vcMencp_supp_c
+                            vc = videoFilter & vcMencp_Vfps & " -ovc lavc -ffourcc DIV2 -lavcopts vcodec=msmpeg4" & threadsOption & lavcBitrate & vcMencp_supp_c
                         Case "MSMPEG4V2"
-                            vc = _vcMencp_Vf_Deinterlace & vcMencp_Vfps & " -ovc lavc -ffourcc MP42 -lavcopts vcodec=msmpeg4v2:mbd=2:v4mv:keyint=12" & Audio_CPU_Core_Count & vb1 & vcMencp_supp_c
+                            vc = videoFilter & vcMencp_Vfps & " -ovc lavc -ffourcc MP42 -lavcopts vcodec=msmpeg4v2:mbd=2:v4mv:keyint=12" & threadsOption & lavcBitrate & vcMencp_supp_c
                         Case "FLV"
-                            vc = _vcMencp_Vf_Deinterlace & vcMencp_Vfps & " -ovc lavc -lavcopts vcodec=flv:mbd=2:v4mv" & vb1 & vcMencp_supp_c
+                            vc = videoFilter & vcMencp_Vfps & " -ovc lavc -lavcopts vcodec=flv:mbd=2:v4mv" & lavcBitrate & vcMencp_supp_c
                         Case "WMV1"
-                            vc = _vcMencp_Vf_Deinterlace & vcMencp_Vfps & " -ovc lavc " & " -ffourcc WMV1 -lavcopts " & " vcodec=wmv1:mbd=2" & vb1 & vcMencp_supp_c
+                            vc = videoFilter & vcMencp_Vfps & " -ovc lavc " & " -ffourcc WMV1 -lavcopts " & " vcodec=wmv1:mbd=2" & lavcBitrate & vcMencp_supp_c
                         Case "WMV"
-                            vc = _vcMencp_Vf_Deinterlace & vcMencp_Vfps & " -ovc lavc " & " -ffourcc WMV2 -lavcopts " & " vcodec=wmv2:mbd=2" & vb1 & vcMencp_supp_c
+                            vc = videoFilter & vcMencp_Vfps & " -ovc lavc " & " -ffourcc WMV2 -lavcopts " & " vcodec=wmv2:mbd=2" & lavcBitrate & vcMencp_supp_c
                         Case "H.263"
-                            vc = _vcMencp_Vf_Deinterlace & vcMencp_Vfps & " -ovc lavc " & " -lavcopts vcodec=h263" & vb1 & vcMencp_supp_c
+                            vc = videoFilter & vcMencp_Vfps & " -ovc lavc " & " -lavcopts vcodec=h263" & lavcBitrate & vcMencp_supp_c
                         Case "RV20"
-                            vc = _vcMencp_Vf_Deinterlace & vcMencp_Vfps & " -ovc lavc -lavcopts vcodec=rv20" & Audio_CPU_Core_Count & vb1 & vcMencp_supp_c
+                            vc = videoFilter & vcMencp_Vfps & " -ovc lavc -lavcopts vcodec=rv20" & threadsOption & lavcBitrate & vcMencp_supp_c
                         Case "DV"
-                            vc = _vcMencp_Vf_Deinterlace & vcMencp_Vfps & " -ovc lavc -ffourcc DVSD -lavcopts vcodec=dvvideo" & Audio_CPU_Core_Count & vb1 & vcMencp_supp_c
+                            vc = videoFilter & vcMencp_Vfps & " -ovc lavc -ffourcc DVSD -lavcopts vcodec=dvvideo" & threadsOption & lavcBitrate & vcMencp_supp_c
                         Case "VP8"
-                            vc = _vcMencp_Vf_Deinterlace & vcMencp_Vfps & " -ovc lavc -ffourcc VP80 -lavcopts vcodec=libvpx" & Audio_CPU_Core_Count & vb1 & vcMencp_supp_c
+                            vc = videoFilter & vcMencp_Vfps & " -ovc lavc -ffourcc VP80 -lavcopts vcodec=libvpx" & threadsOption & lavcBitrate & vcMencp_supp_c
                         ' Copy passes the stream through, so no bitrate or encoder options are
                         ' added. A codec not listed leaves only the filter and rate options.
                         Case "Copy"
-                            vc = _vcMencp_Vf_Deinterlace & vcMencp_Vfps & " -ovc copy"
+                            vc = videoFilter & vcMencp_Vfps & " -ovc copy"
                     End Select
 
 
@@ -1609,11 +1609,11 @@ Public Class Converter
                 ShowProgress(0)
 
                 Dim args As String = ""
-                Dim videoCount As Integer = 10
+                Dim trackCount As Integer = 10
 
                 Dim m As New MediaInfoWrapper.MediaInfo(input)
                 With m
-                    videoCount = .VideoCount + .AudioCount + .TextCount
+                    trackCount = .VideoCount + .AudioCount + .TextCount
                 End With
 
 
@@ -1624,7 +1624,7 @@ Public Class Converter
                     ' One "--compression N:none" is written per track, numbering tracks from 0 to
                     ' the video, audio and text counts added together. This relies on track IDs
                     ' being consecutive from 0.
-                    For i As Integer = 0 To videoCount - 1
+                    For i As Integer = 0 To trackCount - 1
                         'e.g.
                         '--compression 2:none --compression 3:none
                         .Append(String.Format(" ""--compression"" ""{0}:none"" ", i))
@@ -1677,11 +1677,11 @@ Public Class Converter
 
                 Dim args As String
                 Dim outputMkv As String = System.IO.Path.Combine(Config.UserAppDataPath, "tmp_" & System.IO.Path.GetRandomFileName & ".mkv")
-                Dim videoCount As Integer
+                Dim trackCount As Integer
                 Dim argsCompression As New System.Text.StringBuilder
                 With cItem.MediaInfo
-                    videoCount = .VideoCount + .AudioCount + .TextCount
-                    For i As Integer = 0 To videoCount - 1
+                    trackCount = .VideoCount + .AudioCount + .TextCount
+                    For i As Integer = 0 To trackCount - 1
                         '--compression 2:none --compression 3:none
                         argsCompression.Append(String.Format(" ""--compression"" ""{0}:none"" ", i))
                     Next
@@ -2117,7 +2117,6 @@ Public Class Converter
                                             ' Completion is held back for MKV because a remux
                                             ' still follows the encode.
                                             If cProfile.Format = "MKV" Then
-                                                '如果是MKV的Format，不做进度显示，只显示视频80%分量
                                                 ShowProgress(percent, False)
                                             Else
                                                 ShowProgress(percent, True)
@@ -2157,7 +2156,6 @@ Public Class Converter
                             If Tools.GetRegExp(newline, "\bvideo\s*stream:.*size") <> "" Or Tools.GetRegExp(newline, "\baudio\s*stream:.*size") <> "" Then
                                 'Hide=>视频转换到最后，音频继续写，可能会保持在一定的比率，如100%
                                 If cProfile.Format = "MKV" Then
-                                    '如果是MKV的Format，不做进度显示，只显示视频80%分量
                                     ShowProgress(100, False)
                                 Else
                                     ShowProgress(100, True)
@@ -2194,11 +2192,11 @@ Public Class Converter
                                     ' 50.
                                     Dim second As String = Tools.FormatTimeFromHHMMSSToSeconds(pos)
                                     If IsNumeric(second) Then
-                                        Dim nowSeconds As Single = CDbl(second) / duration_seconds * 100
+                                        Dim percent As Single = CDbl(second) / duration_seconds * 100
 
-                                        Debug(nowSeconds.ToString)
-                                        If nowSeconds <= 100 Then
-                                            ShowProgress(nowSeconds, True)
+                                        Debug(percent.ToString)
+                                        If percent <= 100 Then
+                                            ShowProgress(percent, True)
                                         End If
 
                                     End If
@@ -2237,11 +2235,11 @@ Public Class Converter
                                     Exit Sub
                                 Else
                                     If IsNumeric(pos) Then
-                                        Dim nowSeconds As Single = Double.Parse(pos, Globalization.CultureInfo.InvariantCulture) / duration_seconds * 100
+                                        Dim percent As Single = Double.Parse(pos, Globalization.CultureInfo.InvariantCulture) / duration_seconds * 100
 
-                                        Debug(nowSeconds.ToString)
-                                        If nowSeconds <= 100 Then
-                                            ShowProgress(nowSeconds, True)
+                                        Debug(percent.ToString)
+                                        If percent <= 100 Then
+                                            ShowProgress(percent, True)
                                         End If
                                     End If
                                 End If

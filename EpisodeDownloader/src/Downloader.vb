@@ -199,7 +199,7 @@ Public Class Downloader
 
             ' i indexes the header keys in step with the enumerator; the enumerator only counts
             ' the headers.
-            Dim i As Int16 = 0, _title As String = ""
+            Dim i As Int16 = 0, extension As String = ""
 
             While hse.MoveNext
                 Dim hname As String = hs.GetKey(i)
@@ -213,9 +213,9 @@ Public Class Downloader
                     If hname.Contains("Content-Type") Then
                         Dim str_type = hvalues(0)
                         Dim strr As String = str_type.ToLower.Replace("Content-Type:", "").Trim()
-                        _title = GarvoVia.GarvoVia.GetExtname(strr, real_url)
-                        If Not _title = "" Then
-                            Debug("    Extension-Name: " & _title)
+                        extension = GarvoVia.GarvoVia.GetExtname(strr, real_url)
+                        If Not extension = "" Then
+                            Debug("    Extension-Name: " & extension)
                         End If
                     End If
                 Catch exx As Exception
@@ -232,18 +232,18 @@ Public Class Downloader
             ' "flv".
             If download_type = DownloadType.Record Then
                 Dim url_u As New System.Uri(url), url_path As String = url_u.AbsolutePath
-                If _title = "" Then
-                    If url_path.Contains(".") Then _title = url_path.Substring(url_path.LastIndexOf(".") + 1)
+                If extension = "" Then
+                    If url_path.Contains(".") Then extension = url_path.Substring(url_path.LastIndexOf(".") + 1)
                 End If
 
-                If _title = "" Then _title = "flv"
-                li.FullName = dirOutput & ToFileName(title & "." & _title)
+                If extension = "" Then extension = "flv"
+                li.FullName = dirOutput & ToFileName(title & "." & extension)
             Else
                 ' Other types keep a name that is already set, and only build one when it is
                 ' empty.
                 If li.FullName = "" Then
-                    If _title = "" Then _title = AV.ExtName
-                    li.FullName = dirOutput & ToFileName(title & "." & _title)
+                    If extension = "" Then extension = AV.ExtName
+                    li.FullName = dirOutput & ToFileName(title & "." & extension)
                 End If
             End If
             ''' get title
@@ -367,7 +367,7 @@ Public Class Downloader
     Private Sub DownloadFromLiveTV()
         li.FullName = dirOutput & ToFileName(title & ".flv")
         Dim args As String
-        Dim processName As String = Application.StartupPath & "\ZenvitorDump.dll"
+        Dim processName As String = Application.StartupPath & "\" & Func.RTMPDump
         args = String.Format("{0} ""{1}""", url, li.FullName)
         ' From here on url holds the full argument string, so log lines and the success and error
         ' lists record that string instead of the bare address.
@@ -415,7 +415,7 @@ Public Class Downloader
     Private Sub DownloadFromRTMP()
         li.FullName = dirOutput & ToFileName(title & ".flv")
         Dim args As String
-        Dim processName As String = Application.StartupPath & "\ZenvitorDump.dll"
+        Dim processName As String = Application.StartupPath & "\" & Func.RTMPDump
         args = String.Format("{0} ""{1}""", url, li.FullName)
         url = args
         ShowStatus(DownloadStatus.Requesting)

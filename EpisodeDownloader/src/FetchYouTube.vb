@@ -71,18 +71,18 @@ Partial Public Class Shows
             '获取节目描述
             Me.Description = Tools.HtmlDecode(Tools.GetRegExp(Tools.regGet(html, "<meta name=""description"".*"), "content="".*""")).Replace("content=", "").Replace("""", "").Trim
 
-            Dim sta_Str As ArrayList = Tools.regGetAll(html, "<div\s+class=.stat-entry.>[\s\S]+?</div>")
+            Dim statEntries As ArrayList = Tools.regGetAll(html, "<div\s+class=.stat-entry.>[\s\S]+?</div>")
 
-            If sta_Str.Count > 0 Then
-                For i As Integer = 0 To sta_Str.Count - 1
+            If statEntries.Count > 0 Then
+                For i As Integer = 0 To statEntries.Count - 1
                     ' The first stat entry is the subscriber count and the second is the video
                     ' count; any others are ignored.
                     If i = 0 Then '订阅数
-                        Me.Subscribers = Tools.regGet(sta_Str(i), "[\d\,]+")
+                        Me.Subscribers = Tools.regGet(statEntries(i), "[\d\,]+")
                     End If
 
                     If i = 1 Then '视频数
-                        Me.VideosCount = Tools.regGet(sta_Str(i), "[\d\,]+")
+                        Me.VideosCount = Tools.regGet(statEntries(i), "[\d\,]+")
                     End If
                 Next
             End If
@@ -105,7 +105,7 @@ Partial Public Class Shows
             Dim playList As String
             Dim playUrl As String
             Dim listId As String
-            Dim vidioCount As String
+            Dim videoCount As String
             Dim seasonTitle As String
             ' With no playlists the loop does not run, and YouTubeSeasonInfos keeps its earlier
             ' value, which is Nothing on a new instance.
@@ -121,9 +121,9 @@ Partial Public Class Shows
 
                 ' Counts are matched to playlists by position, so playList_Num must have at least
                 ' as many entries as playList_Str.
-                vidioCount = Tools.regGet(playList_Num(i), "\d+")
-                If Not IsNumeric(vidioCount) Then
-                    vidioCount = 0
+                videoCount = Tools.regGet(playList_Num(i), "\d+")
+                If Not IsNumeric(videoCount) Then
+                    videoCount = 0
                 End If
 
                 ReDim Preserve Me.YouTubeSeasonInfos(i)
@@ -132,10 +132,10 @@ Partial Public Class Shows
                     .playListURL = playUrl
                     .seasonID = i + 1
                     .seasonTitle = seasonTitle
-                    .videosCount = vidioCount
+                    .videosCount = videoCount
                     ' Pages hold 100 videos, e.g. 250 videos gives Ceiling(2.5) = 3 pages; a count
                     ' of 0 gives 0 pages.
-                    .pagesCount = Math.Ceiling(vidioCount / 100)
+                    .pagesCount = Math.Ceiling(videoCount / 100)
                 End With
             Next
         End Sub

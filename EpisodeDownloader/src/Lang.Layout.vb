@@ -11,7 +11,7 @@ Partial Class Lang
         ''' Keeps c1 where it is and puts the others in a row to its right, each Gap pixels after the
         ''' one before.
         ''' </summary>
-        Public Shared Sub f(ByVal c1 As Control, ByVal c2 As Control, Optional ByVal c3 As Control = Nothing, Optional ByVal c4 As Control = Nothing, Optional ByVal c5 As Control = Nothing, Optional ByVal c6 As Control = Nothing, Optional ByVal c7 As Control = Nothing)
+        Public Shared Sub PlaceInRow(ByVal c1 As Control, ByVal c2 As Control, Optional ByVal c3 As Control = Nothing, Optional ByVal c4 As Control = Nothing, Optional ByVal c5 As Control = Nothing, Optional ByVal c6 As Control = Nothing, Optional ByVal c7 As Control = Nothing)
             Dim right As Integer = c1.Right
             For Each c As Control In {c2, c3, c4, c5, c6, c7}
                 If c Is Nothing Then Continue For
@@ -21,11 +21,11 @@ Partial Class Lang
         End Sub
 
         Public Shared Sub DoLayout(ByVal c1 As Control, ByVal c2 As Control, Optional ByVal c3 As Control = Nothing, Optional ByVal c4 As Control = Nothing, Optional ByVal c5 As Control = Nothing, Optional ByVal c6 As Control = Nothing, Optional ByVal c7 As Control = Nothing)
-            f(c1, c2, c3, c4, c5, c6, c7)
+            PlaceInRow(c1, c2, c3, c4, c5, c6, c7)
         End Sub
 
         Public Shared Sub AlignNextTo(ByVal c1 As Control, ByVal c2 As Control, Optional ByVal c3 As Control = Nothing, Optional ByVal c4 As Control = Nothing, Optional ByVal c5 As Control = Nothing, Optional ByVal c6 As Control = Nothing, Optional ByVal c7 As Control = Nothing)
-            f(c1, c2, c3, c4, c5, c6, c7)
+            PlaceInRow(c1, c2, c3, c4, c5, c6, c7)
         End Sub
 
         ''' <summary>

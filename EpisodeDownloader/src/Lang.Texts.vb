@@ -62,9 +62,9 @@ Partial Class Lang
                         ' The flag is found by the XML file's base name inside Config.dirLanguage.
                         ' For example, "...\Lang\Deutsch.xml" gives Config.dirLanguage &
                         ' "\Deutsch.png". The LangName read from the file plays no part in this.
-                        Dim f As String = Config.dirLanguage & "\" & IO.Path.GetFileNameWithoutExtension(lang_file) & ".png"
+                        Dim flagFile As String = Config.dirLanguage & "\" & file_name & ".png"
 
-                        If IO.File.Exists(f) Then img = Tools.GetImageFromFile(f)
+                        If IO.File.Exists(flagFile) Then img = Tools.GetImageFromFile(flagFile)
 
                         ' Languages is filled before LanguagesFileName. A repeated LangName makes
                         ' this Add throw ArgumentException first, so neither list receives the

@@ -68,7 +68,7 @@ Public Class PanelConvert
         cbShutdownAfterConverting.Title = Lang.commShutdownAfterConverting
 
         ' The layout calls run after the new titles are set, so they work on the translated text.
-        Lang.Layout.f(btnAdd, btnRemove, btnClear, btnVideoEdit, Nothing, Nothing, Nothing)
+        Lang.Layout.PlaceInRow(btnAdd, btnRemove, btnClear, btnVideoEdit, Nothing, Nothing, Nothing)
         Lang.Layout.Align2Right(PanelConvertItems, cbMergeToOneFile, Nothing, Nothing, Nothing, Nothing)
 
         AddFilesToolStripMenuItem.Text = Lang.menuAddFiles

@@ -35,7 +35,7 @@ Public Class PanelDownload
         btnOpen.Title = Lang.btnOpenFolder
 
         ' resize
-        Lang.Layout.f(cbCheckAll, btnStart, btnPause, btnRemove, btnPlay, btnConvert, btnOpen)
+        Lang.Layout.PlaceInRow(cbCheckAll, btnStart, btnPause, btnRemove, btnPlay, btnConvert, btnOpen)
 
         ' language
         MySource1.ChangeLanguageText()

@@ -30,7 +30,7 @@ Partial Class PanelSearch
             End With
 
 
-            Lang.Layout.f(lblShowEpisodes, cmbEpisodeCat, lblOr, cmbEpisodeAZ, Nothing, Nothing, Nothing)
+            Lang.Layout.PlaceInRow(lblShowEpisodes, cmbEpisodeCat, lblOr, cmbEpisodeAZ, Nothing, Nothing, Nothing)
         End If
         ' The layout runs right to left: the search button sits 5 px left of the options icon, and
         ' the key box fills up to 5 px before the button.

@@ -51,19 +51,19 @@ Public Class PanelSettings
         lblRecordSizeKB.Text = Lang.optVideoRecordAboveSize & Func.MaoHao
 
         ' Layout runs after every text above is set, because the translated texts change label
-        ' widths and Lang.Layout.f arranges each group from the current sizes.
-        Lang.Layout.f(lblLanguage, picFlag, cbbLanguage)
-        Lang.Layout.f(lblOutputDownload, txtDownloadOutput)
-        Lang.Layout.f(lblOutputConvert, txtConvertOutput)
-        Lang.Layout.f(cbRecordExcludeFileType, txtExcludeFileType, lblCommaSeparated)
+        ' widths and Lang.Layout.PlaceInRow arranges each group from the current sizes.
+        Lang.Layout.PlaceInRow(lblLanguage, picFlag, cbbLanguage)
+        Lang.Layout.PlaceInRow(lblOutputDownload, txtDownloadOutput)
+        Lang.Layout.PlaceInRow(lblOutputConvert, txtConvertOutput)
+        Lang.Layout.PlaceInRow(cbRecordExcludeFileType, txtExcludeFileType, lblCommaSeparated)
         ' The output box fills the gap between its label and the browse button, with 5 px to
         ' spare. For example, with the button at 513 and the label at 32 with width 45, the width
-        ' is 513 - 77 - 5 = 431. This must come after the Lang.Layout.f calls for the output
-        ' labels, which may move them.
+        ' is 513 - 77 - 5 = 431. This must come after the Lang.Layout.PlaceInRow calls for the
+        ' output labels, which may move them.
         txtDownloadOutput.Width = btnBrowserDownloadOutput.Left - (lblOutputDownload.Left + lblOutputDownload.Width) - 5
         txtConvertOutput.Width = btnBrowserConvertOutput.Left - (lblOutputConvert.Left + lblOutputConvert.Width) - 5
-        Lang.Layout.f(lblRecordSizeKB, nudRecordAboveSize)
-        Lang.Layout.f(lblMaximumDownloads, nudDownloadMaximumSimultaneous, lblRecommendCounts)
+        Lang.Layout.PlaceInRow(lblRecordSizeKB, nudRecordAboveSize)
+        Lang.Layout.PlaceInRow(lblMaximumDownloads, nudDownloadMaximumSimultaneous, lblRecommendCounts)
     End Sub
 
     ''' <summary>

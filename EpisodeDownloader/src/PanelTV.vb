@@ -12,7 +12,7 @@ Public Class PanelTV
 
     Public Sub ChangeLanguageText()
         lblCat.Text = Lang.episodeCategory & MaoHao
-        Lang.Layout.f(lblCat, cbLanguage, Nothing, Nothing, Nothing, Nothing, Nothing)
+        Lang.Layout.PlaceInRow(lblCat, cbLanguage, Nothing, Nothing, Nothing, Nothing, Nothing)
     End Sub
 
     Public Sub Init()

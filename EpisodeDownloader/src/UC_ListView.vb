@@ -245,7 +245,7 @@ Public Class UC_ListView
 
                 ' Cắt xén
                 .Video_CropTop = 0
-                .Video_CropButton = 0
+                .Video_CropBottom = 0
                 .Video_CropLeft = 0
                 .Video_CropRight = 0
 

@@ -176,8 +176,7 @@ Public Class ctl_download_item
     End Property
     Public Property RTMPDownloadPercent As Integer
         Set(ByVal value As Integer)
-            ' Only RTMP uses a percentage. RTMPE falls through to the byte-based DownloadBytes
-            ' path.
+            ' Only RTMP uses a percentage; every other type ignores it.
             If DownloadFrom = DownloadType.RTMP Then
                 ShowProgress(value)
             End If
@@ -489,7 +488,7 @@ Public Class ctl_download_item
                 ' InitDownloadByte 1,000,000, DownloadBytes 6,000,000 after 10 ticks gives 500,000
                 ' bytes per second. _elapsed_seconds is incremented before this line, so the
                 ' divisor is at least 1.
-                speed = CDbl(bytes_downloaded / _elapsed_seconds)
+                speed = bytes_downloaded / _elapsed_seconds
                 speedString = Tools.FormatSizeFromByte(speed, 1)
                 ShowSizeAndSpeed(speedString)
             End If

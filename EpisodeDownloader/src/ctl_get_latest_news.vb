@@ -10,8 +10,8 @@ Public Class ctl_get_latest_news
     Sub Init()
         btnClose.Visible = False
         Me.Visible = False
-        Dim ttt As New Thread(AddressOf GetNews)
-        ttt.Start()
+        Dim newsThread As New Thread(AddressOf GetNews)
+        newsThread.Start()
     End Sub
 
     Private Delegate Sub delegateDoSomething(ByVal ActionType As String, ByVal Args As Object)

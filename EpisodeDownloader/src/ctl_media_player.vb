@@ -35,7 +35,7 @@ Public Class ctl_media_player
     Public Sub Init(MediaInfo As MediaInfoWrapper.MediaInfo, Image As Image)
         MI = MediaInfo
         _image = Image
-        _init_()
+        PrepareMedia()
     End Sub
 
     ''' <summary>
@@ -43,12 +43,12 @@ Public Class ctl_media_player
     ''' </summary>
     Public Sub Init(FileName As String)
         MI = New MediaInfoWrapper.MediaInfo(FileName)
-        _init_()
+        PrepareMedia()
     End Sub
 
     Public Sub Init(FileName As String, EffectInfo As EffectInfo, SubtitleInfo As SubtitleInfo, AudioInfo As AudioInfo, CropInfo As CropInfo)
-        ' _init_ replaces the four info objects with new defaults, so the passed-in ones must be
-        ' assigned after this call or they would be lost.
+        ' PrepareMedia replaces the four info objects with new defaults, so the passed-in ones must
+        ' be assigned after this call or they would be lost.
         Init(FileName)
         _effect_info = EffectInfo
         _subtitle_info = SubtitleInfo
@@ -56,7 +56,7 @@ Public Class ctl_media_player
         _crop_info = CropInfo
     End Sub
 
-    Private Sub _init_()
+    Private Sub PrepareMedia()
         ' A new file is only taken while stopped. A call during playback changes nothing,
         ' including the title and info objects.
         If Status = PlayerStatus.Stopped Then
@@ -294,8 +294,7 @@ Public Class ctl_media_player
         If Status = PlayerStatus.Playing Then
             ' The slider value is scaled by 10 for the player, so slider 7 sends 70, and the
             ' designer default of 10 sends 100.
-            Dim v As Integer = Me.MyVolume1.Value * 10
-            MediaPlayer.Mplayer.SetVolume(v)
+            MediaPlayer.Mplayer.SetVolume(Me.MyVolume1.Value * 10)
         End If
         ' Moving the slider always clears the muted flag and its icon.
         hasVolume = True

@@ -57,11 +57,11 @@ Public Class ctl_menu_item
         Get
             If Me.FullName IsNot String.Empty Then
                 Dim tmp_name As String = IO.Path.GetFileName(Me.FullName)
-                Dim dev As String = IO.Path.GetFileNameWithoutExtension(Me.FullName)
+                Dim baseName As String = IO.Path.GetFileNameWithoutExtension(Me.FullName)
                 ' Only the base name is cut, so the extension stays visible; a 30-character name
                 ' with ".mkv" becomes its first 27 characters, then "...", then ".mkv".
-                If dev.Length > 27 Then
-                    tmp_name = dev.Substring(0, 27) & "..." & IO.Path.GetExtension(Me.FullName)
+                If baseName.Length > 27 Then
+                    tmp_name = baseName.Substring(0, 27) & "..." & IO.Path.GetExtension(Me.FullName)
                 End If
                 Return tmp_name
             Else

@@ -185,13 +185,13 @@ Public Class ctl_message_window
         roundedRect.AddArc(rect.X, rect.Y, _
                            cornerRadius * 2, cornerRadius * 2, 180, 90)
         roundedRect.AddLine(rect.X + cornerRadius, rect.Y, _
-                            rect.Right - CInt((cornerRadius * 2)), rect.Y)
+                            rect.Right - cornerRadius * 2, rect.Y)
         roundedRect.AddArc(rect.X + rect.Width - cornerRadius * 2, _
                            rect.Y, cornerRadius * 2, cornerRadius * 2, _
                            270, 90)
         roundedRect.AddLine(rect.Right, rect.Y + cornerRadius * 2, _
                             rect.Right, rect.Y + rect.Height - _
-                            CInt((cornerRadius * 2)))
+                            cornerRadius * 2)
         roundedRect.AddArc(rect.X + rect.Width - (cornerRadius * 2), _
                            rect.Y + rect.Height - (cornerRadius * 2), _
                            cornerRadius * 2, cornerRadius * 2, 0, 90)

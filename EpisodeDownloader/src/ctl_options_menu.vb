@@ -36,15 +36,13 @@ Public Class ctl_options_menu
             _selected = value
             If _selected Then
                 Me.BackColor = color_selected
-                Dim _selected_font As New Font(Font.FontFamily, Font.Size, Drawing.FontStyle.Bold)
-                lblTitle.Font = _selected_font
+                lblTitle.Font = New Font(Font.FontFamily, Font.Size, Drawing.FontStyle.Bold)
                 If _title_font IsNot Nothing AndAlso _title_font IsNot lblTitle.Font Then _title_font.Dispose()
                 _title_font = lblTitle.Font
                 lblTitle.ForeColor = Color.White
             Else
                 Me.BackColor = color_unselected
-                Dim _unselected_font As New Font(Font.FontFamily, Font.Size, Drawing.FontStyle.Regular)
-                lblTitle.Font = _unselected_font
+                lblTitle.Font = New Font(Font.FontFamily, Font.Size, Drawing.FontStyle.Regular)
                 If _title_font IsNot Nothing AndAlso _title_font IsNot lblTitle.Font Then _title_font.Dispose()
                 _title_font = lblTitle.Font
                 lblTitle.ForeColor = Color.Silver

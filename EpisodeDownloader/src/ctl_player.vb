@@ -193,8 +193,8 @@ Public Class ctl_player
         Dim PanelWidth As Integer = PanelPlayerBG.Width - LineWidth * 2
         Dim PanelHeight As Integer = PanelPlayerBG.Height - LineWidth * 2
 
-        Dim dummyWidth As Integer = width
-        Dim dummyHeight As Integer = height
+        Dim sourceWidth As Integer = width
+        Dim sourceHeight As Integer = height
 
         ' The ratio comes from VideoWidth/VideoHeight. The arguments only pick the branch and feed
         ' the scale ratios. With LineWidth 2, a 1920x1080 video in a 677x412 panel gives 673 wide
@@ -232,8 +232,8 @@ Public Class ctl_player
             .Left = (PanelPlayerBG.Width - .Width) / 2
             ' cInfo must already be set, or this throws. 1920 / 672 is about 2.857 source pixels
             ' per screen pixel.
-            cInfo.OneWidth = dummyWidth / width
-            cInfo.OneHeight = dummyHeight / height
+            cInfo.OneWidth = sourceWidth / width
+            cInfo.OneHeight = sourceHeight / height
         End With
 
 
@@ -534,7 +534,7 @@ Public Class ctl_player
         End If
     End Sub
 
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles PanelPlayerBG.Resize
+    Private Sub PanelPlayerBG_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles PanelPlayerBG.Resize
         ' Any resize re-fits the video and resets the frame to cover the whole picture, which
         ' drops the user's crop and reports zero margins.
         ResetCrop(True)

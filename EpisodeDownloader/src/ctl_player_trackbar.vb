@@ -105,30 +105,30 @@ Imports System.ComponentModel
     Private Sub myTrackBar_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles PFore.MouseDown, MyBase.MouseDown
         Dim ev As Integer = e.X
         ' At Width 419 and Max 100, X 210 gives 50.12, stored as 50.
-        Dim vvv As Integer = (ev * _Max) / Me.Width
-        If vvv > _Max Then
+        Dim newValue As Integer = (ev * _Max) / Me.Width
+        If newValue > _Max Then
             Exit Sub
         End If
-        Value = vvv
+        Value = newValue
     End Sub
 
     Private Sub myTrackBar_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles PFore.MouseMove, MyBase.MouseMove
         If e.Button = MouseButtons.Left Then
             Dim ev As Integer = e.X
-            Dim vvv As Integer = (ev * _Max) / Me.Width
-            If vvv > _Max Then
+            Dim newValue As Integer = (ev * _Max) / Me.Width
+            If newValue > _Max Then
                 Exit Sub
             End If
-            Value = vvv
+            Value = newValue
         End If
     End Sub
 
     Private Sub myTrackBar_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles PFore.MouseUp, MyBase.MouseUp
         Dim ev As Integer = e.X
-        Dim vvv As Integer = (ev * _Max) / Me.Width
-        If vvv < _Min Then vvv = _Min
-        If vvv <= _Max Then
-            Value = vvv
+        Dim newValue As Integer = (ev * _Max) / Me.Width
+        If newValue < _Min Then newValue = _Min
+        If newValue <= _Max Then
+            Value = newValue
         End If
         ' Raised on every release, even when the position was past Max and not applied.
         RaiseEvent Scroll(sender, e)

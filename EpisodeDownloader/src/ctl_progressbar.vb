@@ -59,14 +59,14 @@ Public Class ctl_progressbar
                 Dim H As Integer = Me.Height - 2
                 ' Pixels per unit, measured against Max alone; Min is not subtracted. Example:
                 ' Width 263 gives W 261, and Max 100 gives 2.61, so Value 40 fills 104.4 pixels.
-                Dim Ratio As Double = CDbl(W / Me.Max)
-                Dim Pen As New SolidBrush(Color.FromArgb(82, 152, 4))
+                Dim Ratio As Double = W / Me.Max
+                Dim brush As New SolidBrush(Color.FromArgb(82, 152, 4))
                 Dim Graphics As Graphics = Me.CreateGraphics
                 Dim Num As Double = Ratio * value
                 ' Capping at W keeps a value above Max inside the one-pixel border.
                 If Num > W Then Num = W
-                Graphics.FillRectangle(Pen, New RectangleF(X, Y, CSng(Num), H))
-                Pen.Dispose()
+                Graphics.FillRectangle(brush, New RectangleF(X, Y, CSng(Num), H))
+                brush.Dispose()
                 Graphics.Dispose()
             Catch ex As Exception
             End Try

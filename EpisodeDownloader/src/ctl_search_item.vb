@@ -283,8 +283,7 @@ Public Class ctl_search_item
                 If Me.ImageUrl <> "" Then
                     Dim cacheFile As String = Path.Combine(Config.dirCacheSearchVideoImage, Tools.Base64.Encoder(Me.ImageUrl))
                     If File.Exists(cacheFile) Then
-                        Dim img As Image = Tools.GetImageFromFile(cacheFile)
-                        Me.Image = img
+                        Me.Image = Tools.GetImageFromFile(cacheFile)
                         ' On a cache hit this still goes through "load_image", which saves the
                         ' image to the cache path again.
                         Me.BeginInvoke(Me.DoSomething, "load_image", Nothing)

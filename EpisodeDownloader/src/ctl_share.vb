@@ -17,7 +17,7 @@ Public Class ctl_share
     top_mouse_enter = 0
   End Sub
 
-  Private Sub Click_Click(sender As Object, e As EventArgs) Handles picGooglePlus.Click, picTwitter.Click, picFacebook.Click, picLinkedIn.Click, picMySpace.Click
+  Private Sub ShareIcon_Click(sender As Object, e As EventArgs) Handles picGooglePlus.Click, picTwitter.Click, picFacebook.Click, picLinkedIn.Click, picMySpace.Click
     Dim selected As PictureBox = DirectCast(sender, PictureBox)
 
     Dim website As String = Tools.UrlEncode(App.Website)
@@ -38,7 +38,7 @@ Public Class ctl_share
 
   End Sub
 
-  Private Sub MouseEnter_MouseEnter(sender As Object, e As EventArgs) Handles picGooglePlus.MouseEnter, picTwitter.MouseEnter, picFacebook.MouseEnter, picLinkedIn.MouseEnter, picMySpace.MouseEnter
+  Private Sub ShareIcon_MouseEnter(sender As Object, e As EventArgs) Handles picGooglePlus.MouseEnter, picTwitter.MouseEnter, picFacebook.MouseEnter, picLinkedIn.MouseEnter, picMySpace.MouseEnter
     ' Size and Top change together within one suspended layout pass.
     Me.SuspendLayout()
     Dim selected As PictureBox = DirectCast(sender, PictureBox)
@@ -52,7 +52,7 @@ Public Class ctl_share
     Me.ResumeLayout()
   End Sub
 
-  Private Sub MouseLeave_MouseLeave(sender As Object, e As EventArgs) Handles picGooglePlus.MouseLeave, picTwitter.MouseLeave, picFacebook.MouseLeave, picLinkedIn.MouseLeave, picMySpace.MouseLeave
+  Private Sub ShareIcon_MouseLeave(sender As Object, e As EventArgs) Handles picGooglePlus.MouseLeave, picTwitter.MouseLeave, picFacebook.MouseLeave, picLinkedIn.MouseLeave, picMySpace.MouseLeave
     Me.SuspendLayout()
     Dim selected As PictureBox = DirectCast(sender, PictureBox)
     selected.Size = size_mouse_leave

@@ -76,11 +76,11 @@ Public Class frmAdd2DownloadSuccess
         Select Case Opacity_Action
             Case OpacityAction.Loading
                 ' Stops short of OpacityMax, so the final opacity is the last value below it.
-                Dim MyOpacity As Double = Me.Opacity + Func.OpacityStep
-                If MyOpacity >= Func.OpacityMax Then
+                Dim newOpacity As Double = Me.Opacity + Func.OpacityStep
+                If newOpacity >= Func.OpacityMax Then
                     TimerOpacity.Enabled = False
                 Else
-                    Me.Opacity = MyOpacity
+                    Me.Opacity = newOpacity
                 End If
             Case OpacityAction.Closing
                 Me.Opacity = Me.Opacity - Func.OpacityStep

@@ -163,15 +163,15 @@ Public Class frmAdvancedVideoSearch
     Private Sub TimerOpacity_Tick(sender As Object, e As EventArgs) Handles TimerOpacity.Tick
         Select Case Opacity_Action
             Case OpacityAction.Loading
-                Dim dTempOpacity As Double
-                dTempOpacity = Me.Opacity + OpacityStep
+                Dim newOpacity As Double
+                newOpacity = Me.Opacity + OpacityStep
                 ' The step that would reach or pass OpacityMax is not applied, so fade-in ends
                 ' just below the maximum. For example, with a step of 0.1 and a maximum of 0.95 it
                 ' stops at 0.9.
-                If dTempOpacity >= OpacityMax Then
+                If newOpacity >= OpacityMax Then
                     TimerOpacity.Enabled = False
                 Else
-                    Me.Opacity = dTempOpacity
+                    Me.Opacity = newOpacity
                 End If
             ' Fade-out lowers opacity one step per tick. At or below one step it stops the timer
             ' and re-enters FormClosing, which now lets the form close.

@@ -93,12 +93,12 @@ Public Class frmCloseAction
     Private Sub TimerOpacity_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerOpacity.Tick
         Select Case Opacity_Action
             Case OpacityAction.Loading
-                Dim v As Double = Me.Opacity + Func.OpacityStep
+                Dim newOpacity As Double = Me.Opacity + Func.OpacityStep
 
-                If v >= Func.OpacityMax Then
+                If newOpacity >= Func.OpacityMax Then
                     Me.TimerOpacity.Enabled = False
                 Else
-                    Me.Opacity = v
+                    Me.Opacity = newOpacity
                 End If
 
             Case OpacityAction.Closing

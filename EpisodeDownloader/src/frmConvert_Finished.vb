@@ -84,12 +84,12 @@ Public Class frmConvert_Finished
     Private Sub TimerOpacity_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerOpacity.Tick
         Select Case Opacity_Action
             Case OpacityAction.Loading
-                Dim dbOpacy As Double = Me.Opacity + OpacityStep
-                If dbOpacy >= OpacityMax Then
+                Dim newOpacity As Double = Me.Opacity + OpacityStep
+                If newOpacity >= OpacityMax Then
                     TimerOpacity.Enabled = False
 
                 Else
-                    Me.Opacity = dbOpacy
+                    Me.Opacity = newOpacity
 
                 End If
             Case OpacityAction.Closing

@@ -49,8 +49,7 @@ Public Class frmCrop
             With Me
                 ._url = myConvertParm(_ID).Video_FullNameInput
                 ._top = myConvertParm(_ID).Video_CropTop
-                ' Video_CropButton holds the bottom margin.
-                ._bottom = myConvertParm(_ID).Video_CropButton
+                ._bottom = myConvertParm(_ID).Video_CropBottom
                 ._left = myConvertParm(_ID).Video_CropLeft
                 ._right = myConvertParm(_ID).Video_CropRight
                 _width = myConvertParm(_ID).Width
@@ -121,7 +120,7 @@ Public Class frmCrop
             End If
             With myConvertParm(_ID)
                 .Video_CropTop = top
-                .Video_CropButton = bottom
+                .Video_CropBottom = bottom
                 .Video_CropLeft = left
                 .Video_CropRight = right
             End With

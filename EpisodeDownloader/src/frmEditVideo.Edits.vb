@@ -698,7 +698,7 @@ Partial Public Class frmEditVideo
     ''' <summary>
     ''' The same 0..10 volume range and step as the Up and Down keys.
     ''' </summary>
-    Private Sub frmFullPlayer_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseWheel
+    Private Sub frmEditVideo_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseWheel
         If e.Delta > 0 Then
             If TrackBarVolume.Value < 10 Then
                 TrackBarVolume.Value += 1

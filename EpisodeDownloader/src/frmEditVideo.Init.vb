@@ -216,7 +216,7 @@ Partial Public Class frmEditVideo
             ' Every process with this name is killed, not only the one this dialog's player
             ' started. Kill errors are swallowed, for example when a process exits between the
             ' HasExited check and Kill, so the loop still reaches the rest.
-            Dim all_mplayers() As Process = System.Diagnostics.Process.GetProcessesByName("ZenvitorPlayer.dll")
+            Dim all_mplayers() As Process = System.Diagnostics.Process.GetProcessesByName(Func.MplayerName)
             For Each player_process As Process In all_mplayers
                 If player_process.HasExited = False Then
                     Try

@@ -120,23 +120,23 @@ Partial Public Class frmEpisodeLists
                 Case "add_episodes_result_into_panel"
                     Try
                         Dim episodesinfo() As YouTubeClipsInfo = Args
-                        Dim badlist() As ctl_search_item = Nothing
-                        Dim badcount As Integer = 0
+                        Dim newItems() As ctl_search_item = Nothing
+                        Dim newItemCount As Integer = 0
 
                         For Each episodeinfo As YouTubeClipsInfo In episodesinfo
                             With episodeinfo
                                 ' The array grows by one per clip, so its length always equals the
                                 ' number of clips received.
-                                ReDim Preserve badlist(badcount)
-                                badlist(badcount) = New ctl_search_item(.Url, .Title, .ImageUrl, .Views)
-                                With badlist(badcount)
+                                ReDim Preserve newItems(newItemCount)
+                                newItems(newItemCount) = New ctl_search_item(.Url, .Title, .ImageUrl, .Views)
+                                With newItems(newItemCount)
                                     .Duration = episodeinfo.Duration
                                     .ShowCheckbox = True
                                     .SearchType = SearchType.Video
                                     AddHandler .SelectedChanged, AddressOf SearchItemSelectedChanged
                                     AddHandler .MyMouseEnter, AddressOf SearchItemMouseEntered
                                 End With
-                                badcount += 1
+                                newItemCount += 1
                             End With
                         Next
 
@@ -166,12 +166,12 @@ Partial Public Class frmEpisodeLists
                                 Next
 
                             End If
-                            .Controls.AddRange(badlist)
+                            .Controls.AddRange(newItems)
                             .ResumeLayout()
                         End With
 
                         'show image
-                        For Each searchitem As ctl_search_item In badlist
+                        For Each searchitem As ctl_search_item In newItems
                             ' Thumbnails are requested only after the tiles are in the panel.
                             searchitem.LoadImageFromURL()
                         Next
@@ -474,7 +474,6 @@ Partial Public Class frmEpisodeLists
             If sender.Checked Then
                 Me.btnDownloadChecked.isEnabled = True
             Else
-                Dim checkedbox As Integer = 0
                 For Each i As ctl_checkbox In Me.Panel_EpisodeLists.Controls
                     If i.Checked Then
                         Me.btnDownloadChecked.isEnabled = True
@@ -684,7 +683,7 @@ Partial Public Class frmEpisodeLists
         End Try
     End Sub
 
-    Private Sub frmMain_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseWheel
+    Private Sub frmEpisodeLists_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseWheel
         Try
             Dim apoint As New Point(e.X, e.Y)
             ' e.X and e.Y are client coordinates. Adding the form location turns them into screen

@@ -200,8 +200,6 @@ Public Class frmFileInformation
         btnClose.Title = Lang.btnClose
         llCopy.Text = Lang.btnCopyToClipboard
 
-        llCopy.Text = Lang.btnCopyToClipboard
-
         Lang.Layout.Align2RightWindow(MyForm1, btnClose, Nothing, Nothing, Nothing, Nothing)
     End Sub
 
@@ -244,18 +242,18 @@ Public Class frmFileInformation
 
     Private Sub TimerOpacity_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerOpacity.Tick
 
-        Dim _wV As Double
+        Dim newOpacity As Double
 
         Select Case Opacity_Action
             Case OpacityAction.Loading
-                _wV = Me.Opacity + Func.OpacityStep
+                newOpacity = Me.Opacity + Func.OpacityStep
 
                 ' The fade-in stops without setting OpacityMax, so the form stays at the last
                 ' value below it.
-                If _wV >= Func.OpacityMax Then
+                If newOpacity >= Func.OpacityMax Then
                     TimerOpacity.Enabled = False
                 Else
-                    Me.Opacity = _wV
+                    Me.Opacity = newOpacity
                 End If
 
             Case OpacityAction.Closing

@@ -56,13 +56,13 @@ Public Class frmFoundMediaQuery
     Private Sub TimerOpacity_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerOpacity.Tick
         Select Case Opacity_Action
             Case OpacityAction.Loading
-                Dim iOpacity As Double = Opacity + OpacityStep
+                Dim newOpacity As Double = Opacity + OpacityStep
                 ' Stops one step short rather than going past OpacityMax, so the final opacity may
                 ' sit just below it.
-                If iOpacity >= OpacityMax Then
+                If newOpacity >= OpacityMax Then
                     TimerOpacity.Enabled = False
                 Else
-                    Opacity = iOpacity
+                    Opacity = newOpacity
                 End If
             Case OpacityAction.Closing
                 Opacity = Opacity - OpacityStep
@@ -135,7 +135,7 @@ Public Class frmFoundMediaQuery
         txtType.Width = txtTitle.Width
     End Sub
 
-    Private Sub MyCheckbox_AutoDownload_CheckedChanged(ByVal send As EpisodeDownloader.ctl_checkbox, ByVal e As System.EventArgs) Handles cbDonotShow.CheckedChanged
+    Private Sub cbDonotShow_CheckedChanged(ByVal send As EpisodeDownloader.ctl_checkbox, ByVal e As System.EventArgs) Handles cbDonotShow.CheckedChanged
         Config.RecordShowMediaFoundNotice = Not cbDonotShow(True)
     End Sub
 End Class

@@ -305,12 +305,12 @@ Partial Public Class frmFullPlayer
         FullName = MediaInfo.General.Item(0).CompleteName
         MI = MediaInfo
         _image = Image
-        _init_()
+        PrepareMedia()
     End Sub
     Public Sub Init(ByVal FileName As String)
         FullName = FileName
         MI = New MediaInfoWrapper.MediaInfo(FileName)
-        _init_()
+        PrepareMedia()
     End Sub
     ''' <summary>
     ''' Live-stream entry. TimerCheckCanPlay calls this again every 2000 ms until the file exists
@@ -339,7 +339,7 @@ Partial Public Class frmFullPlayer
                     ' 10000 or more starts playback and hands off to TimerGetDuration.
                     If duration / 1000 >= 10 Then
                         TimerCheckCanPlay.Enabled = False
-                        _init_()
+                        PrepareMedia()
                         PlayVideo()
                         TimerGetDuration.Enabled = True
                     End If
@@ -370,8 +370,8 @@ Partial Public Class frmFullPlayer
     End Sub
 
     ''' <summary>
-    ''' Init(FileName) runs _init_, which replaces the four info objects with new defaults. They are
-    ''' assigned afterwards so the ones passed in are the ones kept.
+    ''' Init(FileName) runs PrepareMedia, which replaces the four info objects with new defaults.
+    ''' They are assigned afterwards so the ones passed in are the ones kept.
     ''' </summary>
     Public Sub Init(ByVal FileName As String, ByVal EffectInfo As Zenvitor.EffectInfo, ByVal SubtitleInfo As Zenvitor.SubtitleInfo, ByVal AudioInfo As Zenvitor.AudioInfo, ByVal CropInfo As Zenvitor.CropInfo)
         Me.FullName = FileName
@@ -393,7 +393,7 @@ Partial Public Class frmFullPlayer
     ''' Prepares playback only while Stopped. Invalid media exits with _init still False, so the
     ''' Play and Stop clicks do nothing.
     ''' </summary>
-    Private Sub _init_()
+    Private Sub PrepareMedia()
         ChangeVideoSize(videoSize.Normal)
 
         MyVolume1.Value = Config.PlayerVolume
@@ -468,7 +468,7 @@ Partial Public Class frmFullPlayer
             .Add(Lang.btnClose + " ,Esc")
         End With
 
-        Dim Height As Integer = 0
+        Dim totalHeight As Integer = 0
         ' Built in reverse because, with Dock = Top, the control added last sits topmost. Item 0
         ' therefore shows first and gets the extra 5 px top padding.
         For i As Integer = arrShortKeys.Count - 1 To 0 Step -1
@@ -508,13 +508,13 @@ Partial Public Class frmFullPlayer
                     .Height = 15
                 End If
             End With
-            Height += lblKey.Height
+            totalHeight += lblKey.Height
             Me.SplitContainerShortcutKeys.Panel1.Controls.Add(lblKey)
             Me.SplitContainerShortcutKeys.Panel2.Controls.Add(lblValue)
         Next
         ' 10 rows of 15 px plus the first row of 20 px gives 170 px. The panel becomes 210 px once
         ' ChangeShortKeyLocation adds its 40.
-        Me.SplitContainerShortcutKeys.Height = Height
+        Me.SplitContainerShortcutKeys.Height = totalHeight
         Me.SplitContainerShortcutKeys.SplitterDistance = 120
         ChangeShortKeyLocation()
     End Sub
@@ -707,7 +707,7 @@ Partial Public Class frmFullPlayer
 #End Region
 
     ''' <summary>
-    ''' Ignored until _init_ has accepted the media.
+    ''' Ignored until PrepareMedia has accepted the media.
     ''' </summary>
     Private Sub btnPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPlay.Click
         If Me._init Then
@@ -746,11 +746,10 @@ Partial Public Class frmFullPlayer
 
     ''' <summary>
     ''' Each volume step is 10 on the player's 0–100 scale. The step is saved to Config and reused
-    ''' by _init_.
+    ''' by PrepareMedia.
     ''' </summary>
     Private Sub MyVolume1_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyVolume1.Scroll
-        Dim v As Integer = MyVolume1.Value * 10
-        MediaPlayer.Mplayer.SetVolume(v)
+        MediaPlayer.Mplayer.SetVolume(MyVolume1.Value * 10)
 
         hasVolume = True
         btnVolume.Image = My.Resources.volume_normal
@@ -1012,8 +1011,8 @@ Partial Public Class frmFullPlayer
     End Sub
 
     ''' <summary>
-    ''' Restores the working-area bounds and the saved size. The panel is re-sized with the same 10
-    ''' and constH margins used by ChangeVideoSize.
+    ''' Restores the working-area bounds and the saved size. The panel is re-sized with the same
+    ''' constW and constH margins used by ChangeVideoSize.
     ''' </summary>
     Public Sub ExitFullScreen()
         Me.Opacity = 0
@@ -1029,7 +1028,7 @@ Partial Public Class frmFullPlayer
         PanelPlayerControl.Visible = True
         PanelPlayer.Dock = DockStyle.None
         PanelPlayer.Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right Or AnchorStyles.Bottom
-        PanelPlayer.Width = Me.Width - 10
+        PanelPlayer.Width = Me.Width - constW
         PanelPlayer.Height = Me.Height - constH
         MediaPlayer.LineWidth = 0
         MediaPlayer.Dock = DockStyle.Fill

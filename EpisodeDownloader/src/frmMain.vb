@@ -23,10 +23,9 @@ Public Class frmMain
     Private Const HTBOTTOMLEFT As Integer = 16
     Private Const HTBOTTOMRIGHT As Integer = 17
     ''' <summary>
-    ''' This is the width in pixels of the resize band used by WndProc. It reuses the value of
-    ''' HTLEFT, which is 10.
+    ''' This is the width in pixels of the resize band used by WndProc.
     ''' </summary>
-    Dim space As Integer = HTLEFT
+    Dim space As Integer = 10
 
     Dim Current_Tab As CurrentTab = CurrentTab.Null
     Public isRecording As Boolean = False
@@ -866,14 +865,14 @@ Public Class frmMain
     ''' </summary>
     Private Function ParseUrl(ByVal url As String) As SortedList
         Dim uri As New System.Uri(url)
-        Dim Video_Id As String = uri.Query.Replace("?", "")
+        Dim query As String = uri.Query.Replace("?", "")
         Dim url_host As String = uri.Host
         Dim url_absolutePath As String = uri.AbsolutePath
 
         Dim list As New SortedList()
         list.Add("url_host", url_host)
         list.Add("url_absolutePath", url_absolutePath)
-        For Each pair As String In Video_Id.Split("&"c)
+        For Each pair As String In query.Split("&"c)
             Dim parts As String() = pair.Split("="c)
             If parts.Length = 2 Then
                 Dim key As String = parts(0)
@@ -970,10 +969,10 @@ Public Class frmMain
                 ' URL match counts as a duplicate.
                 If isAudioOnly Then
                     If DownloadURL.Contains("youtube.com/videoplayback?") Then
-                        Dim CanRecord_Video As Boolean = IsEqualSortedList(ParseUrl(DownloadURL), ParseUrl(URL))
+                        Dim sameVideo As Boolean = IsEqualSortedList(ParseUrl(DownloadURL), ParseUrl(URL))
                         ' Returning True here means a media URL already in the
                         ' download list is never offered twice.
-                        If CanRecord_Video Then Return True
+                        If sameVideo Then Return True
                     End If
                 Else
                     If DownloadURL = URL Then Return True
@@ -1148,16 +1147,16 @@ Public Class frmMain
     Private Sub TimerOpacity_Tick(sender As System.Object, e As System.EventArgs) Handles TimerOpacity.Tick
         ' Each tick adds Func.OpacityStep and the result is clamped at 1. For example, a step of
         ' 0.05 reaches full opacity in 20 ticks.
-        Dim temp As Double = Me.Opacity + Func.OpacityStep
+        Dim newOpacity As Double = Me.Opacity + Func.OpacityStep
 
-        If temp >= 1 Then
+        If newOpacity >= 1 Then
             Me.Opacity = 1
             TimerOpacity.Enabled = False
             ' TopMost is kept only during the fade-in. timer_unreg then fires once, 800 ms later.
             Me.TopMost = False
             timer_unreg.Enabled = True
         Else
-            Me.Opacity = temp
+            Me.Opacity = newOpacity
         End If
     End Sub
 

@@ -13,13 +13,13 @@ Public Class frmPresetEdit
     ''' </summary>
     Private result As DialogResult = DialogResult.Cancel
 
-    Sub New(ByVal _ProfileInfo As Converter.Profile.ProfileInfo, ByVal _Prest As Converter.Profile.Preset, Optional ByVal AddNew As Boolean = False)
+    Sub New(ByVal _ProfileInfo As Converter.Profile.ProfileInfo, ByVal _Preset As Converter.Profile.Preset, Optional ByVal AddNew As Boolean = False)
         InitializeComponent()
 
         ' These are assigned before any combo is filled, because setting SelectedIndex below fires
         ' handlers that read Preset and ProfileInfo.
         isAddNew = AddNew
-        Preset = _Prest
+        Preset = _Preset
         ProfileInfo = _ProfileInfo
 
         lblName.Text = "(" & ProfileInfo.Format & ") " & Preset.PresetName
@@ -113,7 +113,6 @@ Public Class frmPresetEdit
         End If
         With combox
             Dim CurrentItemText As String = combox.Text.Trim()
-            Dim CurrentDefault As String = defaultValue
             Dim Data As String
 
             .BeginUpdate()
@@ -307,13 +306,13 @@ Public Class frmPresetEdit
     Private Sub TimerOpacity_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerOpacity.Tick
         Select Case Opacity_Action
             Case OpacityAction.Loading
-                Dim cOpa As Double = Opacity + Func.OpacityStep
+                Dim newOpacity As Double = Opacity + Func.OpacityStep
                 ' The fade stops at the last value below OpacityMax, without setting OpacityMax
                 ' itself.
-                If cOpa >= Func.OpacityMax Then
+                If newOpacity >= Func.OpacityMax Then
                     TimerOpacity.Enabled = False
                 Else
-                    Opacity = cOpa
+                    Opacity = newOpacity
                 End If
             Case OpacityAction.Closing
                 Opacity = Opacity - Func.OpacityStep

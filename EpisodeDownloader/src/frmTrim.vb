@@ -159,7 +159,7 @@ Public Class frmTrim
     ''' </summary>
     Public Sub CheckTime()
         Try
-            Dim Start_Sec As Short
+            Dim End_Sec As Short
 
             Dim Start_Time() = txtStartTime.Text.Split(":")
             Dim End_Time() = txtEndTime.Text.Split(":")
@@ -180,15 +180,15 @@ Public Class frmTrim
             ' A total above 32767 seconds (about 9 hours) overflows Short. The Catch below only
             ' logs it, with no message to the user.
             Dim StartedLength As Short = (start_h * 60 * 60) + (start_m * 60) + start_s
-            Start_Sec = (end_h * 60 * 60) + (end_m * 60) + end_s
+            End_Sec = (end_h * 60 * 60) + (end_m * 60) + end_s
             Dim Fulllength As Short = (full_h * 60 * 60) + (full_m * 60) + full_s
             If StartedLength >= Fulllength Then
                 Tools.MsgBox.Show(Lang.trimError1, MsgBoxType._Error)
                 Exit Sub
-            ElseIf Start_Sec >= Fulllength Then
+            ElseIf End_Sec >= Fulllength Then
                 Tools.MsgBox.Show(Lang.trimError2, MsgBoxType._Error)
                 Exit Sub
-            ElseIf StartedLength >= Start_Sec Then
+            ElseIf StartedLength >= End_Sec Then
                 Tools.MsgBox.Show(Lang.trimError1, MsgBoxType._Error)
                 Exit Sub
             End If
@@ -248,7 +248,7 @@ Public Class frmTrim
                 Exit Sub
             End If
 
-            Dim Convert_Sec As Long
+            Dim End_Sec As Long
             Dim Start_Sec As Long
 
             Dim Start_Time() = txtStartTime.Text.Split(":")
@@ -268,7 +268,7 @@ Public Class frmTrim
             Dim full_s As Short = FullTimeCheck(2)
 
             Start_Sec = (start_h * 60 * 60) + (start_m * 60) + start_s
-            Convert_Sec = (end_h * 60 * 60) + (end_m * 60) + end_s
+            End_Sec = (end_h * 60 * 60) + (end_m * 60) + end_s
 
             ' The limit comes from the formatted duration, so it is in the same whole seconds as
             ' the boxes show. For example, 01:02:03 gives 3723.
@@ -277,10 +277,10 @@ Public Class frmTrim
             If Start_Sec >= Fulllength Then
                 Tools.MsgBox.Show(Lang.trimError3, MsgBoxType._Error)
                 Exit Sub
-            ElseIf Convert_Sec > Fulllength Then
+            ElseIf End_Sec > Fulllength Then
                 Tools.MsgBox.Show(Lang.trimError4, MsgBoxType._Error)
                 Exit Sub
-            ElseIf Start_Sec >= Convert_Sec Then
+            ElseIf Start_Sec >= End_Sec Then
                 Tools.MsgBox.Show(Lang.trimError5, MsgBoxType._Error)
                 Exit Sub
 
@@ -291,7 +291,7 @@ Public Class frmTrim
                     .Video_TrimmedStartedTime = txtStartTime.Text.Trim
                     .Video_TrimmedEndTime = txtEndTime.Text.Trim
                     ' The length is in seconds. For example, 00:01:00 to 00:02:30 gives 90.
-                    .Video_TrimmedLength = Convert_Sec - Start_Sec
+                    .Video_TrimmedLength = End_Sec - Start_Sec
                 End With
             End With
 

@@ -62,11 +62,11 @@ Public Class frmYouTubePlayer
             Case OpacityAction.Loading
                 ' The fade-in stops before reaching OpacityMax, so the final opacity can sit up to
                 ' one step below it.
-                Dim opa As Double = Me.Opacity + Func.OpacityStep
-                If opa >= Func.OpacityMax Then
+                Dim newOpacity As Double = Me.Opacity + Func.OpacityStep
+                If newOpacity >= Func.OpacityMax Then
                     Me.TimerOpacity.Enabled = False
                 Else
-                    Me.Opacity = opa
+                    Me.Opacity = newOpacity
                 End If
             Case OpacityAction.Closing
                 Me.Opacity -= Func.OpacityStep
@@ -125,8 +125,8 @@ Public Class frmYouTubePlayer
                         Tools.log(ex.ToString, True)
                     End Try
                 Case "load_html"
-                    Dim jsonstring As String = Args.ToString
-                    Dim search As SearchInfo = VideoSearch.ParseYouTubeDataXML(jsonstring)
+                    Dim relatedXml As String = Args.ToString
+                    Dim search As SearchInfo = VideoSearch.ParseYouTubeDataXML(relatedXml)
                     Dim items As New StringBuilder
                     For Each _entry As SearchInfo.VideoEntry In search.Entrys
                         Dim strViews As String = ""
@@ -138,16 +138,16 @@ Public Class frmYouTubePlayer
                         ' when there is no count.
                         items.Append(String.Format("<li><a href=""javascript:void(0);"" vid=""{0}"" title=""{2}""><img src=""{1}"" title=""{3} | {2}""/></a><div class=""duration"">{3} {4}</div></li>", HtmlText(_entry.VideoID), HtmlText(_entry.ImageURL), HtmlText(_entry.Title), HtmlText(_entry.Duration), HtmlText(strViews)))
                     Next
-                    Dim jsonswf As String = Tools.GetStringFromStream(Tools.GetResource("swfObject.txt"))
-                    jsonswf = jsonswf.Replace("{width}", 842)
-                    jsonswf = jsonswf.Replace("{height}", 480)
+                    Dim playerObject As String = Tools.GetStringFromStream(Tools.GetResource("swfObject.txt"))
+                    playerObject = playerObject.Replace("{width}", 842)
+                    playerObject = playerObject.Replace("{height}", 480)
                     ' The ID goes into the player object text, so it is URL-escaped rather than
                     ' HTML-encoded.
-                    jsonswf = jsonswf.Replace("{video_id}", Uri.EscapeDataString(Me.CurrentYouTubeEntry.VideoID))
+                    playerObject = playerObject.Replace("{video_id}", Uri.EscapeDataString(Me.CurrentYouTubeEntry.VideoID))
                     Dim strhtml As String = Tools.GetStringFromStream(Tools.GetResource("player.html"))
                     strhtml = strhtml.Replace("{video_items}", items.ToString)
                     strhtml = strhtml.Replace("{init_video_title}", HtmlText(Me.CurrentYouTubeEntry.Title.Trim))
-                    strhtml = strhtml.Replace("{init_video_object}", jsonswf)
+                    strhtml = strhtml.Replace("{init_video_object}", playerObject)
                     ' A random file name gives each load its own page file in the temp folder.
                     Dim path As String = Config.dirTemp & "\" & IO.Path.GetRandomFileName & ".html"
                     IO.File.WriteAllText(path, strhtml)
@@ -195,8 +195,8 @@ Public Class frmYouTubePlayer
         Me.WebBrowser1.DocumentStream = Tools.GetStreamFromString(html)
         ' The related-video request runs on a worker thread, so every UI change from LoadHTML must
         ' go through Invoke.
-        Dim proc_loadstatistics As New Threading.Thread(AddressOf LoadHTML)
-        proc_loadstatistics.Start()
+        Dim loadThread As New Threading.Thread(AddressOf LoadHTML)
+        loadThread.Start()
         ChangeLanguageText()
         ShowLoadingWindow()
     End Sub

@@ -26,12 +26,12 @@ Public Class frmYouTubeVideoQuality
     ''' Each handler forces its own box on and the other off, so the pair behaves like radio
     ''' buttons.
     ''' </summary>
-    Private Sub min_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles flv.CheckedChanged
+    Private Sub flv_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles flv.CheckedChanged
         flv.Checked = True
         mp4.Checked = False
     End Sub
 
-    Private Sub ext_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles mp4.CheckedChanged
+    Private Sub mp4_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles mp4.CheckedChanged
         mp4.Checked = True
         flv.Checked = False
     End Sub

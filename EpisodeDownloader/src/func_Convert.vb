@@ -114,7 +114,7 @@ Module VideoConvert
                             ' Catch.
                             audioParam = "-acodec " & AudioEncoder & " -ab " & CDbl(.Setting_AudioBitRate) * 1000 & " -ar " & .Setting_AudioSampleRate & " -ac " & audioChannel
                         End If
-                    Else '仅需要音频无需视频
+                    Else '无需音频
                         audioParam = " -an "
                     End If
 
@@ -325,7 +325,7 @@ Module VideoConvert
     Private Sub ShowProgress(ByVal str As String)
         Try
             ' This flag only skips the first token, which is the line's leading word.
-            Dim hasHandleMoreThanOneVideo As Boolean = False
+            Dim pastFirstToken As Boolean = False
             If str.StartsWith("frame") Or str.StartsWith("size") Then
                 ' Split on single spaces leaves empty tokens where spaces repeat, but those never
                 ' start with "time".
@@ -333,7 +333,7 @@ Module VideoConvert
                 Dim CurrentDuration As Double
                 Dim timeStr As Object
                 For i As Integer = 0 To UBound(arr)
-                    If hasHandleMoreThanOneVideo Then
+                    If pastFirstToken Then
                         If arr(i).ToString.ToLower.StartsWith("time") Then
                             timeStr = Split(arr(i), "=")
                             ' The value after "=" is read as seconds. Example: "time=12.5" with a
@@ -345,7 +345,7 @@ Module VideoConvert
                         End If
                     End If
 
-                    hasHandleMoreThanOneVideo = True
+                    pastFirstToken = True
                 Next
             Else
                 ' Any line that is not a progress line resets the bar to 0.
@@ -409,7 +409,7 @@ Public Class ConvertParm
     ''' 32767, or the narrowing conversion throws.
     ''' </summary>
     Private _cropTop As Int16 = 0
-    Private _cropButton As Int16 = 0
+    Private _cropBottom As Int16 = 0
     Private _cropLeft As Int16 = 0
     Private _cropRight As Int16 = 0
 
@@ -540,12 +540,12 @@ Public Class ConvertParm
         End Set
     End Property
 
-    Public Property Video_CropButton() As Integer
+    Public Property Video_CropBottom() As Integer
         Get
-            Return Me._cropButton
+            Return Me._cropBottom
         End Get
         Set(ByVal value As Integer)
-            Me._cropButton = value
+            Me._cropBottom = value
         End Set
     End Property
 
