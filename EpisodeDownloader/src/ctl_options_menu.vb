@@ -37,16 +37,14 @@ Public Class ctl_options_menu
             If _selected Then
                 Me.BackColor = color_selected
                 lblTitle.Font = New Font(Font.FontFamily, Font.Size, Drawing.FontStyle.Bold)
-                If _title_font IsNot Nothing AndAlso _title_font IsNot lblTitle.Font Then _title_font.Dispose()
-                _title_font = lblTitle.Font
                 lblTitle.ForeColor = Color.White
             Else
                 Me.BackColor = color_unselected
                 lblTitle.Font = New Font(Font.FontFamily, Font.Size, Drawing.FontStyle.Regular)
-                If _title_font IsNot Nothing AndAlso _title_font IsNot lblTitle.Font Then _title_font.Dispose()
-                _title_font = lblTitle.Font
                 lblTitle.ForeColor = Color.Silver
             End If
+            If _title_font IsNot Nothing AndAlso _title_font IsNot lblTitle.Font Then _title_font.Dispose()
+            _title_font = lblTitle.Font
             Exit Property
         End Set
     End Property
