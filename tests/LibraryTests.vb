@@ -46,6 +46,8 @@ Public Class LibraryTests
         Assert.Equal("Video ID Error", av.GetInfo("http://www.abum.com/my-clip.html").errInfo)
         ' TeacherTube takes the title that follows the "?".
         Assert.Equal("Toothpaste", av.GetInfo("http://www.teachertube.com/viewVideo.php?title=Toothpaste&video_id=195254").Title)
+        ' Spike asks its media XML for the videoId its page names, and takes the last source.
+        Assert.Equal("http://media.spike.example/3312345_1200.flv", av.GetInfo("http://www.spike.com/video/harbor-rescue/3312345").urlVideo)
     End Sub
 
     <Fact>

@@ -29,7 +29,8 @@ Module Spike
                     vInfo.Image = Tools.GetImage(imageUrl)
                 End If
             End If
-            videoId = ""
+            ' The page's player names the clip by the same videoId that the media XML asks for.
+            videoId = Tools.regGet(Tools.regGet(html, "videoId\W+\w+"), "\w+$")
 
             xmlUrl = "http://www.spike.com/ui/xml/mediaplayer/mediagen.groovy?videoId=" & videoId
             xmlHtml = EasyHttp.Send(xmlUrl, "", EasyHttp.HTTPMethod.GET, "", Nothing, "")
