@@ -231,4 +231,11 @@ Public Class SearchTests
             Assert.Equal(second, String.Join("|", .Title, .ImageUrl, .Duration, .Views))
         End With
     End Sub
+
+    <Fact>
+    Public Sub SeasonList_PlaylistLinksWithoutCountBoxesCountNone()
+        Dim fetch As New Shows.FetchYouTube With {.BaseUrl = "http://www.youtube.com/show/quicksnacks"}
+        fetch.Start()
+        Assert.Equal({"Season 1|0", "Season 2|0"}, fetch.YouTubeSeasonInfos.Select(Function(s) s.seasonTitle & "|" & s.videosCount))
+    End Sub
 End Class

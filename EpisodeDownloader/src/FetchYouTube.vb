@@ -119,9 +119,9 @@ Partial Public Class Shows
                 listId = Tools.regGet(playUrl, "list=[\w\d_\-]+").Replace("list=", "").Trim
                 seasonTitle = Tools.RemoveHtmlTags(playList).Trim
 
-                ' Counts are matched to playlists by position, so playList_Num must have at least
-                ' as many entries as playList_Str.
-                videoCount = Tools.regGet(playList_Num(i), "\d+")
+                ' Counts are matched to playlists by position; a playlist without a count box (as
+                ' the fallback pattern finds them) counts 0.
+                videoCount = If(i < playList_Num.Count, Tools.regGet(playList_Num(i), "\d+"), "")
                 If Not IsNumeric(videoCount) Then
                     videoCount = 0
                 End If
