@@ -777,7 +777,8 @@ Public Class PanelConvert
 
     ''' <summary>
     ''' Runs on the worker thread started by StartConvert. The index runs from the highest down, so
-    ''' the item added last is converted first. GlobalConvertStop is checked only between items.
+    ''' the item added last is converted first. GlobalConvertStop is checked between items and
+    ''' before the merge.
     ''' </summary>
     Private Sub DoConvert()
         Try
@@ -790,8 +791,8 @@ Public Class PanelConvert
                     DoConvert_Thread(DirectCast(.Controls(i), ctl_convert_item))
                 Next
 
-                'Merge to one file
-                StartMerge()
+                'Merge to one file, unless the run was stopped
+                If Not GlobalConvertStop Then StartMerge()
 
                 ' The buttons and the summary belong to the panel's thread.
                 Me.Invoke(New MethodInvoker(AddressOf Change_Button_Status_When_Stop_Convert))
