@@ -196,16 +196,26 @@ Public Class ConvertTests
 
     <Fact>
     Public Sub Stop_EndsTheRunningToolAfterTheQuestion()
-        main.PanelConvert1.AddToConvert(media.Item("long.mkv"))
-        Dim row As ctl_convert_item = Rows.Single
+        ' The added-last a.mp4 is converted first; merge is ticked, and a stopped run merges nothing.
+        main.PanelConvert1.AddToConvert({media.Item("long.mkv"), media.Item("a.mp4")})
+        Dim row As ctl_convert_item = Rows.First
         Find(Of ctl_profile)("Ctl_profile1").InitSelectedProfileAndPreset("MP4", "H.264 - HD 720p")
-        Dim finished As Boolean = Convert(Sub()
-                                              Assert.True(UI.Pump(60000, Function() row.ConvertStatus = ConvertStatus.Converting AndAlso row.ProcessValue > 0))
-                                              MainWindow.Answer(Of frmMsgbox)(Sub(f) MainWindow.Click(f.btnYes))
-                                              MainWindow.Click(Find(Of ctl_button)("btnConvert"))
-                                          End Sub)
+        MainWindow.Click(Find(Of ctl_checkbox)("cbMergeToOneFile"))
+        Dim finished As Boolean
+        Try
+            finished = Convert(Sub()
+                                   Assert.True(UI.Pump(60000, Function() row.ConvertStatus = ConvertStatus.Converting AndAlso row.ProcessValue > 0))
+                                   MainWindow.Answer(Of frmMsgbox)(Sub(f) MainWindow.Click(f.btnYes))
+                                   MainWindow.Click(Find(Of ctl_button)("btnConvert"))
+                               End Sub)
+        Finally
+            MainWindow.Click(Find(Of ctl_checkbox)("cbMergeToOneFile"))
+        End Try
         Assert.False(finished)
         Assert.NotEqual(ConvertStatus.Complete, row.ConvertStatus)
+        Assert.Equal(ConvertStatus.Complete, Rows.Last.ConvertStatus)
+        UI.Pump(8000, Function() Directory.GetFiles(output, "merge*").Any)
+        Assert.Empty(Directory.GetFiles(output, "merge*"))
     End Sub
 
     <Fact>
@@ -260,13 +270,25 @@ Public Class ConvertTests
 
     <Fact>
     Public Sub Preview_PlaysInTheMainPlayerAndTheFullPlayer_AndShowsTheFileInformation()
-        main.PanelConvert1.AddToConvert(media.Item("a.mp4"))
-        Dim row As ctl_convert_item = Rows.Single
+        main.PanelConvert1.AddToConvert({media.Item("a.mp4"), media.Item("b.avi")})
+        Dim row As ctl_convert_item = Rows.First
         Raise(row, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
         Assert.Equal("a.mp4", main.MediaPlayer.lblTitle.Text)
         MainWindow.Click(main.MediaPlayer.btnPlay)
         Assert.Equal(PlayerStatus.Playing, main.MediaPlayer.Status)
         Assert.False(main.MediaPlayer.MediaPlayer.Mplayer.HasExited)
+        ' Muted while paused, the player is muted when it goes on; the second press unmutes it.
+        MainWindow.Click(main.MediaPlayer.btnPlay)
+        Assert.Equal(PlayerStatus.Paused, main.MediaPlayer.Status)
+        Raise(main.MediaPlayer.btnVolume, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        MainWindow.Click(main.MediaPlayer.btnPlay)
+        Assert.True(main.MediaPlayer.MediaPlayer.Mplayer.isMute)
+        Raise(main.MediaPlayer.btnVolume, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Assert.False(main.MediaPlayer.MediaPlayer.Mplayer.isMute)
+        ' Another row selected during playback leaves the playing file in the player.
+        Raise(Rows.Last, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Assert.EndsWith("a.mp4", main.MediaPlayer.MI.General(0).CompleteName)
+        Raise(row, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
 
         MainWindow.Click(main.MediaPlayer.btnFull)
         Dim full As frmFullPlayer = Application.OpenForms.OfType(Of frmFullPlayer).Single

@@ -33,6 +33,8 @@ Public Class ctl_media_player
 #End Region
 
     Public Sub Init(MediaInfo As MediaInfoWrapper.MediaInfo, Image As Image)
+        ' Selecting another row during playback changes nothing (see PrepareMedia).
+        If Status <> PlayerStatus.Stopped Then Exit Sub
         MI = MediaInfo
         _image = Image
         PrepareMedia()
@@ -233,7 +235,8 @@ Public Class ctl_media_player
     End Sub
 
     Private Sub btnVolume_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles btnVolume.MouseDown
-        If Status = PlayerStatus.Playing Then MediaPlayer.Mplayer.SetMute()
+        ' A paused player is muted too (the command keeps it paused), so resume plays it as shown.
+        If Status <> PlayerStatus.Stopped Then MediaPlayer.Mplayer.SetMute()
         hasVolume = Not hasVolume
         If Not hasVolume Then
             btnVolume.Image = My.Resources.volume_no_down
@@ -291,7 +294,7 @@ Public Class ctl_media_player
     End Sub
 
     Private Sub MyVolume1_Scroll(sender As Object, e As System.EventArgs) Handles MyVolume1.Scroll
-        If Status = PlayerStatus.Playing Then
+        If Status <> PlayerStatus.Stopped Then
             ' The slider value is scaled by 10 for the player, so slider 7 sends 70, and the
             ' designer default of 10 sends 100.
             MediaPlayer.Mplayer.SetVolume(Me.MyVolume1.Value * 10)
