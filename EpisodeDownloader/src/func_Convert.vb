@@ -183,12 +183,13 @@ Module VideoConvert
                 Convert_Parm_Str = " -i " & ControlChars.Quote & Convert_InputFile & ControlChars.Quote & videoParam & audioParam & trimmedParam & " -y " & ControlChars.Quote & Convert_OutputFile & ControlChars.Quote
 
                 ' DV discards the video, audio and crop options and keeps only input, target, trim
-                ' and output. CDbl requires the height to be numeric.
+                ' and output; 576 lines are PAL, any other height NTSC. CDbl requires the height
+                ' to be numeric.
                 If mySetting(Convert_Parm_ID).Setting_ExtName.ToLower = "dv" Then
                     If CDbl(mySetting(Convert_Parm_ID).Setting_VideoHeight) = 576 Then
-                        Convert_Parm_Str = " -i " & ControlChars.Quote & Convert_InputFile & ControlChars.Quote & " -target ntsc-dv " & trimmedParam & " -y " & ControlChars.Quote & Convert_OutputFile & ControlChars.Quote
-                    Else
                         Convert_Parm_Str = " -i " & ControlChars.Quote & Convert_InputFile & ControlChars.Quote & " -target pal-dv " & trimmedParam & " -y " & ControlChars.Quote & Convert_OutputFile & ControlChars.Quote
+                    Else
+                        Convert_Parm_Str = " -i " & ControlChars.Quote & Convert_InputFile & ControlChars.Quote & " -target ntsc-dv " & trimmedParam & " -y " & ControlChars.Quote & Convert_OutputFile & ControlChars.Quote
                     End If
                 End If
             Else
@@ -201,9 +202,8 @@ Module VideoConvert
                         audioChannel = 1
                     End If
 
-                    ' This path always passes -ab, so the audio bit rate must be numeric here;
-                    ' "Auto" would fail CDbl.
-                    audioParam = " -acodec " & .Setting_AudioEncoder.ToLower & " -ab " & CDbl(.Setting_AudioBitRate) * 1000 & "  -ar " & .Setting_AudioSampleRate & " -ac " & audioChannel
+                    ' "Auto" leaves -ab out, as the video path does.
+                    audioParam = " -acodec " & .Setting_AudioEncoder.ToLower & If(.Setting_AudioBitRate = "Auto", "", " -ab " & CDbl(.Setting_AudioBitRate) * 1000) & "  -ar " & .Setting_AudioSampleRate & " -ac " & audioChannel
 
                     Convert_Parm_Str = " -i " & ControlChars.Quote & Convert_InputFile & ControlChars.Quote & audioParam & trimmedParam & " -y " & ControlChars.Quote & Convert_OutputFile & ControlChars.Quote
                 End With
