@@ -48,10 +48,8 @@ Public Class myTrackBar
         End Get
         Set(ByVal value As Integer)
             Try
+                If value < _min Or value > _max Then Return ' 若是设置值不在最大与小值之间则返回
                 _value = value
-                ' _value is stored before this check, so an out-of-range value is still returned
-                ' by Value while the bar stays unchanged.
-                If _value < _min Or _value > _max Then Return ' 若是设置值不在最大与小值之间则返回
                 ' Zero hides the bar rather than sizing it.
                 If _value = 0 Then
                     PFore.Visible = False
