@@ -316,6 +316,8 @@ Public Class VideoDownload
                 ' separator.
                 dOutputFullName = outputPath & ToFileName(dTitle & "." & ext)
             Else
+                ' A stored RealURL skipped the lookup, so the extension is the earlier attempt's.
+                If info.ExtName = "" Then info.ExtName = Path.GetExtension(DownloadItem.dFullName).TrimStart("."c)
                 dOutputFullName = outputPath & ToFileName(dTitle & "." & info.ExtName)
             End If
             DownloadItem.dFullName = dOutputFullName
@@ -362,12 +364,14 @@ Public Class VideoDownload
                 End With
                 If StopDownload = True Then
                     ShowStatus(DownloadStatus.Pause)
+                    myfile.Close()
                     Exit Sub
                 End If
             Catch ex As Exception
                 ShowLog("Get resource faild!Please check your input url.")
                 ShowLog(ex.Message)
                 ShowStatus(DownloadStatus.ErrorDownload)
+                myfile.Close()
                 Exit Sub
             End Try
             dImage = DownloadItem.dImage
@@ -378,16 +382,20 @@ Public Class VideoDownload
                 response = DirectCast(request.GetResponse(), HttpWebResponse)
                 If StopDownload = True Then
                     ShowStatus(DownloadStatus.Pause)
+                    response.Close()
+                    myfile.Close()
                     Exit Sub
                 End If
             Catch ex As WebException
                 ShowStatus(DownloadStatus.ErrorDownload)
                 ShowLog(ex.Message)
+                myfile.Close()
                 Exit Sub
             End Try
             If response Is Nothing Then
                 ShowLog("Get resource faild!Please check your input url.")
                 ShowStatus(DownloadStatus.ErrorDownload)
+                myfile.Close()
                 Exit Sub
             End If
             'print response headers
