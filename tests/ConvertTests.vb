@@ -105,6 +105,17 @@ Public Class ConvertTests
         Return finished
     End Function
 
+    ''' <summary>Converts with "Merge to one file" ticked, and unticks it again.</summary>
+    Private Function ConvertMerged(Optional ByVal whileRunning As Action = Nothing) As Boolean
+        Dim merge As ctl_checkbox = Find(Of ctl_checkbox)("cbMergeToOneFile")
+        MainWindow.Click(merge)
+        Try
+            Return Convert(whileRunning)
+        Finally
+            MainWindow.Click(merge)
+        End Try
+    End Function
+
     <Fact>
     Public Sub AddedFiles_ShowTheirInfoAndPicture_AndAFileThatIsNoMediaIsRefused()
         main.PanelConvert1.AddToConvert({media.Item("a.mp4"), media.Item("b.avi")})
@@ -181,12 +192,7 @@ Public Class ConvertTests
     <Fact>
     Public Sub MergeIntoOneFile_JoinsTheConvertedRows()
         main.PanelConvert1.AddToConvert({media.Item("a.mp4"), media.Item("b.avi")})
-        MainWindow.Click(Find(Of ctl_checkbox)("cbMergeToOneFile"))
-        Try
-            Convert()
-        Finally
-            MainWindow.Click(Find(Of ctl_checkbox)("cbMergeToOneFile"))
-        End Try
+        ConvertMerged()
         Dim merged As String = Directory.GetFiles(output, "merge*.avi").Single
         Assert.InRange(CInt(New MediaInfoWrapper.MediaInfo(merged).General(0).PlayTime), 8500, 9500)
         Assert.False(Find(Of ctl_progressbar)("progressTotal").Visible)
@@ -200,17 +206,11 @@ Public Class ConvertTests
         main.PanelConvert1.AddToConvert({media.Item("long.mkv"), media.Item("a.mp4")})
         Dim row As ctl_convert_item = Rows.First
         Find(Of ctl_profile)("Ctl_profile1").InitSelectedProfileAndPreset("MP4", "H.264 - HD 720p")
-        MainWindow.Click(Find(Of ctl_checkbox)("cbMergeToOneFile"))
-        Dim finished As Boolean
-        Try
-            finished = Convert(Sub()
-                                   Assert.True(UI.Pump(60000, Function() row.ConvertStatus = ConvertStatus.Converting AndAlso row.ProcessValue > 0))
-                                   MainWindow.Answer(Of frmMsgbox)(Sub(f) MainWindow.Click(f.btnYes))
-                                   MainWindow.Click(Find(Of ctl_button)("btnConvert"))
-                               End Sub)
-        Finally
-            MainWindow.Click(Find(Of ctl_checkbox)("cbMergeToOneFile"))
-        End Try
+        Dim finished As Boolean = ConvertMerged(Sub()
+                                                    Assert.True(UI.Pump(60000, Function() row.ConvertStatus = ConvertStatus.Converting AndAlso row.ProcessValue > 0))
+                                                    MainWindow.Answer(Of frmMsgbox)(Sub(f) MainWindow.Click(f.btnYes))
+                                                    MainWindow.Click(Find(Of ctl_button)("btnConvert"))
+                                                End Sub)
         Assert.False(finished)
         Assert.NotEqual(ConvertStatus.Complete, row.ConvertStatus)
         Assert.Equal(ConvertStatus.Complete, Rows.Last.ConvertStatus)
@@ -272,7 +272,8 @@ Public Class ConvertTests
     Public Sub Preview_PlaysInTheMainPlayerAndTheFullPlayer_AndShowsTheFileInformation()
         main.PanelConvert1.AddToConvert({media.Item("a.mp4"), media.Item("b.avi")})
         Dim row As ctl_convert_item = Rows.First
-        Raise(row, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Dim press = Sub(c As Control) Raise(c, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        press(row)
         Assert.Equal("a.mp4", main.MediaPlayer.lblTitle.Text)
         MainWindow.Click(main.MediaPlayer.btnPlay)
         Assert.Equal(PlayerStatus.Playing, main.MediaPlayer.Status)
@@ -280,15 +281,15 @@ Public Class ConvertTests
         ' Muted while paused, the player is muted when it goes on; the second press unmutes it.
         MainWindow.Click(main.MediaPlayer.btnPlay)
         Assert.Equal(PlayerStatus.Paused, main.MediaPlayer.Status)
-        Raise(main.MediaPlayer.btnVolume, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        press(main.MediaPlayer.btnVolume)
         MainWindow.Click(main.MediaPlayer.btnPlay)
         Assert.True(main.MediaPlayer.MediaPlayer.Mplayer.isMute)
-        Raise(main.MediaPlayer.btnVolume, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        press(main.MediaPlayer.btnVolume)
         Assert.False(main.MediaPlayer.MediaPlayer.Mplayer.isMute)
         ' Another row selected during playback leaves the playing file in the player.
-        Raise(Rows.Last, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        press(Rows.Last)
         Assert.EndsWith("a.mp4", main.MediaPlayer.MI.General(0).CompleteName)
-        Raise(row, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        press(row)
 
         MainWindow.Click(main.MediaPlayer.btnFull)
         Dim full As frmFullPlayer = Application.OpenForms.OfType(Of frmFullPlayer).Single
